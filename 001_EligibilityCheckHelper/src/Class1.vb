@@ -1,0 +1,6 @@
+Imports EligibilityCheckHelper.EmdeonRPA
+Imports System.ServiceModel
+
+Public Class Class1
+
+End Class
