@@ -66,7 +66,7 @@ namespace ERAReader.BL
                 {
 
                     payspanError += ex.Message;
-                    this.LogErrorOrDebugg("ERROR : GetFileFromPayspan " + ex.Message, this._IxtavioLoginId, MessageType.ERROR);
+                    this.LogErrorOrDebugg("ERROR : GetFileFromPayspan " + ex.Message, this._IxtavioLoginId, MessageType.Error);
 
                 }
 
@@ -172,7 +172,7 @@ namespace ERAReader.BL
                                 payspandownloadErrorFileCount++;
                                 payspanError += Environment.NewLine;
                                 payspanError = payspanError + payspandownloadErrorFileCount.ToString() + ". " + file.Name + " : " + ex.Message;
-                                this.LogErrorOrDebugg("Error :GetFileFrom_Payspan_ForClient " + ex.Message, this._IxtavioLoginId, MessageType.ERROR);
+                                this.LogErrorOrDebugg("Error :GetFileFrom_Payspan_ForClient " + ex.Message, this._IxtavioLoginId, MessageType.Error);
 
                             }
                         }
@@ -188,7 +188,7 @@ namespace ERAReader.BL
                 // counters.
                 payspanError = payspanError + Environment.NewLine + ex.Message;
 
-                this.LogErrorOrDebugg("Error :GetFileFrom_Payspan_ForClient " + ex.Message, this._IxtavioLoginId, MessageType.ERROR);
+                this.LogErrorOrDebugg("Error :GetFileFrom_Payspan_ForClient " + ex.Message, this._IxtavioLoginId, MessageType.Error);
 
             }
 
@@ -332,7 +332,7 @@ namespace ERAReader.BL
             catch (Exception ex)
             {
                 payspanError = payspanError + Environment.NewLine + ex.Message;
-                this.LogErrorOrDebugg("ERROR : ReadPayspanDownloadedERAFile " + ex.Message, this._IxtavioLoginId, MessageType.ERROR);
+                this.LogErrorOrDebugg("ERROR : ReadPayspanDownloadedERAFile " + ex.Message, this._IxtavioLoginId, MessageType.Error);
             }
 
         }

@@ -137,7 +137,7 @@ namespace ERAReader.BL
                                     RPAdownloadErrorFileCount++;
                                     RPAError += Environment.NewLine;
                                     RPAError = RPAError + RPAdownloadErrorFileCount.ToString() + ". " + file.Name + " : " + ex.Message;
-                                    this.LogErrorOrDebugg("Error :GetFileFromRPA() - " + ex.Message, this._IxtavioLoginId, MessageType.ERROR);
+                                    this.LogErrorOrDebugg("Error :GetFileFromRPA() - " + ex.Message, this._IxtavioLoginId, MessageType.Error);
 
                                 }
                             }
@@ -157,7 +157,7 @@ namespace ERAReader.BL
             {
                 // The whole accumulated RPAError is logged, not just this message.
                 RPAError += ex.Message.ToString();
-                this.LogErrorOrDebugg("Error :GetFileFromRPA() - " + RPAError, this._IxtavioLoginId, MessageType.ERROR);
+                this.LogErrorOrDebugg("Error :GetFileFromRPA() - " + RPAError, this._IxtavioLoginId, MessageType.Error);
             }
 
         }
