@@ -35,7 +35,7 @@ Public Class EligibilityCheck
     Private EligibilityMessageType As String
 
     Public LogPath As String = "C:\\IxtavioLogs\ServiceLog.txt"
-    Public ConStr As String = "Server=10.100.1.73;Max Pool Size=10000;Database=Ixtavio;UID=sa;PWD=YOUR_PASSWORD;Integrated Security = false"
+    Public ConStr As String = Convert.ToString(ConfigurationManager.AppSettings("constring"))
     Dim INS_ID As String = ""
 
 
@@ -312,7 +312,7 @@ Public Class EligibilityCheck
             ' starts. elgib travels as the userState and comes back through e.UserState. This
             ' method returns before any reply arrives, so elgib is not yet filled when it returns.
             AddHandler EligibilityNewService.SendRequestCompleted, AddressOf EligibilityTaskCompletedChangeHealthCare
-            EligibilityNewService.SendRequestAsync("YOUR_USER_ID", "YOUR_PASSWORD", "X12", base64Encode(strReq), elgib)
+            EligibilityNewService.SendRequestAsync(ConfigurationManager.AppSettings("ChangeHealthCareUserId"), ConfigurationManager.AppSettings("ChangeHealthCarePassword"), "X12", base64Encode(strReq), elgib)
         Catch ex As Exception
             IsError = True
             elgib._IsError = True

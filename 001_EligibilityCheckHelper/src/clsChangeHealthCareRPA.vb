@@ -72,8 +72,8 @@ Public Class clsChangeHealthCareRPA
         sb.Append(" <soapenv:Header>")
         sb.Append(" <wsse:Security xmlns:wsse='http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-wssecurity-secext-1.0.xsd' soapenv:mustUnderstand='false'>")
         sb.Append(" <wsse:UsernameToken>")
-        sb.Append(" <wsse:Username>YOURUSERID</wsse:Username>")
-        sb.Append(" <wsse:Password>YOURPASSWD</wsse:Password>")
+        sb.Append(" <wsse:Username>" & ConfigurationManager.AppSettings("CoreUserId") & "</wsse:Username>")
+        sb.Append(" <wsse:Password>" & ConfigurationManager.AppSettings("CorePassword") & "</wsse:Password>")
         sb.Append(" </wsse:UsernameToken>")
         sb.Append(" </wsse:Security>")
         sb.Append(" </soapenv:Header>")
@@ -123,7 +123,7 @@ Public Class clsChangeHealthCareRPA
     End Function
 
     Private Function CreateWebRequest() As HttpWebRequest
-        Dim _webReq As HttpWebRequest = WebRequest.Create("https://webservices.capario.net/capariodataws/CAQH_CORE_WS_2_2_0?wsdl")
+        Dim _webReq As HttpWebRequest = WebRequest.Create(ConfigurationManager.AppSettings("CoreUrl"))
 
         _webReq.Headers.Add("SOAPAction:RealTimeTransaction")
         _webReq.ContentType = "application/soap+xml; charset=utf-8"
