@@ -18,7 +18,7 @@ namespace ERAReader.BO
         public Boolean Claim_Status { get; set; }
         public decimal N_837_Claim_Id { get; set; }
         public decimal ST_Ctrl_Num { get; set; }
-        public String Claim_Opteli_Id { get; set; }
+        public String Claim_Ixtavio_Id { get; set; }
         public decimal Total_Amount { get; set; }
         public decimal N_GetFile_Response_Id { get; set; }
         public String Emdeon_Response { get; set; }

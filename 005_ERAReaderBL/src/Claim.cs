@@ -11,13 +11,14 @@ using Rebex.Net;
 using JalteTix;
 using System.IO;
 using Claim_DAL = ERAReader.DAL.Claim;
+using Patient = ERAReader.BO.Patient;
 #endregion
 
 namespace ERAReader.BL
 {
     public class Claim
     {
-        public String connstr = "server=203.0.113.10;max pool size=10000;database=Opteli;uid=sa;pwd=<password>";
+        public String connstr = System.Configuration.ConfigurationManager.AppSettings["BLClaimConnectionString"];
         public String NA = "";
         public String filelocation = @"D:\TRIZETTO_DownLoads\";
         public String RPAFilelocation = @"D:\RPAFile_DownLoads\";
@@ -26,7 +27,7 @@ namespace ERAReader.BL
 
         public static void TestConnection()
         {
-            String connstr = "Server=dbhost.example;Max Pool Size=10000;Database=Opteli_AUG30;UID=sa;PWD=<password>";
+            String connstr = System.Configuration.ConfigurationManager.AppSettings["TestConnectionString"];
 
             SqlConnection conn = new SqlConnection(connstr);
             conn.Open();
@@ -828,8 +829,8 @@ namespace ERAReader.BL
             try
             {
                 // Connect to the server and log in
-                s.Connect("sftp.gatewayedi.com");
-                s.Login("<username>", "<password>");
+                s.Connect(System.Configuration.ConfigurationManager.AppSettings["TrizettoSftpHost"]);
+                s.Login(System.Configuration.ConfigurationManager.AppSettings["TrizettoSftpUser"], System.Configuration.ConfigurationManager.AppSettings["TrizettoSftpPassword"]);
                 s.ChangeDirectory("277");
 
                 String strRetResult = "";
@@ -894,8 +895,8 @@ namespace ERAReader.BL
             try
             {
                 // Connect to the server and log in
-                s.Connect("secureftp.capario.net");
-                s.Login("<username>", "<password>");
+                s.Connect(System.Configuration.ConfigurationManager.AppSettings["RPASftpHost"]);
+                s.Login(System.Configuration.ConfigurationManager.AppSettings["RPASftpUser"], System.Configuration.ConfigurationManager.AppSettings["RPASftpPassword"]);
                 s.ChangeDirectory("reports");
                 String d = "";
                 String p = "";
@@ -1257,7 +1258,7 @@ namespace ERAReader.BL
                                         {
                                             NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
                                             c = new Client();
-                                            intClientId = c.GetClientIdNPI(ERAReader.DAL.Cryptography.Encrypt(NPICode));
+                                            intClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(NPICode));
                                         }
                                         else
                                             intClientId = 0;
@@ -1409,7 +1410,7 @@ namespace ERAReader.BL
                                         {
                                             NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
                                             c = new Client();
-                                            intClientId = c.GetClientIdNPI(ERAReader.DAL.Cryptography.Encrypt(NPICode));
+                                            intClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(NPICode));
                                         }
                                         else
                                             intClientId = 0;
@@ -1556,7 +1557,7 @@ namespace ERAReader.BL
                                             {
                                                 NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
                                                 c = new Client();
-                                                intClientId = c.GetClientIdNPI(ERAReader.DAL.Cryptography.Encrypt(NPICode));
+                                                intClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(NPICode));
                                             }
                                             else
                                                 intClientId = 0;
@@ -1972,7 +1973,7 @@ namespace ERAReader.BL
                                 {
                                     HLLoop2NM1Num = CHECKNULL(arr[j], '*', 9);
                                     Client c = new Client();
-                                    ClaimClientId = c.GetClientIdNPI(ERAReader.DAL.Cryptography.Encrypt(HLLoop2NM1Num));
+                                    ClaimClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2NM1Num));
                                 }
 
                                 // This fallback runs only while the client id is still 0, so an
@@ -1983,13 +1984,13 @@ namespace ERAReader.BL
                                     {
                                         HLLoop2TRNTaxID = CHECKNULL(arr[j], '*', 2);
                                         Client c = new Client();
-                                        ClaimClientId = c.GetClientIdFromTaxid(ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
+                                        ClaimClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
 
                                         if (ClaimClientId == 0)
-                                            ClaimClientId = c.GetClientIdFromProviderSetting(ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
+                                            ClaimClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
 
                                         if (ClaimClientId == 0)
-                                            ClaimClientId = c.GetClientIdFromProviderInsranceSetting(ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
+                                            ClaimClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
                                     }
                                 }
 
@@ -2262,32 +2263,32 @@ namespace ERAReader.BL
                                         // element 22, and finally from element 51 as an NPI. Each
                                         // value is encrypted before lookup, and each later source
                                         // is tried only while the id is still 0.
-                                        ClientId = c.GetClientIdFromTaxid(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                        ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderInsranceSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
                                         {
                                             REC = CHECKNULL(arr[j], '|', 22);
                                             c = new Client();
-                                            ClientId = c.GetClientIdFromTaxid(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderInsranceSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         if (ClientId == 0)
                                         {
                                             REC = CHECKNULL(arr[j], '|', 51);
                                             c = new Client();
-                                            ClientId = c.GetClientIdNPI(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         ClaimInfo ci = new ClaimInfo();
@@ -2654,13 +2655,13 @@ namespace ERAReader.BL
                                     {
                                         String REC = CHECKNULL(arr[j], '|', 8);
                                         Client c = new Client();
-                                        ClientId = c.GetClientIdFromTaxid(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                        ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderInsranceSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
                                     }
 
                                     if (CHECKNULL(arr[j], '|', 0) == "CI")
@@ -2676,33 +2677,33 @@ namespace ERAReader.BL
                                         {
                                             String REC = CHECKNULL(arr[j], '|', 20);
                                             Client c = new Client();
-                                            ClientId = c.GetClientIdFromTaxid(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderInsranceSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         if (ClientId == 0)
                                         {
                                             String REC = CHECKNULL(arr[j], '|', 22);
                                             Client c = new Client();
-                                            ClientId = c.GetClientIdFromTaxid(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderInsranceSetting(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         if (ClientId == 0)
                                         {
                                             String REC = CHECKNULL(arr[j], '|', 51);
                                             Client c = new Client();
-                                            ClientId = c.GetClientIdNPI(ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         ClaimInfo ci = new ClaimInfo();

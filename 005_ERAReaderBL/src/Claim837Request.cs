@@ -6,7 +6,9 @@ using ERAReader.BO;
 using ERAReader.BO.Common;
 using ERAReader.DAL;
 using ERAReader.DAL.Interfaces;
-using Claim = ERAReader.DAL.Claim;
+using Claim_DAL = ERAReader.DAL.Claim;
+using Patient = ERAReader.BO.Patient;
+using Provider = ERAReader.BO.Provider;
 
 namespace ERAReader.BL
 {
@@ -41,7 +43,7 @@ namespace ERAReader.BL
         static decimal ClaimIdNo;
         static ClaimInfo claim837;
         static List<ClaimInfo> claim837Sub;
-        static private Claim claimDAL;
+        static private Claim_DAL claimDAL;
         static List<ErrorLog> ClaimErrorLog;
         static ErrorLog oErrorLog;
 
@@ -74,7 +76,7 @@ namespace ERAReader.BL
         public static void Save837RequestDetails(ClaimInfo objClm, List<ClaimInfo> objClmDet,
             List<ErrorLog> objClmErrorLog, ref decimal claimRequestId)
         {
-            Claim objSalClaims = new Claim();
+            Claim_DAL objSalClaims = new Claim_DAL();
             decimal Req_id = 0;
             objSalClaims.SaveClaim837Request(objClm, ref Req_id);
             objSalClaims.SaveClaim837Details(objClmDet, objClmErrorLog, Req_id);
@@ -83,7 +85,7 @@ namespace ERAReader.BL
 
         public static void Get837ClaimInfo(ClaimInfo objres)
         {
-            Claim objSalClaims = new Claim();
+            Claim_DAL objSalClaims = new Claim_DAL();
             objSalClaims.Get837ClaimInfo(objres);
         }
 
@@ -91,7 +93,7 @@ namespace ERAReader.BL
 
         public void Update837RequestAsRead(decimal N_837RequestId)
         {
-            using (IClaim837  objClaimRequest = new Claim())
+            using (IClaim837  objClaimRequest = new Claim_DAL())
             {
                 objClaimRequest.Update837RequestAsRead(N_837RequestId);
             }
@@ -99,7 +101,7 @@ namespace ERAReader.BL
 
         public void UpdateResponseAsRead(decimal ResponseId)
         {
-            using (IClaim837 objClaimRequest = new Claim())
+            using (IClaim837 objClaimRequest = new Claim_DAL())
             {
                 objClaimRequest.UpdateResponseAsRead(ResponseId);
             }
@@ -111,7 +113,7 @@ namespace ERAReader.BL
         /// <param name="oGetFile">Claim list</param>
         public void SaveSegregatedResponseDetails(List<ClaimInfo> oGetFile)
         {
-            using (IClaim837  objClaimRequest = new Claim())
+            using (IClaim837  objClaimRequest = new Claim_DAL())
             {
                 objClaimRequest.SaveSegregatedResponseDetails(oGetFile);
             }
@@ -121,7 +123,7 @@ namespace ERAReader.BL
         #region "Get 837 Details"
         public IList<ClaimInfo> GetPendingEmdeonResponseFiles()
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetPendingEmdeonResponseFiles();
             }
@@ -129,7 +131,7 @@ namespace ERAReader.BL
 
         public IList<ClaimInfo> GetPendingERAFiles()
         {
-            using (Claim objClaimResponse = new Claim())
+            using (Claim_DAL objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetPendingERAFiles();
             }
@@ -137,7 +139,7 @@ namespace ERAReader.BL
 
         public IList<ClaimInfo> GetPending837()
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetPending837();
             }
@@ -145,7 +147,7 @@ namespace ERAReader.BL
 
         public IList<ClaimInfo> Get837ClaimsDetail(decimal Claim837Id)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.Get837ClaimsDetail(Claim837Id);
             }
@@ -153,7 +155,7 @@ namespace ERAReader.BL
 
         public decimal GetSubClaimIdbyST(decimal Claim837RequestId, decimal STCtrlId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetSubClaimIdbyST(Claim837RequestId, STCtrlId);
             }
@@ -161,14 +163,14 @@ namespace ERAReader.BL
 
         public decimal GetSubClaimIdbyClaimNo(decimal Claim837RequestId, string sClaimNo)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetSubClaimIdbyClaimNo(Claim837RequestId, sClaimNo);
             }
         }
         public ClaimInfo GetClaimBatchIdbyClaimNo(string sClaimNo)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetClaimBatchIdbyClaimNo(sClaimNo);
             }
@@ -176,21 +178,21 @@ namespace ERAReader.BL
 
         public ClaimInfo GetEDI999Acknowledgement(decimal d837RequestId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetEDI999Acknowledgement(d837RequestId);
             }
         }
         public ClaimInfo GetEDI999(decimal d837RequestId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetEDI999(d837RequestId);
             }
         }
         public ClaimInfo GetEDIRPT52277CAResponse(decimal d837RequestId, decimal d837ClaimdetId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetEDIRPT52277CAResponse(d837RequestId, d837ClaimdetId);
             }
@@ -198,21 +200,21 @@ namespace ERAReader.BL
 
         public ClaimInfo GetEDIRPT53277CAResponse(decimal d837RequestId, decimal d837ClaimdetId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetEDIRPT53277CAResponse(d837RequestId, d837ClaimdetId);
             }
         }
         public void UpdateClaimStatus(ClaimInfo objClaimDetail)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 objClaimResponse.UpdateClaimStatus(objClaimDetail);
             }
         }
         public void EnterClaimErrorLog(List<ErrorLog> objErrorLog, decimal NClaimDetid)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 objClaimResponse.EnterClaimErrorLog(objErrorLog,NClaimDetid);
             }
@@ -227,7 +229,7 @@ namespace ERAReader.BL
         /// <returns></returns>
         public ClaimInfo GetMachReadableFiles(decimal d837RequestId, decimal d837_ClaimId, string strRPT)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetMachReadableFiles(d837RequestId, d837_ClaimId,strRPT);
             }
@@ -240,7 +242,7 @@ namespace ERAReader.BL
         public void UpdateClaimErrorStatus(decimal d837RequestId,string sErrorFrom)
         {
 
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                objClaimResponse.UpdateClaimErrorStatus(d837RequestId, sErrorFrom);
             }
@@ -248,7 +250,7 @@ namespace ERAReader.BL
         public void UpdateSegregatedResponseAsRead(decimal intSegId, int IsAutoPost, string UserID, decimal CID,
             string Errormsg, decimal ERAID)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                  objClaimResponse.UpdateSegregatedResponseAsRead(intSegId, IsAutoPost, UserID, CID,Errormsg,ERAID);
             }
@@ -257,7 +259,7 @@ namespace ERAReader.BL
         #region ClaimStatus
         public bool GetClaim999Status(decimal claimId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetClaim999Status(claimId);
             }
@@ -265,7 +267,7 @@ namespace ERAReader.BL
 
         public bool GetClaim52Status(decimal claimId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetClaim52Status(claimId);
             }
@@ -273,7 +275,7 @@ namespace ERAReader.BL
 
         public bool GetClaim53Status(decimal claimId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetClaim53Status(claimId);
             }
@@ -281,7 +283,7 @@ namespace ERAReader.BL
         
         public ClaimInfo GetClaimStatusDetail(decimal claimId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetClaimStatusDetail(claimId);
             }
@@ -290,7 +292,7 @@ namespace ERAReader.BL
 
         public void UpdateClaimEntryStatus(ClaimCollection oClaims, ConstantsEnums.ClaimStatus Status, string userID, bool isResubmission,decimal clientId,decimal batchId)
         {
-            using (IClaim837 objCIDR = new Claim())
+            using (IClaim837 objCIDR = new Claim_DAL())
             {
                 objCIDR.UpdateClaimEntryStatus(oClaims, Status, userID, isResubmission,clientId,batchId);
             }
@@ -298,21 +300,21 @@ namespace ERAReader.BL
         //----Method to UpdateStatus of a Claim
         public void UpdateStatus(String ClaimId, ConstantsEnums.ClaimStatus Status, decimal clientId)
         {
-            using (IClaim837 objCIDR = new Claim())
+            using (IClaim837 objCIDR = new Claim_DAL())
             {
                 objCIDR.UpdateStatus(ClaimId, Status, clientId);
             }
         }
         public void UpdateEmdeonClaimStatus(decimal ClaimId, ConstantsEnums.ClaimStatus Status, decimal clientId)
         {
-            using (IClaim837 objCIDR = new Claim())
+            using (IClaim837 objCIDR = new Claim_DAL())
             {
                 objCIDR.UpdateEmdeonClaimStatus(ClaimId, Status, clientId);
             }
         }
         public decimal GetClaimResponseCount(decimal claimId)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetClaimResponseCount(claimId);
             }
@@ -325,21 +327,21 @@ namespace ERAReader.BL
 
         public ClaimInfo Get837ById(decimal Claim837Id)
         {
-            using (IClaim837 Claim837DAL = new Claim())
+            using (IClaim837 Claim837DAL = new Claim_DAL())
             {
                 return Claim837DAL.Get837ById(Claim837Id);
             }
         }
         public string GetClaimResponse(decimal claimSegId)
         {
-            using (IClaim837 Claim837DAL = new Claim())
+            using (IClaim837 Claim837DAL = new Claim_DAL())
             {
                 return Claim837DAL.GetClaimResponse(claimSegId);
             }
         }
         public List<ClaimInfo> GetEDISegregatedResponse(string sType,string sReportName)
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetEDISegregatedResponse(sType, sReportName);
             }
@@ -354,7 +356,7 @@ namespace ERAReader.BL
         {
             claim837 = new ClaimInfo();
             claim837Sub = new List<ClaimInfo>();
-            claimDAL = new Claim();
+            claimDAL = new Claim_DAL();
             ClaimErrorLog = new List<ErrorLog>();
 
             StringBuilder eClaimRequest = new StringBuilder();
@@ -508,7 +510,7 @@ namespace ERAReader.BL
         {
             claim837 = new ClaimInfo();
             claim837Sub = new List<ClaimInfo>();
-            claimDAL = new Claim();
+            claimDAL = new Claim_DAL();
             //Begin error log process
             ClaimErrorLog = new List<ErrorLog>();
             //End error log process
@@ -842,7 +844,7 @@ namespace ERAReader.BL
         /// <summary>
         /// The comparison is case- and whitespace-insensitive. Any null address field throws.
         /// </summary>
-        private static bool IsAddressDifferent(Provider provider, Client client)
+        private static bool IsAddressDifferent(Provider provider, BO.Client client)
         {
             if ((provider.Address1.Trim().ToUpper() == client.Address1.Trim().ToUpper())
                 && (provider.Address2.Trim().ToUpper() == client.Address2.Trim().ToUpper())
@@ -862,7 +864,7 @@ namespace ERAReader.BL
         /// </summary>
         private static void ResetStaticData()
         {
-            claimDAL = new Claim();
+            claimDAL = new Claim_DAL();
             STHeaderCount = 0;
             HLSegmentsCount = 1;
             TotalSESegmentsCount = 0;
@@ -1148,7 +1150,7 @@ namespace ERAReader.BL
             return codes;
         }
 
-        private static string GetClientString(Client c)
+        private static string GetClientString(BO.Client c)
         {
             StringBuilder clientString = new StringBuilder();
 
@@ -1176,7 +1178,7 @@ namespace ERAReader.BL
             return clientString.ToString();
         }
 
-        private static String GetBillingProviderString(Client p)
+        private static String GetBillingProviderString(BO.Client p)
         {
             StringBuilder containerString = new StringBuilder();
 
@@ -1606,7 +1608,7 @@ namespace ERAReader.BL
 
         }
 
-        private static String GetPriorAuthorization(Client c)
+        private static String GetPriorAuthorization(BO.Client c)
         {
             StringBuilder Pri = new StringBuilder();
 
@@ -1624,7 +1626,7 @@ namespace ERAReader.BL
             }
             return Pri.ToString();
         }
-        private static String GetCLIANumber(Client c)
+        private static String GetCLIANumber(BO.Client c)
         {
             StringBuilder CLIAN = new StringBuilder();
 
@@ -1673,7 +1675,7 @@ namespace ERAReader.BL
             return sbHL.ToString();
         }
 
-        private static String GetServiceFacility(Client facility)
+        private static String GetServiceFacility(BO.Client facility)
         {
             StringBuilder Fac = new StringBuilder();
 
@@ -1896,7 +1898,7 @@ namespace ERAReader.BL
         }
         public IList<ClaimInfo> GetPendingEmdeonNonERAResponseFiles()
         {
-            using (IClaim837 objClaimResponse = new Claim())
+            using (IClaim837 objClaimResponse = new Claim_DAL())
             {
                 return objClaimResponse.GetPendingEmdeonNonERAResponseFiles();
             }
@@ -1904,7 +1906,7 @@ namespace ERAReader.BL
 
         public void SaveSegregatedResponseDetailsOfNonERA(List<ClaimInfo> objNonERAGetFile)
         {
-            using (IClaim837 objClaimRequest = new Claim())
+            using (IClaim837 objClaimRequest = new Claim_DAL())
             {
                 objClaimRequest.SaveSegregatedResponseDetailsOfNonERA(objNonERAGetFile);
             }   

@@ -139,7 +139,7 @@ namespace ERAReader.BL
         public static string GetDateString(DateType dateType, DateTime CurrentDate)
         {
             StringBuilder sbDate = new StringBuilder();
-            if (dateType == DateType.YYMMDDHangle)
+            if (dateType == DateType.YYMMDD)
             {
                 sbDate.Append(CurrentDate.Year.ToString().Substring(2, 2));
             }
@@ -270,7 +270,7 @@ namespace ERAReader.BL
                 claimResponses = new List<ClaimInfo>();
                 Byte[] bytes;
                 ClaimInfo claimInfoData = new ClaimInfo();
-                Claim objclaim = new Claim();
+                DAL.Claim objclaim = new DAL.Claim();
                     bytes = Convert.FromBase64String(str);
                     StringBuilder sbZipFileName = new StringBuilder();
                     StringBuilder sbDate = new StringBuilder();
@@ -357,7 +357,7 @@ namespace ERAReader.BL
             }
             catch (Exception ex)
             {
-                Claim.HandleException("Emdeon GetFiles(StoreReadResponses", ex, "Error", @"Ixtavio Website", "", true);
+                DAL.Claim.HandleException("Emdeon GetFiles(StoreReadResponses", ex, "Error", @"Ixtavio Website", "", true);
             }
 
         }
@@ -375,7 +375,7 @@ namespace ERAReader.BL
             Byte[] bytes;
             string fileName = GetFileName(isLocal,false);
             ClaimInfo claimInfoData = new ClaimInfo();
-            Claim objclaim = new Claim();
+            DAL.Claim objclaim = new DAL.Claim();
             string filePath = "";
             if (isLocal)
             {

@@ -24,7 +24,7 @@ namespace ERAReader.BL
 
         public void LogFunctionflow(string logmsg)
         {
-            using (IPaySpan _objERAReaderDAL = new ERAReader.DAL.PaySpan())
+            using (IPaySpan _objERAReaderDAL = new global::ERAReader.DAL.PaySpan())
             {
                 _objERAReaderDAL.LogFunctionflow(logmsg, _IxtavioLoginId);
             }
@@ -32,15 +32,15 @@ namespace ERAReader.BL
 
         public void LogErrorOrDebugg(string logmsg, string ixtavioLoginId, MessageType type)
         {
-            using (IPaySpan _objERAReaderDAL = new ERAReader.DAL.PaySpan())
+            using (IPaySpan _objERAReaderDAL = new global::ERAReader.DAL.PaySpan())
             {
                 _objERAReaderDAL.LogErrorOrDebugg(logmsg, _IxtavioLoginId, type);
             }
         }
 
-        public List<ERAReader.BO.PaySpan> GetPaySpanLoginDetails()
+        public List<global::ERAReader.BO.PaySpan> GetPaySpanLoginDetails()
         {
-            using (IPaySpan objrpaDAL = new ERAReader.DAL.PaySpan())
+            using (IPaySpan objrpaDAL = new global::ERAReader.DAL.PaySpan())
             {
                 return objrpaDAL.GetPaySpanLoginDetails();
             }
@@ -54,9 +54,9 @@ namespace ERAReader.BL
         public void GetFileFromPayspan()
         {
 
-            List<ERAReader.BO.PaySpan> paySpandetais = GetPaySpanLoginDetails();
+            List<global::ERAReader.BO.PaySpan> paySpandetais = GetPaySpanLoginDetails();
 
-            foreach (ERAReader.BO.PaySpan item in paySpandetais)
+            foreach (global::ERAReader.BO.PaySpan item in paySpandetais)
             {
                 try
                 {
@@ -80,7 +80,7 @@ namespace ERAReader.BL
         /// &lt;strPaySpanFileLocation&gt;&lt;AXClientCode&gt;\&lt;yyyy-MM-dd&gt;\, then records
         /// each one.
         /// </summary>
-        public void GetFileFrom_Payspan_ForClient(ERAReader.BO.PaySpan ObjPaySpan)
+        public void GetFileFrom_Payspan_ForClient(global::ERAReader.BO.PaySpan ObjPaySpan)
         {
 
             try
@@ -209,16 +209,16 @@ namespace ERAReader.BL
             return folder + name;
         }
 
-        public bool Is_PaySpanFile_Downloaded(ERAReader.BO.PaySpan obj)
+        public bool Is_PaySpanFile_Downloaded(global::ERAReader.BO.PaySpan obj)
         {
-            using (IPaySpan objrpaDAL = new ERAReader.DAL.PaySpan())
+            using (IPaySpan objrpaDAL = new global::ERAReader.DAL.PaySpan())
             {
                 return objrpaDAL.Is_PaySpanFile_Downloaded(obj);
             }
         }
-        public void InsertdownloadedpayspanfileInfo(ERAReader.BO.PaySpan objBO)
+        public void InsertdownloadedpayspanfileInfo(global::ERAReader.BO.PaySpan objBO)
         {
-            using (IPaySpan objIPaySpanDAL = new ERAReader.DAL.PaySpan())
+            using (IPaySpan objIPaySpanDAL = new global::ERAReader.DAL.PaySpan())
             {
                 objIPaySpanDAL.InsertdownloadedpayspanfileInfo(objBO);
             }
@@ -227,7 +227,7 @@ namespace ERAReader.BL
 
         public DataSet GetPaySpan_UnreadERA_FileInfo()
         {
-            using (IPaySpan objIPaySpanDAL = new ERAReader.DAL.PaySpan())
+            using (IPaySpan objIPaySpanDAL = new global::ERAReader.DAL.PaySpan())
             {
                 return objIPaySpanDAL.GetPaySpan_UnreadERA_FileInfo();
             }
@@ -252,7 +252,7 @@ namespace ERAReader.BL
                 if (unereadFilese.Tables.Count > 0 && unereadFilese.Tables[0].Rows.Count > 0)
                 {
 
-                    List<ERAReader.BO.PaySpan> objPaySpanList = new List<ERAReader.BO.PaySpan>();
+                    List<global::ERAReader.BO.PaySpan> objPaySpanList = new List<global::ERAReader.BO.PaySpan>();
 
                     foreach (DataRow erafile in unereadFilese.Tables[0].Rows)
                     {
@@ -277,7 +277,7 @@ namespace ERAReader.BL
                                 _StreamReader.Close();
 
 
-                                ERAReader.BO.PaySpan objBO = new BO.PaySpan();
+                                global::ERAReader.BO.PaySpan objBO = new BO.PaySpan();
                                 objBO.IxtavioLoginId = this._IxtavioLoginId;
 
                                 objBO.ReadFile_Content = filecontent;
@@ -313,7 +313,7 @@ namespace ERAReader.BL
 
                     LogFunctionflow("START : Save the read file into getfile table " + DateTime.Now.ToString());
                     //Save the read file into getfile table
-                    using (IPaySpan _objIPaySpanDAL = new ERAReader.DAL.PaySpan())
+                    using (IPaySpan _objIPaySpanDAL = new global::ERAReader.DAL.PaySpan())
                     {
                         try
                         {

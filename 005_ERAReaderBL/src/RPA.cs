@@ -24,7 +24,7 @@ namespace ERAReader.BL
 
         public void LogFunctionflow(string logmsg)
         {
-            using (IRPA _objERAReaderDAL = new ERAReader.DAL.RPA())
+            using (IRPA _objERAReaderDAL = new global::ERAReader.DAL.RPA())
             {
                 _objERAReaderDAL.LogFunctionflow(logmsg, _IxtavioLoginId);
             }
@@ -32,15 +32,15 @@ namespace ERAReader.BL
 
         public void LogErrorOrDebugg(string logmsg, string ixtavioLoginId, MessageType type)
         {
-            using (IRPA _objERAReaderDAL = new ERAReader.DAL.RPA())
+            using (IRPA _objERAReaderDAL = new global::ERAReader.DAL.RPA())
             {
                 _objERAReaderDAL.LogErrorOrDebugg(logmsg, _IxtavioLoginId, type);
             }
         }
 
-        public ERAReader.BO.RPA GetRPALoginDetails()
+        public global::ERAReader.BO.RPA GetRPALoginDetails()
         {
-            using (IRPA objrpaDAL = new ERAReader.DAL.RPA())
+            using (IRPA objrpaDAL = new global::ERAReader.DAL.RPA())
             {
                 return objrpaDAL.GetRPALoginDetails();
             }
@@ -54,7 +54,7 @@ namespace ERAReader.BL
         public void GetFileFromRPA()
         {
 
-            ERAReader.BO.RPA rpaLoginDetails = GetRPALoginDetails();
+            global::ERAReader.BO.RPA rpaLoginDetails = GetRPALoginDetails();
             try
             {
                 LogFunctionflow("Method :GetFileFromRPA() , Login To RPA -" + DateTime.Now.ToString());
@@ -83,7 +83,7 @@ namespace ERAReader.BL
 
                             // A fresh object is created per file, so strRPAFileLocation here is
                             // whatever BO.RPA sets by default, not a value from the login details.
-                            ERAReader.BO.RPA objRPA = new ERAReader.BO.RPA();
+                            global::ERAReader.BO.RPA objRPA = new global::ERAReader.BO.RPA();
                             objRPA.strCHouse = chouse;
                             objRPA.strFileName = file.Name;
 
@@ -176,16 +176,16 @@ namespace ERAReader.BL
             return folder + name;
         }
 
-        public bool Is_RPAFileDownloaded(ERAReader.BO.RPA obj)
+        public bool Is_RPAFileDownloaded(global::ERAReader.BO.RPA obj)
         {
-            using (IRPA objrpaDAL = new ERAReader.DAL.RPA())
+            using (IRPA objrpaDAL = new global::ERAReader.DAL.RPA())
             {
                 return objrpaDAL.Is_RPAFileDownloaded(obj);
             }
         }
-        public void InsertdownloadedRPAfileInfo(ERAReader.BO.RPA objBO)
+        public void InsertdownloadedRPAfileInfo(global::ERAReader.BO.RPA objBO)
         {
-            using (IRPA objIRPADAL = new ERAReader.DAL.RPA())
+            using (IRPA objIRPADAL = new global::ERAReader.DAL.RPA())
             {
                 objIRPADAL.InsertdownloadedRPAfileInfo(objBO);
             }
@@ -194,7 +194,7 @@ namespace ERAReader.BL
 
         public DataSet GetRPA_UnreadERA_FileInfo()
         {
-            using (IRPA objIRPADAL = new ERAReader.DAL.RPA())
+            using (IRPA objIRPADAL = new global::ERAReader.DAL.RPA())
             {
                 return objIRPADAL.GetRPA_UnreadERA_FileInfo();
             }
@@ -218,7 +218,7 @@ namespace ERAReader.BL
                 if (unereadFilese.Tables.Count > 0 && unereadFilese.Tables[0].Rows.Count > 0)
                 {
 
-                    List<ERAReader.BO.RPA> objRPAList = new List<ERAReader.BO.RPA>();
+                    List<global::ERAReader.BO.RPA> objRPAList = new List<global::ERAReader.BO.RPA>();
 
                     foreach (DataRow erafile in unereadFilese.Tables[0].Rows)
                     {
@@ -242,7 +242,7 @@ namespace ERAReader.BL
                                 _StreamReader.Close();
 
 
-                                ERAReader.BO.RPA objBO = new BO.RPA();
+                                global::ERAReader.BO.RPA objBO = new BO.RPA();
                                 objBO.IxtavioLoginId = this._IxtavioLoginId;
 
                                 objBO.ReadFile_Content = filecontent;
@@ -276,7 +276,7 @@ namespace ERAReader.BL
 
                     LogFunctionflow("START : Save the read file into getfile table " + DateTime.Now.ToString());
                     //Save the read file into getfile table
-                    using (IRPA _objIRPADAL = new ERAReader.DAL.RPA())
+                    using (IRPA _objIRPADAL = new global::ERAReader.DAL.RPA())
                     {
                         try
                         {

@@ -7,7 +7,7 @@ namespace ERAReader.BL
     {
         public void SetToken(string pAXClientId, string pUserId, string pToken)
         {
-            using (IUserMaster _objUserMasterDAL = new ERAReader.DAL.UserMaster())
+            using (IUserMaster _objUserMasterDAL = new global::ERAReader.DAL.UserMaster())
             {
                 _objUserMasterDAL.SetToken(pAXClientId, pUserId, pToken);
             }
@@ -18,7 +18,7 @@ namespace ERAReader.BL
         /// </summary>
         public System.Nullable<bool> IsLogin(string pAXClientId, string pUserId, string pToken, bool login)
         {
-            using (IUserMaster _objUserMasterDAL = new ERAReader.DAL.UserMaster())
+            using (IUserMaster _objUserMasterDAL = new global::ERAReader.DAL.UserMaster())
             {
                 return _objUserMasterDAL.IsLogin(pAXClientId, pUserId, pToken, login);
             }
@@ -29,7 +29,7 @@ namespace ERAReader.BL
         /// </summary>
         public System.Nullable<bool> IsTokenActive(string pAXClientId, string pUserId, string pToken)
         {
-            using (IUserMaster _objUserMasterDAL = new ERAReader.DAL.UserMaster())
+            using (IUserMaster _objUserMasterDAL = new global::ERAReader.DAL.UserMaster())
             {
                 return _objUserMasterDAL.IsTokenActive(pAXClientId, pUserId, pToken);
 

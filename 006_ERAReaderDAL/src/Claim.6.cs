@@ -5,9 +5,9 @@ namespace ERAReader.DAL
     using System.Data;
     using System.Data.SqlClient;
     using System.Linq;
-    using ERAReader.BO;
-    using ERAReader.DAL.DataAccess;
-    using ERAReader.DAL.Interfaces;
+    using global::ERAReader.BO;
+    using global::ERAReader.DAL.DataAccess;
+    using global::ERAReader.DAL.Interfaces;
 
     public partial class Claim : IClaim837, IDisposable
     {
@@ -72,7 +72,7 @@ namespace ERAReader.DAL
                 }
                 catch (Exception ex)
                 {
-                    HandleException("GetDeletedClaimList", ex, "Error", "Claim");
+                    HandleException("GetDeletedClaimList", ex, "Error", "Claim", "", true);
                 }
                 finally
                 {
@@ -155,7 +155,7 @@ namespace ERAReader.DAL
                 }
                 catch (Exception ex)
                 {
-                    HandleException("GetDeletedClaimList", ex, "Error", "Claim");
+                    HandleException("GetDeletedClaimList", ex, "Error", "Claim", "", true);
                 }
                 finally
                 {

@@ -4,11 +4,9 @@ using ERAReader.BO;
 using System.Data.SqlClient;
 using System.Data;
 using ERAReader.DAL.Interfaces;
-using ERAReader.DAL.CommonQueries;
 using ERAReader.DAL.DataAccess;
 using System.Data.Linq;
 using JalteTix;
-using ERAReader.ERAReader.Common;
 
 namespace ERAReader.DAL
 {
@@ -171,10 +169,10 @@ namespace ERAReader.DAL
         /// </summary>
         /// <param name="providerId">provider user id</param>
         /// <returns></returns>
-        public Provider GetProvider(decimal providerId, string medisoftCode)
+        public global::ERAReader.BO.Provider GetProvider(decimal providerId, string medisoftCode)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            Provider objProvider = null;
+            global::ERAReader.BO.Provider objProvider = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -198,7 +196,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objProvider = new Provider();
+                    objProvider = new global::ERAReader.BO.Provider();
                     // Names, tax id and NPI are stored encrypted and decrypted here. Middle name
                     // and address are read as plain text. A null column skips decryption and
                     // yields null.
@@ -238,10 +236,10 @@ namespace ERAReader.DAL
         /// Referring providers come from a different proc. Only first and last names, middle name
         /// and NPI are filled. Here the names are read as plain text and only the NPI is decrypted.
         /// </summary>
-        public Provider GetReferringProvider(decimal providerId)
+        public global::ERAReader.BO.Provider GetReferringProvider(decimal providerId)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            Provider objProvider = null;
+            global::ERAReader.BO.Provider objProvider = null;
 
             try
             {
@@ -256,7 +254,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objProvider = new Provider();
+                    objProvider = new global::ERAReader.BO.Provider();
                     objProvider.FirstName = objReader["FirstName"] != DBNull.Value ? objReader["FirstName"].ToString() : null;
                     objProvider.LastName = objReader["LastName"] != DBNull.Value ? objReader["LastName"].ToString() : null;
                     objProvider.MiddleInitial = objReader["MiddleName"] != DBNull.Value ? objReader["MiddleName"].ToString() : "";
@@ -371,7 +369,7 @@ namespace ERAReader.DAL
         private string GetSpecialityCode(string sSpecTaxonomy, string sSpecType)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            Provider objProvider = null;
+            global::ERAReader.BO.Provider objProvider = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -390,7 +388,7 @@ namespace ERAReader.DAL
                 if (objReader.Read())
                 {
                     // A Provider is used only as a holder for the code read from the first row.
-                    objProvider = new Provider();
+                    objProvider = new global::ERAReader.BO.Provider();
 
                     objProvider.SpecialityCode = objReader["VC_Sp_Code"] != DBNull.Value ? objReader["VC_Sp_Code"].ToString() : "";
 
@@ -424,10 +422,10 @@ namespace ERAReader.DAL
         /// </summary>
         /// <param name="providerId">provider user id</param>
         /// <returns></returns>
-        public Provider GetReferringProvider(decimal providerId, string medisoftCode)
+        public global::ERAReader.BO.Provider GetReferringProvider(decimal providerId, string medisoftCode)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            Provider objProvider = null;
+            global::ERAReader.BO.Provider objProvider = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -451,7 +449,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objProvider = new Provider();
+                    objProvider = new global::ERAReader.BO.Provider();
                     objProvider.FirstName = objReader["VC_First_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_First_Name"].ToString()) : null;
                     objProvider.LastName = objReader["VC_Last_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_Last_Name"].ToString()) : null;
                     objProvider.Address1 = objReader["VC_Address_1"] != DBNull.Value ? objReader["VC_Address_1"].ToString() : "";
@@ -641,10 +639,10 @@ namespace ERAReader.DAL
         /// The billing clinic is keyed by clmClient.ClientId, so clmClient must not be null. Only
         /// the first row is used. Errors go to HandleException, and null is returned.
         /// </summary>
-        public Client GetClient(global::ERAReader.BO.Claim clmClient)
+        public global::ERAReader.BO.Client GetClient(global::ERAReader.BO.Claim clmClient)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            Client objClient = null;
+            global::ERAReader.BO.Client objClient = null;
 
             try
             {
@@ -660,7 +658,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objClient = new Client();
+                    objClient = new global::ERAReader.BO.Client();
                     // Client name and NPI are decrypted. Address fields are read as plain text.
                     objClient.ClientName = objReader["VC_Client_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_Client_Name"].ToString()) : null;
                     objClient.Address1 = objReader["VC_Address_1"] != DBNull.Value ? objReader["VC_Address_1"].ToString() : "";
@@ -702,10 +700,10 @@ namespace ERAReader.DAL
         /// </summary>
         /// <param name="clmClient">claim holding the facility id</param>
         /// <returns></returns>
-        public Client GetServiceFacilityLocation(global::ERAReader.BO.Claim clmClient)
+        public global::ERAReader.BO.Client GetServiceFacilityLocation(global::ERAReader.BO.Claim clmClient)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            Client objClient = null;
+            global::ERAReader.BO.Client objClient = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -719,7 +717,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objClient = new Client();
+                    objClient = new global::ERAReader.BO.Client();
                     // Same field mapping as GetClient, except for tax id, CLIA and authorization
                     // number, which are not filled for a service location.
                     objClient.ClientName = objReader["VC_Client_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_Client_Name"].ToString()) : null;

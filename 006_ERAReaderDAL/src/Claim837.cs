@@ -1,13 +1,9 @@
 using System;
 using ERAReader.DAL.DataAccess;
 using ERAReader.BO;
-using ERAReader.BO.enums;
-using ERAReader.DAL.SCS;
-using ERAReader.DAL.Helpers;
 using System.Data.SqlClient;
 using ERAReader.DAL.Interfaces;
 using System.Xml.Serialization;
-using DynamicXml;
 
 namespace ERAReader.DAL
 {

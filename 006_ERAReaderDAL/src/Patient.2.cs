@@ -11,7 +11,7 @@ namespace ERAReader.DAL
     {
         #region Methods
         #region Public Methods
-        public ERAReader.BO.PatientCreditCardDetail GetCreditCard(decimal Id)
+        public global::ERAReader.BO.PatientCreditCardDetail GetCreditCard(decimal Id)
         {
             var cardDetail = _dataContext.tbl_Patient_Credit_Card_Details.Where(c => c.N_Patient_ID.Equals(Id)).Select(c => new BO.PatientCreditCardDetail() 
             { 
@@ -28,7 +28,7 @@ namespace ERAReader.DAL
         }
 
 
-        public ERAReader.BO.Patient GetPatientInformation(string pInsurance, string pPolicyNumber, DateTime pDob) 
+        public global::ERAReader.BO.Patient GetPatientInformation(string pInsurance, string pPolicyNumber, DateTime pDob) 
         {
             var insurance = _dataContext.tbl_Insurances.Where(p => p.VC_Insurance_Company_Name.Equals(pInsurance)).ToList().FirstOrDefault();
             // Any exception in this block, not only a missing insurer, falls back to matching on
@@ -92,7 +92,7 @@ namespace ERAReader.DAL
             }            
         }
 
-        public IList<ERAReader.BO.PatientEmergencyContact> GetPatientEmergencyContacts(decimal pPatientID)
+        public IList<global::ERAReader.BO.PatientEmergencyContact> GetPatientEmergencyContacts(decimal pPatientID)
         {                            
             // Highest ID first. An empty list is returned when the patient has no contacts.
             var pec = _dataContext.tbl_Patient_Emergency_Contact_Persons.Where(a=>a.N_Patient_IDF.Equals(pPatientID))
@@ -102,6 +102,37 @@ namespace ERAReader.DAL
                                                                                                   Phone = a.VC_Phone1,
                                                                                                   PhoneType = a.VC_Phone_Type1 }) .OrderByDescending(p=>p.ID);
             return pec.ToList();
+        }
+
+        /// <summary>
+        /// Active patients of the client with the same last name, first name and birth date,
+        /// leaving out the patient PID (0 leaves out none).
+        /// </summary>
+        public IList<global::ERAReader.BO.Patient> GetPatientInformationByName(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, decimal PID = 0)
+        {
+            return Converters.PatientConverter.ToModel(SamePatients(pClientID, pLastName, pFirstName, pDOB, PID));
+        }
+
+        /// <summary>
+        /// As GetPatientInformationByName, also matching the first address line.
+        /// </summary>
+        public IList<global::ERAReader.BO.Patient> GetPatientInformationByAddress(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, string Address, decimal PID = 0)
+        {
+            return Converters.PatientConverter.ToModel(SamePatients(pClientID, pLastName, pFirstName, pDOB, PID).Where(p => p.VC_Address_1.Equals(Address)));
+        }
+
+        /// <summary>
+        /// As GetPatientInformationByName, also matching both address lines.
+        /// </summary>
+        public IList<global::ERAReader.BO.Patient> GetPatientInformationByNameConvertPatient(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, string Address1, string Address2, decimal PID = 0)
+        {
+            return Converters.PatientConverter.ToModel(SamePatients(pClientID, pLastName, pFirstName, pDOB, PID).Where(p => p.VC_Address_1.Equals(Address1) && p.VC_Address_2.Equals(Address2)));
+        }
+
+        private IQueryable<tbl_Patient> SamePatients(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, decimal PID)
+        {
+            return _dataContext.tbl_Patients.Where(p => p.N_Client_IDF.Equals(pClientID) && p.VC_Last_Name.Equals(pLastName) && p.VC_First_Name.Equals(pFirstName)
+                                                        && p.SDT_DOB.Equals(pDOB) && p.N_Patient_ID != PID && p.B_Is_Deleted == false);
         }
         #endregion
         #endregion

@@ -133,7 +133,7 @@ namespace ERAReader.DAL
                     myCommand.Parameters.AddWithValue("@VC_FileType", objPayspan.strFileType);
                     myCommand.Parameters.AddWithValue("@VC_FileName", objPayspan.strFileName);
                     myCommand.Parameters.AddWithValue("@VC_Downloaded_Path", objPayspan.strFilepath);
-                    myCommand.Parameters.AddWithValue("@VC_DownloadedBy", objPayspan.OpteliLoginId);
+                    myCommand.Parameters.AddWithValue("@VC_DownloadedBy", objPayspan.IxtavioLoginId);
                     myCommand.Parameters.Add("@ClientID", System.Data.SqlDbType.Decimal).Value = objPayspan.ClientID;
                     myConnection.Open();
                     myCommand.ExecuteNonQuery();
@@ -225,7 +225,7 @@ namespace ERAReader.DAL
 
                     myCommand.ExecuteNonQuery();
                     myCommand.Dispose();
-                    LogFunctionflow("STRATS : Calling UpdatePaySpanFileAsRead ", objPaySpanresponse_file.OpteliLoginId);
+                    LogFunctionflow("STRATS : Calling UpdatePaySpanFileAsRead ", objPaySpanresponse_file.IxtavioLoginId);
                     // This opens its own connection and logs its own errors, so a failed mark does
                     // not stop the loop.
                     UpdatePaySpanFileAsRead(objPaySpanresponse_file);
@@ -259,7 +259,7 @@ namespace ERAReader.DAL
                     myCommand.CommandType = System.Data.CommandType.StoredProcedure;
                     myCommand.CommandText = "dbo.prc_U_PaySpandownloadedAsRead";
                     myCommand.Parameters.Add("@FileN_ID", System.Data.SqlDbType.Decimal).Value = objPayspan.N_FileId;
-                    myCommand.Parameters.Add("@OpteliUserID", System.Data.SqlDbType.VarChar, 50).Value = objPayspan.OpteliLoginId;
+                    myCommand.Parameters.Add("@OpteliUserID", System.Data.SqlDbType.VarChar, 50).Value = objPayspan.IxtavioLoginId;
                     myCommand.Parameters.Add("@ClientID", System.Data.SqlDbType.Decimal).Value = objPayspan.ClientID;
                     myConnection.Open();
                     myCommand.ExecuteNonQuery();
@@ -267,7 +267,7 @@ namespace ERAReader.DAL
             }
             catch(Exception ex)
             {
-                LogFunctionflow("Exception On UpdatePaySpanFileAsRead " + ex.Message, objPayspan.OpteliLoginId);
+                LogFunctionflow("Exception On UpdatePaySpanFileAsRead " + ex.Message, objPayspan.IxtavioLoginId);
             }
         }
     }

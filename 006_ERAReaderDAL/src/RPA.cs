@@ -133,7 +133,7 @@ namespace ERAReader.DAL
                     cmRPAFiles.Parameters.AddWithValue("@VC_FileType", objRPA.strFileType);
                     cmRPAFiles.Parameters.AddWithValue("@VC_FileName", objRPA.strFileName);
                     cmRPAFiles.Parameters.AddWithValue("@VC_Downloaded_Path", objRPA.strFilepath);
-                    cmRPAFiles.Parameters.AddWithValue("@VC_DownloadedBy", objRPA.OpteliLoginId);
+                    cmRPAFiles.Parameters.AddWithValue("@VC_DownloadedBy", objRPA.IxtavioLoginId);
                     con.Open();
                     cmRPAFiles.ExecuteNonQuery();
                 }
@@ -239,7 +239,7 @@ namespace ERAReader.DAL
 
                     cmd.ExecuteNonQuery();
                     cmd.Dispose();
-                    LogFunctionflow("STRATS : Calling UpdateRPAFileAsRead ", oGetFile.OpteliLoginId);
+                    LogFunctionflow("STRATS : Calling UpdateRPAFileAsRead ", oGetFile.IxtavioLoginId);
                     // Runs only after the insert succeeds, so a file is never marked read without
                     // its content stored; it uses its own connection.
                     UpdateRPAFileAsRead(oGetFile);
@@ -268,14 +268,14 @@ namespace ERAReader.DAL
                     cmRPAFiles.CommandType = CommandType.StoredProcedure;
                     cmRPAFiles.CommandText = "dbo.prc_U_RPAdownloadedAsRead";
                     cmRPAFiles.Parameters.Add("@FileN_ID", SqlDbType.Decimal).Value = objRPA.N_FileId;
-                    cmRPAFiles.Parameters.Add("@OpteliUserID", SqlDbType.VarChar, 50).Value = objRPA.OpteliLoginId;
+                    cmRPAFiles.Parameters.Add("@OpteliUserID", SqlDbType.VarChar, 50).Value = objRPA.IxtavioLoginId;
                     con.Open();
                     cmRPAFiles.ExecuteNonQuery();
                 }
             }
             catch (Exception ex)
             {
-                LogFunctionflow("Exception On UpdateRPAFileAsRead " + ex.Message, objRPA.OpteliLoginId);
+                LogFunctionflow("Exception On UpdateRPAFileAsRead " + ex.Message, objRPA.IxtavioLoginId);
             }
         }
     }

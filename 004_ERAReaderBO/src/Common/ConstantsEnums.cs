@@ -49,7 +49,16 @@ namespace ERAReader.BO.Common
             /// Values are explicit and have gaps: 6, 7 and 12 to 14 are not defined.
             /// </summary>
             Created = 0, Audited = 1, Submitted = 2, Completed = 3, Unclarified = 4, Rejected = 5,
-            CHCleared = 8, Accepted = 9, Denied = 10, Accepted999 = 11, PartialPayment = 15, Hold = 16
+            CHCleared = 8, Accepted = 9, Denied = 10, Accepted999 = 11, PartialPayment = 15, Hold = 16,
+            Claim_Rejected = Rejected, Acknowldegment_Accepted = CHCleared, Payer_Accepted = Accepted
+        }
+
+        /// <summary>
+        /// Clearinghouse step a claim reached, stored in ClaimInfo.EmdeonClaimStatus.
+        /// </summary>
+        public enum Emdeon_ClaimStatus
+        {
+            Accepted_999 = 1, Rejected_999, RPT52_Accepted, RPT52_Rejected, RPT53_Accepted, RPT53_Rejected
         }
 
         public enum Reports

@@ -6,6 +6,7 @@ using ERAReader.DAL.DataAccess;
 
 namespace ERAReader.DAL.Converters
 {
+    using Provider = global::ERAReader.BO.Provider;
     ///<summary>
     /// This class contains the methods to convert data access objects Provider to business objects. 
     ///</summary>

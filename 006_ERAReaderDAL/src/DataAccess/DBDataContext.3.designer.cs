@@ -9,7 +9,6 @@ namespace ERAReader.DAL.DataAccess
 	using System.Linq.Expressions;
 	using System;
 
-	[global::System.Data.Linq.Mapping.DatabaseAttribute(Name="Jallalor_Opteli")]
 	public partial class DBDataContext : System.Data.Linq.DataContext
 	{
 		

@@ -11,13 +11,6 @@ namespace ERAReader.DAL.DataAccess
 	public partial class DBDataContext : System.Data.Linq.DataContext
 	{
 		
-		/// <summary>
-		/// Shared by every context instance and passed to the base constructor by the constructors
-		/// that take no mapping source of their own, so all of them resolve entity mappings through
-		/// the same source.
-		/// </summary>
-		private static System.Data.Linq.Mapping.MappingSource mappingSource;
-		
     #region Extensibility Method Definitions
     /// <summary>
     /// Partial hook for per-instance setup in another part of this class. If no part implements it,

@@ -7,6 +7,7 @@ using ERAReader.BO.Common;
 
 namespace ERAReader.DAL.Interfaces
 {
+    using Client = global::ERAReader.BO.Client;
     /// <summary>
     /// Client lookups: list, by id and location, chart number settings, AX id and NPI check.
     /// </summary>

@@ -3,6 +3,7 @@ using System;
 using ERAReader.BO.Common;
 namespace ERAReader.DAL.Interfaces
 {
+    using Insurance = global::ERAReader.BO.Insurance;
     /// <summary>
     /// Insurance lookups and saving 271 insurance for a patient.
     /// </summary>

@@ -6,6 +6,7 @@ using ERAReader.BO.Common;
 
 namespace ERAReader.DAL.Interfaces
 {
+    using Patient = global::ERAReader.BO.Patient;
     /// <summary>
     /// Patient data: checks, cards, copays, insurance, subscribers, appointments, contacts and
     /// account status.

@@ -6,6 +6,7 @@ using JalteTix;
 
 namespace ERAReader.DAL.Interfaces
 {
+    using PaySpan = global::ERAReader.BO.PaySpan;
     /// <summary>
     /// Same shape as IRPA, but for the PaySpan source, which can have several logins.
     /// </summary>

@@ -7,6 +7,7 @@ using ERAReader.BO.Common;
 
 namespace ERAReader.DAL.Interfaces
 {
+    using Provider = global::ERAReader.BO.Provider;
     /// <summary>
     /// Provider lookups for a client, referring providers, and by NPI.
     /// </summary>

@@ -43,5 +43,15 @@ namespace ERAReader.DAL.Properties {
                 return ((string)(this["Jallalor_OpteliConnectionString1"]));
             }
         }
+        
+        [global::System.Configuration.ApplicationScopedSettingAttribute()]
+        [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
+        [global::System.Configuration.SpecialSettingAttribute(global::System.Configuration.SpecialSetting.ConnectionString)]
+        [global::System.Configuration.DefaultSettingValueAttribute("Data Source=sqlhost2.example;Initial Catalog=Jallalor_Ixtavio;User ID=sa")]
+        public string Jallalor_IxtavioConnectionString {
+            get {
+                return ((string)(this["Jallalor_IxtavioConnectionString"]));
+            }
+        }
     }
 }
