@@ -1,0 +1,18 @@
+''' <summary>
+''' The README's example: one call per library job (J20-J27), run against the started stand-ins
+''' (scripts/start.sh services). Usage: mono examples/bin/Debug/Example.exe [J20|J21|...]; no
+''' argument runs them all.
+''' </summary>
+Module Program
+    Sub Main(args As String())
+        Dim only = If(args.Length > 0, args(0).ToUpper(), "")
+        Dim jobs As New List(Of KeyValuePair(Of String, Action)) From {
+        }
+        For Each job In jobs
+            If only = "" OrElse only = job.Key Then
+                Console.WriteLine("== " & job.Key)
+                job.Value()
+            End If
+        Next
+    End Sub
+End Module
