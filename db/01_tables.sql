@@ -34,6 +34,57 @@ CREATE TABLE IF NOT EXISTS `tbl_ICD` (
   PRIMARY KEY (`N_ID`)
 );
 
+CREATE TABLE IF NOT EXISTS `tbl_In_Client_ClassificationSetupSubItems` (
+  `ID` DECIMAL(18,0) NOT NULL,
+  `HealingClassificationID` DECIMAL(18,0) NOT NULL,
+  `ClassificationSetupID` DECIMAL(18,0) NOT NULL,
+  PRIMARY KEY (`ID`)
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_In_Client_Contact_Info` (
+  `N_CON_ID` DECIMAL(18,0) NOT NULL,
+  `N_Client_IDF` DECIMAL(18,0) NULL,
+  `VC_Salutation` VARCHAR(20) NULL,
+  `VC_First_Name` VARCHAR(35) NULL,
+  `VC_Last_Name` VARCHAR(35) NULL,
+  `VC_Title` VARCHAR(50) NULL,
+  `VC_Designation` VARCHAR(50) NULL,
+  `VC_Phone1` VARCHAR(20) NULL,
+  `VC_Phone_Type1` VARCHAR(15) NULL,
+  `VC_Phone2` VARCHAR(20) NULL,
+  `VC_Phone_Type2` VARCHAR(15) NULL,
+  `VC_Phone3` VARCHAR(20) NULL,
+  `VC_Phone_Type3` VARCHAR(15) NULL,
+  `VC_Email_ID` VARCHAR(100) NULL,
+  `VC_Contact_Type` VARCHAR(50) NULL,
+  `VC_Note` LONGTEXT NULL,
+  PRIMARY KEY (`N_CON_ID`)
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_In_Client_Healing_Hour` (
+  `N_HH_ID` DECIMAL(18,0) NOT NULL,
+  `N_Client_IDF` DECIMAL(18,0) NULL,
+  `VC_Work_Days` VARCHAR(50) NULL,
+  `VC_Lump_Days` VARCHAR(50) NULL,
+  `VC_Lump_Dates` VARCHAR(200) NULL,
+  `VC_Work_Start` VARCHAR(100) NULL,
+  `VC_Work_End` VARCHAR(100) NULL,
+  `VC_Work_Break_Start` VARCHAR(100) NULL,
+  `VC_Work_Break_End` VARCHAR(100) NULL,
+  `VC_Holidays_List` LONGTEXT NULL,
+  `VC_App_Allowed_Break_Time` VARCHAR(10) NULL,
+  `VC_Mul_App_Allowed_Same_Time` VARCHAR(10) NULL,
+  `VC_App_Slots_Ass` VARCHAR(10) NULL,
+  `VC_App_Allowed_After_Office` VARCHAR(10) NULL,
+  `VC_App_Allowed_Holidays` VARCHAR(10) NULL,
+  `VC_Slot_Duration` VARCHAR(50) NULL,
+  `ProviderID` DECIMAL(18,0) NULL,
+  `VC_Email_Notification` VARCHAR(10) NULL,
+  `AllDay` BIT NOT NULL,
+  `Location` DECIMAL(18,0) NULL,
+  PRIMARY KEY (`N_HH_ID`)
+);
+
 CREATE TABLE IF NOT EXISTS `tbl_In_Client_Hospital` (
   `N_CH_ID` DECIMAL(18,0) NOT NULL,
   `N_Client_IDF` DECIMAL(18,0) NULL,
@@ -207,6 +258,27 @@ CREATE TABLE IF NOT EXISTS `tbl_271_Subscriber_DTP` (
   `DTP_01` VARCHAR(50) NULL,
   `DTP_02` VARCHAR(50) NULL,
   `DTP_03` VARCHAR(50) NULL,
+  `VC_User_ID` VARCHAR(50) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_271_Subscriber_INS` (
+  `INS_01` VARCHAR(50) NULL,
+  `INS_02` VARCHAR(50) NULL,
+  `INS_03` VARCHAR(50) NULL,
+  `INS_04` VARCHAR(50) NULL,
+  `INS_05` VARCHAR(50) NULL,
+  `INS_06` VARCHAR(50) NULL,
+  `INS_07` VARCHAR(50) NULL,
+  `INS_08` VARCHAR(50) NULL,
+  `INS_09` VARCHAR(50) NULL,
+  `INS_10` VARCHAR(50) NULL,
+  `INS_11` VARCHAR(50) NULL,
+  `INS_12` VARCHAR(50) NULL,
+  `INS_13` VARCHAR(50) NULL,
+  `INS_14` VARCHAR(50) NULL,
+  `INS_15` VARCHAR(50) NULL,
+  `INS_16` VARCHAR(50) NULL,
+  `INS_17` VARCHAR(50) NULL,
   `VC_User_ID` VARCHAR(50) NULL
 );
 
@@ -606,6 +678,7 @@ CREATE TABLE IF NOT EXISTS `tbl_Client_Remit_Address` (
   `VC_Phone3` VARCHAR(20) NULL,
   `VC_Phone_Type3` VARCHAR(15) NULL,
   `SDT_Start_Date` DATETIME(3) NULL,
+  `SDT_End_Date` DATETIME(3) NULL,
   PRIMARY KEY (`N_RA_ID`)
 );
 
@@ -1661,7 +1734,15 @@ CREATE TABLE IF NOT EXISTS `tbl_Employer` (
 );
 
 CREATE TABLE IF NOT EXISTS `tbl_271_Subscriber_PER` (
-  `PER_01` VARCHAR(50) NULL
+  `PER_01` VARCHAR(50) NULL,
+  `PER_02` VARCHAR(50) NULL,
+  `PER_03` VARCHAR(50) NULL,
+  `PER_04` VARCHAR(50) NULL,
+  `PER_05` VARCHAR(50) NULL,
+  `PER_06` VARCHAR(50) NULL,
+  `PER_07` VARCHAR(50) NULL,
+  `PER_08` VARCHAR(50) NULL,
+  `VC_User_ID` VARCHAR(50) NULL
 );
 
 CREATE TABLE IF NOT EXISTS `tbl_271_Subscriber_REF` (
@@ -1723,6 +1804,7 @@ CREATE TABLE IF NOT EXISTS `tbl_App_FTP_Errors` (
   `Error` VARCHAR(100) NULL,
   `ClientID` DECIMAL(18,0) NULL,
   `AppointmentID` DECIMAL(18,0) NULL,
+  `Created_On` DATETIME(3) NULL,
   PRIMARY KEY (`ID`)
 );
 
@@ -1748,6 +1830,12 @@ CREATE TABLE IF NOT EXISTS `tbl_Appointments_E_Super_Bill` (
   `N_Appointment_IdF` DECIMAL(18,0) NOT NULL,
   `N_ClientId` DECIMAL(18,0) NOT NULL,
   `VC_Billing_Notes` LONGTEXT NULL,
+  `CPT_Codes` LONGTEXT NOT NULL,
+  `ICD_Codes` LONGTEXT NOT NULL,
+  `SDT_CreatedOn` DATETIME(3) NULL,
+  `SDT_ModifiedOn` DATETIME(3) NULL,
+  `VC_Createdby` VARCHAR(20) NULL,
+  `VC_ModifiedBy` VARCHAR(20) NULL,
   PRIMARY KEY (`N_Id`)
 );
 
@@ -1997,7 +2085,48 @@ CREATE TABLE IF NOT EXISTS `tbl_Deposit_Slip` (
 
 CREATE TABLE IF NOT EXISTS `tbl_EB_ICD_Master` (
   `N_Id` DECIMAL(18,0) NOT NULL,
+  `VC_ICD_Code` VARCHAR(20) NOT NULL,
+  `VC_Description` VARCHAR(200) NOT NULL,
+  `N_ClientId` DECIMAL(18,0) NOT NULL,
+  `B_InActive` BIT NOT NULL,
+  `B_Is_Deleted` BIT NOT NULL,
+  `SDT_CreatedOn` DATETIME(3) NULL,
+  `SDT_ModifiedOn` DATETIME(3) NULL,
+  `VC_Createdby` VARCHAR(20) NULL,
+  `VC_ModifiedBy` VARCHAR(20) NULL,
   PRIMARY KEY (`N_Id`)
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_Emdeon_837_Claims_details` (
+  `N_837_Idf` DECIMAL(18,0) NOT NULL,
+  `N_837Det_Id` DECIMAL(18,0) NOT NULL,
+  `N_ST_Ctrl_Num` DECIMAL(18,0) NULL,
+  `VC_Claim_Ixtavio_Id` VARCHAR(50) NULL,
+  `N_Total_Amount` DECIMAL(18,2) NULL,
+  `PatientId` DECIMAL(18,0) NULL,
+  `DateOfService` DATETIME(3) NULL,
+  `VC_999_Claim_Status` VARCHAR(1) NULL,
+  `VC_277CA_RPT52_Claim_Status` VARCHAR(5) NULL,
+  `VC_277CA_RPT53_Claim_Status` VARCHAR(5) NULL,
+  `N_Total_Quantity` DECIMAL(18,0) NULL,
+  `N_277CA_RPT52_Total_Accepted_Quantity` DECIMAL(18,0) NULL,
+  `N_277CA_RPT52_Total_Accepted_Amount` DECIMAL(18,2) NULL,
+  `B_999_Claim_Status` BIT NULL,
+  `B_277CA_RPT52_Claim_Status` BIT NULL,
+  `B_277CA_RPT53_Claim_Status` BIT NULL,
+  `VC_Emdeon_Trace_No` VARCHAR(50) NULL,
+  `Vc_Payer_Name` VARCHAR(200) NULL,
+  `Vc_Patient_PlanId` VARCHAR(200) NULL,
+  `VC_Submitted_InsuranceType` VARCHAR(20) NULL,
+  `VC_PayerId` VARCHAR(20) NULL,
+  `N_277CA_RPT53_Total_Accepted_Quantity` DECIMAL(18,0) NULL,
+  `N_277CA_RPT53_Total_Accepted_Amount` DECIMAL(18,2) NULL,
+  `VC_Emdeon_Status_Category_Code` VARCHAR(5) NULL,
+  `VC_Payer_Status_Category_Code` VARCHAR(5) NULL,
+  `VC_Payer_Trace_No` VARCHAR(50) NULL,
+  `N_Status` INT NULL,
+  `SDT_TransactionRejectionDate` DATETIME(3) NULL,
+  PRIMARY KEY (`N_837Det_Id`)
 );
 
 CREATE TABLE IF NOT EXISTS `tbl_Emdeon_ERAs` (
@@ -2294,7 +2423,35 @@ CREATE TABLE IF NOT EXISTS `tbl_In_Client_Provider` (
 
 CREATE TABLE IF NOT EXISTS `tbl_In_Client_ProviderInsurance` (
   `N_Id` DECIMAL(18,0) NOT NULL,
+  `N_Client_Idf` DECIMAL(18,0) NULL,
+  `N_Provider_Idf` DECIMAL(18,0) NULL,
+  `N_Insurance_Id` DECIMAL(18,0) NULL,
+  `VC_Box33NPI` VARCHAR(100) NULL,
+  `VC_Box24NPI` VARCHAR(100) NULL,
+  `VC_Tax_ID` VARCHAR(100) NULL,
+  `VC_Billing_ProviderName` LONGTEXT NULL,
   PRIMARY KEY (`N_Id`)
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_In_Client_User` (
+  `N_CU_ID` DECIMAL(18,0) NOT NULL,
+  `N_Client_IDF` DECIMAL(18,0) NULL,
+  `VC_First_Name` VARCHAR(35) NULL,
+  `VC_Last_Name` VARCHAR(35) NULL,
+  `VC_User_ID` VARCHAR(20) NULL,
+  `VC_User_Password` VARCHAR(100) NULL,
+  `VC_User_Level` VARCHAR(10) NULL,
+  `VC_Designation` VARCHAR(50) NULL,
+  `VC_Phone1` VARCHAR(20) NULL,
+  `VC_Phone_Type1` VARCHAR(15) NULL,
+  `VC_Phone2` VARCHAR(20) NULL,
+  `VC_Phone_Type2` VARCHAR(15) NULL,
+  `VC_Phone3` VARCHAR(20) NULL,
+  `VC_Phone_Type3` VARCHAR(15) NULL,
+  `VC_Email_ID` VARCHAR(100) NULL,
+  `VC_Role` VARCHAR(50) NULL,
+  `VC_Comment` LONGTEXT NULL,
+  PRIMARY KEY (`N_CU_ID`)
 );
 
 CREATE TABLE IF NOT EXISTS `tbl_Industry_Codes` (
@@ -2403,6 +2560,17 @@ CREATE TABLE IF NOT EXISTS `tbl_Language` (
   PRIMARY KEY (`ID`)
 );
 
+CREATE TABLE IF NOT EXISTS `tbl_Location` (
+  `N_ID` INT NOT NULL,
+  `N_ClientIDF` DECIMAL(18,0) NOT NULL,
+  `VC_Facility_Code` VARCHAR(50) NOT NULL,
+  `VC_Name` VARCHAR(100) NOT NULL,
+  `VC_LocationCode` VARCHAR(100) NOT NULL,
+  `B_Is_Active` BIT NULL,
+  `B_Is_Deleted` BIT NULL,
+  PRIMARY KEY (`N_ID`)
+);
+
 CREATE TABLE IF NOT EXISTS `tbl_Medi_Phy` (
   `MedisoftPhyID` DECIMAL(18,0) NOT NULL,
   `ClientID` DECIMAL(18,0) NULL,
@@ -2467,8 +2635,65 @@ CREATE TABLE IF NOT EXISTS `tbl_Medi_Phy` (
   PRIMARY KEY (`MedisoftPhyID`)
 );
 
+CREATE TABLE IF NOT EXISTS `tbl_Migration_Copy_S` (
+  `id` DECIMAL(18,0) NOT NULL,
+  `Chart_Number` VARCHAR(100) NULL,
+  `Case_Number` VARCHAR(100) NULL,
+  `Guarantor` VARCHAR(100) NULL,
+  `Insured__1` VARCHAR(100) NULL,
+  `Insured_Relationship__1` VARCHAR(100) NULL,
+  `Insurance_Carrier__1` VARCHAR(100) NULL,
+  `Policy_Number__1` VARCHAR(100) NULL,
+  `Group_Number__1` VARCHAR(100) NULL,
+  `Policy_is_Capitated` VARCHAR(100) NULL,
+  `Policy__1_Start_Date` VARCHAR(100) NULL,
+  `Policy__1_End_Date` VARCHAR(100) NULL,
+  `Copayment_Amount` VARCHAR(100) NULL,
+  `Insured__2` VARCHAR(100) NULL,
+  `Insured_Relationship__2` VARCHAR(100) NULL,
+  `Insurance_Carrier__2` VARCHAR(100) NULL,
+  `Policy_Number__2` VARCHAR(100) NULL,
+  `Group_Number__2` VARCHAR(100) NULL,
+  `Policy__2_Start_Date` VARCHAR(100) NULL,
+  `Policy__2_End_Date` VARCHAR(100) NULL,
+  `Insured__3` VARCHAR(100) NULL,
+  `Insured_Relationship__3` VARCHAR(100) NULL,
+  `Insurance_Carrier__3` VARCHAR(100) NULL,
+  `Policy_Number__3` VARCHAR(100) NULL,
+  `Group_Number__3` VARCHAR(100) NULL,
+  `Policy__3_Start_Date` VARCHAR(100) NULL,
+  `Policy__3_End_Date` VARCHAR(100) NULL,
+  PRIMARY KEY (`id`)
+);
+
 CREATE TABLE IF NOT EXISTS `tbl_Migration_Copy_P_Relation` (
   `id` DECIMAL(18,0) NOT NULL,
+  `Chart_Number` VARCHAR(100) NULL,
+  `Case_Number` VARCHAR(100) NULL,
+  `Guarantor` VARCHAR(100) NULL,
+  `Insured__1` VARCHAR(100) NULL,
+  `Insured_Relationship__1` VARCHAR(100) NULL,
+  `Insurance_Carrier__1` VARCHAR(100) NULL,
+  `Policy_Number__1` VARCHAR(100) NULL,
+  `Group_Number__1` VARCHAR(100) NULL,
+  `Policy_is_Capitated` VARCHAR(100) NULL,
+  `Policy__1_Start_Date` VARCHAR(100) NULL,
+  `Policy__1_End_Date` VARCHAR(100) NULL,
+  `Copayment_Amount` VARCHAR(100) NULL,
+  `Insured__2` VARCHAR(100) NULL,
+  `Insured_Relationship__2` VARCHAR(100) NULL,
+  `Insurance_Carrier__2` VARCHAR(100) NULL,
+  `Policy_Number__2` VARCHAR(100) NULL,
+  `Group_Number__2` VARCHAR(100) NULL,
+  `Policy__2_Start_Date` VARCHAR(100) NULL,
+  `Policy__2_End_Date` VARCHAR(100) NULL,
+  `Insured__3` VARCHAR(100) NULL,
+  `Insured_Relationship__3` VARCHAR(100) NULL,
+  `Insurance_Carrier__3` VARCHAR(100) NULL,
+  `Policy_Number__3` VARCHAR(100) NULL,
+  `Group_Number__3` VARCHAR(100) NULL,
+  `Policy__3_Start_Date` VARCHAR(100) NULL,
+  `Policy__3_End_Date` VARCHAR(100) NULL,
   PRIMARY KEY (`id`)
 );
 
@@ -2595,6 +2820,7 @@ CREATE TABLE IF NOT EXISTS `tbl_New_User` (
 CREATE TABLE IF NOT EXISTS `tbl_Options` (
   `N_OP_ID` DECIMAL(18,0) NOT NULL,
   `VC_OP_Name` VARCHAR(50) NULL,
+  `VC_OP_List` VARCHAR(200) NULL,
   PRIMARY KEY (`N_OP_ID`)
 );
 
@@ -2905,12 +3131,188 @@ CREATE TABLE IF NOT EXISTS `tbl_Task_Assigner` (
   `Estimated_Time` VARCHAR(50) NOT NULL,
   `Start_Time` DATETIME(3) NOT NULL,
   `End_Time` DATETIME(3) NOT NULL,
+  `N_PID_IDF` DECIMAL(18,0) NULL,
+  `B_Is_Deleted` BIT NULL,
+  `Assigned_By` VARCHAR(20) NOT NULL,
+  `Modified_By` VARCHAR(20) NULL,
   PRIMARY KEY (`N_TaskID`)
 );
 
 CREATE TABLE IF NOT EXISTS `tbl_TimeSheet_Role` (
   `VC_Name` VARCHAR(20) NULL,
   `VC_Role` VARCHAR(20) NULL
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_Transactions` (
+  `TransactionID` DECIMAL(18,0) NOT NULL,
+  `PatientID` DECIMAL(18,0) NULL,
+  `ClientID` DECIMAL(18,0) NULL,
+  `Case_Number` DECIMAL(18,0) NULL,
+  `Entry_Number` DECIMAL(18,0) NOT NULL,
+  `Claim_Number` DECIMAL(18,0) NULL,
+  `Date_From` DATETIME(3) NULL,
+  `Date_To` DATETIME(3) NULL,
+  `Document_Number` VARCHAR(10) NULL,
+  `Description` VARCHAR(50) NULL,
+  `Attending_Provider` DECIMAL(18,0) NULL,
+  `Procedure_Code` VARCHAR(10) NULL,
+  `Transaction_Type` VARCHAR(5) NULL,
+  `Insurance_Category` VARCHAR(5) NULL,
+  `Modifier_1` VARCHAR(10) NULL,
+  `Modifier_2` VARCHAR(10) NULL,
+  `Modifier_3` VARCHAR(10) NULL,
+  `Modifier_4` VARCHAR(10) NULL,
+  `Place_of_Service` VARCHAR(10) NULL,
+  `Type_of_Service` VARCHAR(10) NULL,
+  `Visit_Number` DECIMAL(18,2) NULL,
+  `Visit_Total_in_Series` DECIMAL(18,2) NULL,
+  `Visit_Series_ID` VARCHAR(5) NULL,
+  `Units` DECIMAL(18,2) NULL,
+  `Minutes` DECIMAL(18,2) NULL,
+  `Amount` DECIMAL(18,2) NULL,
+  `Price_Indicator` VARCHAR(10) NULL,
+  `Diagnosis_1` BIT NULL,
+  `Diagnosis_2` BIT NULL,
+  `Diagnosis_3` BIT NULL,
+  `Diagnosis_4` BIT NULL,
+  `Claim_Item_Rejected` BIT NULL,
+  `Accept_Assignment_1` BIT NULL,
+  `Accept_Assignment_2` BIT NULL,
+  `Accept_Assignment_3` BIT NULL,
+  `Date_Created` DATETIME(3) NULL,
+  `Date_of_First_Statement` DATETIME(3) NULL,
+  `Date_of_Second_Statement` DATETIME(3) NULL,
+  `Date_of_Last_Statement` DATETIME(3) NULL,
+  `Billed_to_Insured_1` BIT NULL,
+  `Billed_to_Insured_2` BIT NULL,
+  `Billed_to_Insured_3` BIT NULL,
+  `Guarantor_Paid` BIT NULL,
+  `Insurance_1_Paid` BIT NULL,
+  `Insurance_2_Paid` BIT NULL,
+  `Insurance_3_Paid` BIT NULL,
+  `Guarantor_Amount_Paid` DECIMAL(18,2) NULL,
+  `Insurance_1_Amount_Paid` DECIMAL(18,2) NULL,
+  `Insurance_2_Amount_Paid` DECIMAL(18,2) NULL,
+  `Insurance_3_Amount_Paid` DECIMAL(18,2) NULL,
+  `Guarantor_Responsible` BIT NULL,
+  `Insurance_1_Responsible` BIT NULL,
+  `Insurance_2_Responsible` BIT NULL,
+  `Insurance_3_Responsible` BIT NULL,
+  `Who_Paid` VARCHAR(10) NULL,
+  `Documentation_Type` VARCHAR(10) NULL,
+  `Documentation` LONGTEXT NULL,
+  `Attorney_Paid` BIT NULL,
+  `Attorney_Amount_Paid` DECIMAL(18,2) NULL,
+  `Attorney_Responsible` BIT NULL,
+  `Adjustment_Amount` DECIMAL(18,2) NULL,
+  `User_Code` VARCHAR(10) NULL,
+  `Allowed_Amount` DECIMAL(18,2) NULL,
+  `Diagnosis_Code_1` VARCHAR(10) NULL,
+  `Diagnosis_Code_2` VARCHAR(10) NULL,
+  `Diagnosis_Code_3` VARCHAR(10) NULL,
+  `Diagnosis_Code_4` VARCHAR(10) NULL,
+  `CC_Entry_Number` INT NULL,
+  `Tooth_Number` VARCHAR(10) NULL,
+  `Tooth_Surface` VARCHAR(10) NULL,
+  `Mouth_Quadrant` VARCHAR(20) NULL,
+  `Deposit_ID` INT NULL,
+  `Check_Number` VARCHAR(20) NULL,
+  `Unapplied_Amount` DECIMAL(18,2) NULL,
+  `Date_Modified` DATETIME(3) NULL,
+  `Facility` VARCHAR(10) NULL,
+  `Procedure_Description` VARCHAR(100) NULL,
+  `Diagnosis_1_Description` VARCHAR(100) NULL,
+  `Diagnosis_2_Description` VARCHAR(100) NULL,
+  `Diagnosis_3_Description` VARCHAR(100) NULL,
+  `Diagnosis_4_Description` VARCHAR(100) NULL,
+  `Statement_Number` INT NULL,
+  `Claim_Rejection_Code` VARCHAR(10) NULL,
+  `Copay_Status_Code` VARCHAR(10) NULL,
+  `Quantity_Qualifier` VARCHAR(10) NULL,
+  `Quantity` INT NULL,
+  `Copayment_Required` BIT NULL,
+  `Copayment_Paid` BIT NULL,
+  `Copayment_Expected_Amount` DECIMAL(22,4) NULL,
+  `Copayment_Amount_Paid` DECIMAL(22,4) NULL,
+  `Primary_RunID` VARCHAR(50) NULL,
+  `Secondary_RunID` VARCHAR(50) NULL,
+  `Tertiary_RunID` VARCHAR(50) NULL,
+  `Principal_Procedure` BIT NULL,
+  `Diagnosis_Code5` VARCHAR(10) NULL,
+  `Diagnosis_Code6` VARCHAR(10) NULL,
+  `Diagnosis_Code7` VARCHAR(10) NULL,
+  `Diagnosis_Code8` VARCHAR(10) NULL,
+  `Diagnosis_5` BIT NULL,
+  `Diagnosis_6` BIT NULL,
+  `Diagnosis_7` BIT NULL,
+  `Diagnosis_8` BIT NULL,
+  `UB04_Box49` VARCHAR(2) NULL,
+  `Diagnosis_5_Description` VARCHAR(40) NULL,
+  `Diagnosis_6_Description` VARCHAR(40) NULL,
+  `Diagnosis_7_Description` VARCHAR(40) NULL,
+  `Diagnosis_8_Description` VARCHAR(40) NULL,
+  `Diagnosis_Code1_POA` VARCHAR(1) NULL,
+  `Diagnosis_Code2_POA` VARCHAR(1) NULL,
+  `Diagnosis_Code3_POA` VARCHAR(1) NULL,
+  `Diagnosis_Code4_POA` VARCHAR(1) NULL,
+  `Diagnosis_Code5_POA` VARCHAR(1) NULL,
+  `Diagnosis_Code6_POA` VARCHAR(1) NULL,
+  `Diagnosis_Code7_POA` VARCHAR(1) NULL,
+  `Diagnosis_Code8_POA` VARCHAR(1) NULL,
+  `Primary_UB_Not_Covered` BIT NULL,
+  `Secondary_UB_Not_Covered` BIT NULL,
+  `Tertiary_UB_Not_Covered` BIT NULL,
+  `Revenue_Code` VARCHAR(10) NULL,
+  `NDCCode` VARCHAR(50) NULL,
+  `NDCUnitPrice` DECIMAL(22,4) NULL,
+  `NDCUnitCount` DOUBLE NULL,
+  `NDCUnitMeasurement` VARCHAR(5) NULL,
+  `NDCPrescriptionNumber` VARCHAR(30) NULL,
+  `Diagnosis_Code9` VARCHAR(10) NULL,
+  `Diagnosis_Code10` VARCHAR(10) NULL,
+  `Diagnosis_Code11` VARCHAR(10) NULL,
+  `Diagnosis_Code12` VARCHAR(10) NULL,
+  `Diagnosis_9` BIT NULL,
+  `Diagnosis_10` BIT NULL,
+  `Diagnosis_11` BIT NULL,
+  `Diagnosis_12` BIT NULL,
+  `Diagnosis_9_Description` VARCHAR(40) NULL,
+  `Diagnosis_10_Description` VARCHAR(40) NULL,
+  `Diagnosis_11_Description` VARCHAR(40) NULL,
+  `Diagnosis_12_Description` VARCHAR(40) NULL,
+  `Diagnosis_Code9_POA` VARCHAR(10) NULL,
+  `Diagnosis_Code10_POA` VARCHAR(10) NULL,
+  `Diagnosis_Code11_POA` VARCHAR(10) NULL,
+  `Diagnosis_Code12_POA` VARCHAR(10) NULL,
+  `Purch_Svc_Amt` DECIMAL(22,4) NULL,
+  `NDCRefIDQualifier` VARCHAR(2) NULL,
+  `Immunization_Batch_Number` VARCHAR(50) NULL,
+  `MigrationDate` DATETIME(3) NULL,
+  `PaidByPatient` DECIMAL(18,2) NOT NULL,
+  `PaymentDate` DATETIME(3) NULL,
+  `ProviderCode` VARCHAR(10) NULL,
+  PRIMARY KEY (`TransactionID`)
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_Transactions_Comment` (
+  `N_ID` DECIMAL(18,0) NOT NULL,
+  `Claim_Number` DECIMAL(18,0) NULL,
+  `PKID` DECIMAL(18,0) NULL,
+  `Comment` LONGTEXT NULL,
+  `B_Is_Supervisor` BIT NULL,
+  `Supervisor_Alert` VARCHAR(50) NULL,
+  `B_Is_Provider` VARCHAR(50) NULL,
+  `Provider_Alert` VARCHAR(50) NULL,
+  `Created_By` VARCHAR(50) NULL,
+  `Date_Created` DATETIME(3) NULL,
+  `Is_Answered` BIT NOT NULL,
+  `User_Group` VARCHAR(200) NULL,
+  `N_ClientIDF` DECIMAL(18,0) NULL,
+  `N_SourceIDF` DECIMAL(18,0) NULL,
+  `VC_ChartNo` VARCHAR(50) NULL,
+  `SDT_DOS` DATETIME(3) NULL,
+  `B_Type` BIT NULL,
+  PRIMARY KEY (`N_ID`)
 );
 
 CREATE TABLE IF NOT EXISTS `tbl_Patient_Account` (
@@ -2949,6 +3351,15 @@ CREATE TABLE IF NOT EXISTS `tbl_User_Temp` (
   `VC_PWD` LONGTEXT NULL,
   `B_Is_Deleted` BIT NULL,
   PRIMARY KEY (`N_ID`)
+);
+
+CREATE TABLE IF NOT EXISTS `tbl_VisitBillingCodes` (
+  `CPTCode` VARCHAR(50) NOT NULL,
+  `PatientVisitID` DECIMAL(18,0) NOT NULL,
+  `VisitBillingCodeID` DECIMAL(18,0) NOT NULL,
+  `CPTCodeDesc` VARCHAR(200) NULL,
+  `CPTCodeUnit` INT NULL,
+  PRIMARY KEY (`VisitBillingCodeID`)
 );
 
 CREATE TABLE IF NOT EXISTS `tbl_VisitBillingDiagnoses` (
@@ -3031,6 +3442,18 @@ END//
 CREATE TRIGGER IF NOT EXISTS `tbl_ICD_identity` BEFORE INSERT ON `tbl_ICD` FOR EACH ROW BEGIN
   IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_ICD`); END IF;
   SET @scope_identity = NEW.`N_ID`;
+END//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_ClassificationSetupSubItems_identity` BEFORE INSERT ON `tbl_In_Client_ClassificationSetupSubItems` FOR EACH ROW BEGIN
+  IF NEW.`ID` IS NULL OR NEW.`ID` = 0 THEN SET NEW.`ID` = (SELECT IFNULL(MAX(`ID`), 0) + 1 FROM `tbl_In_Client_ClassificationSetupSubItems`); END IF;
+  SET @scope_identity = NEW.`ID`;
+END//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Contact_Info_identity` BEFORE INSERT ON `tbl_In_Client_Contact_Info` FOR EACH ROW BEGIN
+  IF NEW.`N_CON_ID` IS NULL OR NEW.`N_CON_ID` = 0 THEN SET NEW.`N_CON_ID` = (SELECT IFNULL(MAX(`N_CON_ID`), 0) + 1 FROM `tbl_In_Client_Contact_Info`); END IF;
+  SET @scope_identity = NEW.`N_CON_ID`;
+END//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Healing_Hour_identity` BEFORE INSERT ON `tbl_In_Client_Healing_Hour` FOR EACH ROW BEGIN
+  IF NEW.`N_HH_ID` IS NULL OR NEW.`N_HH_ID` = 0 THEN SET NEW.`N_HH_ID` = (SELECT IFNULL(MAX(`N_HH_ID`), 0) + 1 FROM `tbl_In_Client_Healing_Hour`); END IF;
+  SET @scope_identity = NEW.`N_HH_ID`;
 END//
 CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Hospital_identity` BEFORE INSERT ON `tbl_In_Client_Hospital` FOR EACH ROW BEGIN
   IF NEW.`N_CH_ID` IS NULL OR NEW.`N_CH_ID` = 0 THEN SET NEW.`N_CH_ID` = (SELECT IFNULL(MAX(`N_CH_ID`), 0) + 1 FROM `tbl_In_Client_Hospital`); END IF;
@@ -3404,6 +3827,10 @@ CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_ProviderInsurance_identity` BEFORE I
   IF NEW.`N_Id` IS NULL OR NEW.`N_Id` = 0 THEN SET NEW.`N_Id` = (SELECT IFNULL(MAX(`N_Id`), 0) + 1 FROM `tbl_In_Client_ProviderInsurance`); END IF;
   SET @scope_identity = NEW.`N_Id`;
 END//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_User_identity` BEFORE INSERT ON `tbl_In_Client_User` FOR EACH ROW BEGIN
+  IF NEW.`N_CU_ID` IS NULL OR NEW.`N_CU_ID` = 0 THEN SET NEW.`N_CU_ID` = (SELECT IFNULL(MAX(`N_CU_ID`), 0) + 1 FROM `tbl_In_Client_User`); END IF;
+  SET @scope_identity = NEW.`N_CU_ID`;
+END//
 CREATE TRIGGER IF NOT EXISTS `tbl_Industry_Codes_identity` BEFORE INSERT ON `tbl_Industry_Codes` FOR EACH ROW BEGIN
   IF NEW.`N_Ind_ID` IS NULL OR NEW.`N_Ind_ID` = 0 THEN SET NEW.`N_Ind_ID` = (SELECT IFNULL(MAX(`N_Ind_ID`), 0) + 1 FROM `tbl_Industry_Codes`); END IF;
   SET @scope_identity = NEW.`N_Ind_ID`;
@@ -3420,9 +3847,17 @@ CREATE TRIGGER IF NOT EXISTS `tbl_Language_identity` BEFORE INSERT ON `tbl_Langu
   IF NEW.`ID` IS NULL OR NEW.`ID` = 0 THEN SET NEW.`ID` = (SELECT IFNULL(MAX(`ID`), 0) + 1 FROM `tbl_Language`); END IF;
   SET @scope_identity = NEW.`ID`;
 END//
+CREATE TRIGGER IF NOT EXISTS `tbl_Location_identity` BEFORE INSERT ON `tbl_Location` FOR EACH ROW BEGIN
+  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_Location`); END IF;
+  SET @scope_identity = NEW.`N_ID`;
+END//
 CREATE TRIGGER IF NOT EXISTS `tbl_Medi_Phy_identity` BEFORE INSERT ON `tbl_Medi_Phy` FOR EACH ROW BEGIN
   IF NEW.`MedisoftPhyID` IS NULL OR NEW.`MedisoftPhyID` = 0 THEN SET NEW.`MedisoftPhyID` = (SELECT IFNULL(MAX(`MedisoftPhyID`), 0) + 1 FROM `tbl_Medi_Phy`); END IF;
   SET @scope_identity = NEW.`MedisoftPhyID`;
+END//
+CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_S_identity` BEFORE INSERT ON `tbl_Migration_Copy_S` FOR EACH ROW BEGIN
+  IF NEW.`id` IS NULL OR NEW.`id` = 0 THEN SET NEW.`id` = (SELECT IFNULL(MAX(`id`), 0) + 1 FROM `tbl_Migration_Copy_S`); END IF;
+  SET @scope_identity = NEW.`id`;
 END//
 CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_P_Relation_identity` BEFORE INSERT ON `tbl_Migration_Copy_P_Relation` FOR EACH ROW BEGIN
   IF NEW.`id` IS NULL OR NEW.`id` = 0 THEN SET NEW.`id` = (SELECT IFNULL(MAX(`id`), 0) + 1 FROM `tbl_Migration_Copy_P_Relation`); END IF;
@@ -3492,6 +3927,14 @@ CREATE TRIGGER IF NOT EXISTS `tbl_Task_Assigner_identity` BEFORE INSERT ON `tbl_
   IF NEW.`N_TaskID` IS NULL OR NEW.`N_TaskID` = 0 THEN SET NEW.`N_TaskID` = (SELECT IFNULL(MAX(`N_TaskID`), 0) + 1 FROM `tbl_Task_Assigner`); END IF;
   SET @scope_identity = NEW.`N_TaskID`;
 END//
+CREATE TRIGGER IF NOT EXISTS `tbl_Transactions_identity` BEFORE INSERT ON `tbl_Transactions` FOR EACH ROW BEGIN
+  IF NEW.`TransactionID` IS NULL OR NEW.`TransactionID` = 0 THEN SET NEW.`TransactionID` = (SELECT IFNULL(MAX(`TransactionID`), 0) + 1 FROM `tbl_Transactions`); END IF;
+  SET @scope_identity = NEW.`TransactionID`;
+END//
+CREATE TRIGGER IF NOT EXISTS `tbl_Transactions_Comment_identity` BEFORE INSERT ON `tbl_Transactions_Comment` FOR EACH ROW BEGIN
+  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_Transactions_Comment`); END IF;
+  SET @scope_identity = NEW.`N_ID`;
+END//
 CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Account_identity` BEFORE INSERT ON `tbl_Patient_Account` FOR EACH ROW BEGIN
   IF NEW.`N_PatientAccount_ID` IS NULL OR NEW.`N_PatientAccount_ID` = 0 THEN SET NEW.`N_PatientAccount_ID` = (SELECT IFNULL(MAX(`N_PatientAccount_ID`), 0) + 1 FROM `tbl_Patient_Account`); END IF;
   SET @scope_identity = NEW.`N_PatientAccount_ID`;
@@ -3503,6 +3946,10 @@ END//
 CREATE TRIGGER IF NOT EXISTS `tbl_User_Temp_identity` BEFORE INSERT ON `tbl_User_Temp` FOR EACH ROW BEGIN
   IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_User_Temp`); END IF;
   SET @scope_identity = NEW.`N_ID`;
+END//
+CREATE TRIGGER IF NOT EXISTS `tbl_VisitBillingCodes_identity` BEFORE INSERT ON `tbl_VisitBillingCodes` FOR EACH ROW BEGIN
+  IF NEW.`VisitBillingCodeID` IS NULL OR NEW.`VisitBillingCodeID` = 0 THEN SET NEW.`VisitBillingCodeID` = (SELECT IFNULL(MAX(`VisitBillingCodeID`), 0) + 1 FROM `tbl_VisitBillingCodes`); END IF;
+  SET @scope_identity = NEW.`VisitBillingCodeID`;
 END//
 CREATE TRIGGER IF NOT EXISTS `tbl_VisitBillingDiagnoses_identity` BEFORE INSERT ON `tbl_VisitBillingDiagnoses` FOR EACH ROW BEGIN
   IF NEW.`CPTCodeDiagnosisID` IS NULL OR NEW.`CPTCodeDiagnosisID` = 0 THEN SET NEW.`CPTCodeDiagnosisID` = (SELECT IFNULL(MAX(`CPTCodeDiagnosisID`), 0) + 1 FROM `tbl_VisitBillingDiagnoses`); END IF;

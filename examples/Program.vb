@@ -7,11 +7,14 @@ Module Program
     Sub Main(args As String())
         Dim only = If(args.Length > 0, args(0).ToUpper(), "")
         Dim jobs As New List(Of KeyValuePair(Of String, Action)) From {
+            New KeyValuePair(Of String, Action)("J20", AddressOf J20),
+            New KeyValuePair(Of String, Action)("J24", AddressOf J24),
+            New KeyValuePair(Of String, Action)("J25", AddressOf J25)
         }
         For Each job In jobs
             If only = "" OrElse only = job.Key Then
                 Console.WriteLine("== " & job.Key)
-                job.Value()
+                job.Value.Invoke()
             End If
         Next
     End Sub

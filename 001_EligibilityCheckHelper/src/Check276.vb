@@ -305,7 +305,8 @@ Public Class Check276
             If Not blnError Then
                 Try
                     objDBHelper = New DBHelper(strConString)
-                    _obj276 = New ClaimStatus()
+                    ' Local: the completions of one run's requests can run at the same time.
+                    Dim _obj276 As New ClaimStatus()
                     ' CDec throws on a non-numeric claim number. That lands in the inner
                     ' Catch, which records strExp and leaves _IsError unchanged.
                     _obj276.ClaimNumber = CDec(objRequest._ClaimNumber)

@@ -352,11 +352,11 @@ Public Class DBHelper
                                 Dim CptRow As DataRow
                                 CptRow = dt.NewRow
                                 ' Convert.ToDateTime(Nothing) returns DateTime.MinValue (year 1),
-                                ' and SQL Server datetime cannot hold that. A missing date is
-                                ' therefore mapped to an empty Nullable instead of being
-                                ' converted.
-                                CptRow("SDT_DateForm") = If(objCptDetailList.DateForm Is Nothing, New Nullable(Of DateTime)(), Convert.ToDateTime(objCptDetailList.DateForm))
-                                CptRow("SDT_DateTo") = If(objCptDetailList.DateTo Is Nothing, New Nullable(Of DateTime)(), Convert.ToDateTime(objCptDetailList.DateTo))
+                                ' and SQL Server datetime cannot hold that. A missing date (DateTo
+                                ' of a single D8 date) is therefore stored as DBNull, the only
+                                ' null a DataRow column takes.
+                                CptRow("SDT_DateForm") = If(objCptDetailList.DateForm Is Nothing, DBNull.Value, CObj(Convert.ToDateTime(objCptDetailList.DateForm)))
+                                CptRow("SDT_DateTo") = If(objCptDetailList.DateTo Is Nothing, DBNull.Value, CObj(Convert.ToDateTime(objCptDetailList.DateTo)))
                                 CptRow("VC_ProcedureCode") = objCptDetailList.ProcedureCode
                                 CptRow("VC_Modifier1") = objCptDetailList.Modifier1
                                 CptRow("VC_Modifier2") = objCptDetailList.Modifier2

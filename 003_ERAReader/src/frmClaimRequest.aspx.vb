@@ -63,7 +63,7 @@ Public Class frmClaimRequest
 
             Dim strResponse As String = ""
 
-            w1.Url = "https://its.changehealthcare.com/ITS/itsws.asmx" 'For Emdeon Production
+            w1.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSUrl") 'For Emdeon Production
             resp = w1.GetFile(Constants.EmdeonUserId, Constants.EmdeonPassword, Constants.EDIMessageType)
 
             If resp.ErrorCode.ToString = "0" Then
@@ -758,8 +758,8 @@ Public Class frmClaimRequest
     End Function
 
     Private Sub RPA_ERA_GetFile()
-        Dim objRPALBL As RPA
-        objRPALBL = New RPA()
+        Dim objRPALBL As BL.RPA
+        objRPALBL = New BL.RPA()
         objRPALBL._IxtavioLoginId = SessionManager.LoginID.ToString()
 
         Dim strResponse As String = "------------- RPA -------------" & System.Environment.NewLine
@@ -810,7 +810,7 @@ Public Class frmClaimRequest
             System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Ssl3 Or System.Net.SecurityProtocolType.Tls Or System.Net.SecurityProtocolType.Tls11 Or System.Net.SecurityProtocolType.Tls12
             Dim resp As New com.changehealthcare.its.ITSReturn
             Dim w1 As New com.changehealthcare.its.ITSWS
-            w1.Url = "https://its.changehealthcare.com/ITS/itsws.asmx" 'For Emdeon Production
+            w1.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSUrl") 'For Emdeon Production
             resp = w1.GetFile(Constants.EmdeonUserId, Constants.EmdeonPassword, Constants.EDIERAMessageType)
 
             LogToDB(strConString, MessageType.Warning, "In btnERA_Click()", SourceType.EMDEON_835, SessionManager.LoginID, Date.Now, True)
@@ -830,8 +830,8 @@ Public Class frmClaimRequest
     End Sub
 
     Private Sub PaySpan_GetFile_ReadFile()
-        Dim objPaySapnLBL As PaySpan
-        objPaySapnLBL = New PaySpan()
+        Dim objPaySapnLBL As BL.PaySpan
+        objPaySapnLBL = New BL.PaySpan()
         objPaySapnLBL._IxtavioLoginId = SessionManager.LoginID.ToString()
         Dim strResponse As String = tbResponse.Text.ToString() + "------------- PAYSPAN -------------" & System.Environment.NewLine
         objPaySapnLBL.LogFunctionflow("STARTS : PAYSPAN File dowload" & Date.Now.ToString())
@@ -914,10 +914,10 @@ Public Class frmClaimRequest
                         tbRequest.Text = str837Response
                         Dim resp As New com.changehealthcare.its.ITSReturn
                         Dim w1 As New com.changehealthcare.its.ITSWS
-                        w1.Url = "https://cert.its.changehealthcare.com/ITS/ITSWS.asmx"
+                        w1.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSCertUrl")
                         Dim strB64str As String = ""
                         ClaimUtil.GetEncodedFileContent(str837Response, "TEST", strB64str)
-                        resp = w1.PutFile("YOUR_ITS_USER_ID", "YOUR_ITS_PASSWORD", "MCT", strB64str)
+                        resp = w1.PutFile(ConfigurationManager.AppSettings("ChangeHealthCareITSCertUserId"), ConfigurationManager.AppSettings("ChangeHealthCareITSCertPassword"), "MCT", strB64str)
 
                         If resp.ErrorCode.ToString = "0" Then
                             strResponse = resp.Response.ToString

@@ -134,6 +134,7 @@ Public Class frmDeleteMigration
 
         dsDeleteClients = objMig.GetDeletedClientList(objMigItem)
 
+        If sender Is btnSearch Then dgMigrationList.CurrentPageIndex = 0
         If dsDeleteClients.Tables(0).Rows.Count > 0 Then
             dgMigrationList.DataSource = dsDeleteClients
             dgMigrationList.DataBind()

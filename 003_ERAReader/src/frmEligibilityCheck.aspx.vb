@@ -32,7 +32,7 @@ Public Class frmEligibilityCheck
 
     Public Sub GetLastElgbChecker()
 
-        ds = objDBhelper.LastEligibilityCheckDetails
+        ds = objDBhelper.get_LastEligibilityCheckDetails()
         If ds.Tables.Count > 0 Then
             If ds.Tables(0).Rows.Count > 0 Then
                 lblLastElgDet.Text = """" + Convert.ToDateTime(ds.Tables(0).Rows(0)("SDT_CreatedOn")).ToString("MM/dd/yyyy HH:mm") + """" + " by " + """" + ds.Tables(0).Rows(0)("VC_ClaimCreatedBy").ToString() + """"

@@ -45,8 +45,7 @@ namespace ERAReader.DAL
                 SqlDataReader dr = selectCommand.ExecuteReader();
                 if (dr.HasRows)
                 {
-                    // Only a single Read is done, so the list holds at most one client.
-                    if (dr.Read())
+                    while (dr.Read())
                     {
                         _client = new BO.Client();
                         // NULL columns map to 0 or an empty string rather than failing the
@@ -125,8 +124,8 @@ namespace ERAReader.DAL
             else
             {
                 IQueryable<tbl_In_Client_Alternate_Location> queryResult = _dataContext.tbl_In_Client_Alternate_Locations.Where(p => p.N_Client_IDF.Equals(pClientID) && p.N_ALOC_ID.Equals(pLocation));
-                // The client name always comes from the main client table, because
-                // alternate-location rows supply only address and location fields.
+                // The client name always comes from the main client table; the
+                // alternate-location row supplies the address, location and NPI.
                 var _clientList = (from p in queryResult
                                    join c in _dataContext.tbl_In_Clients on p.N_Client_IDF equals c.N_Client_ID
                                    select new BO.Client
@@ -142,7 +141,8 @@ namespace ERAReader.DAL
                                        ZipCode = p.VC_Zip_Code,
                                        Fax = p.VC_Fax,
                                        Phone1 = p.VC_Phone1,
-                                       LocationCode = p.VC_Location_Code
+                                       LocationCode = p.VC_Location_Code,
+                                       NPI = p.VC_NPI
                                    });
                 // Returns null when the client has no alternate location with that ID.
                 return _clientList.ToList().FirstOrDefault();

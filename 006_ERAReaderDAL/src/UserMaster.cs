@@ -24,7 +24,8 @@ namespace ERAReader.DAL
         }
 
         /// <summary>
-        /// Stores the token and login time on the user matched by client code and login id.
+        /// Stores the token and login time on the user matched by client code and login id (a new
+        /// user row when none matches).
         /// </summary>
         public void SetToken(string pAXClientId, string pUserId, string pToken)
         {
@@ -36,9 +37,8 @@ namespace ERAReader.DAL
             }
             else
             {
-                // This new entity is never attached to the context, so SubmitChanges saves nothing
-                // for an unknown user.
-                entity = new tbl_User_Master();
+                entity = new tbl_User_Master { VC_Code = pAXClientId, VC_Login_ID = pUserId };
+                _dataContext.tbl_User_Masters.InsertOnSubmit(entity);
                 entity.VC_Token = pToken;
                 entity.SDT_Login = DateTime.Now;
             }

@@ -180,10 +180,7 @@ static class Program
     {
         byte[] data = Convert.FromBase64String(encoded ?? "");
         bool isZip = data.Length > 4 && data[0] == 'P' && data[1] == 'K';
-        string text = Encoding.UTF8.GetString(data);
-        if (isZip)
-            using (var zip = new ZipArchive(new MemoryStream(data)))
-                text = string.Concat(zip.Entries.Select(e => new StreamReader(e.Open()).ReadToEnd()));
+        string text = Text(data);
         if (!text.Contains("ISA")) throw new InvalidDataException("the batch holds no X12 interchange");
         lock (Gate)
         {
@@ -193,6 +190,14 @@ static class Program
             File.WriteAllBytes(Path.Combine(dir, tracking + (isZip ? ".zip" : ".txt")), data);
             return (0, "Accepted," + tracking);
         }
+    }
+
+    // A batch as sent: plain text, or a zip whose entries are joined.
+    static string Text(byte[] data)
+    {
+        if (!(data.Length > 4 && data[0] == 'P' && data[1] == 'K')) return Encoding.UTF8.GetString(data);
+        using (var zip = new ZipArchive(new MemoryStream(data)))
+            return string.Concat(zip.Entries.Select(e => new StreamReader(e.Open()).ReadToEnd()));
     }
 
     // CORE: the envelope fields of CORE rule 2.2.0; ErrorCode Success carries the 271 in Payload.
@@ -326,7 +331,7 @@ static class Program
     }
 
     // 277: the 276's HL tree answered; each claim (TRN*1) becomes TRN*2 + STC + its REF and DTP, with
-    // AMT*T3 as STC04. STC01: A2:20 (accepted for processing) for an active member, F2:109 (denied,
+    // AMT*T3 as STC04, then the claim's service lines from the submitted 837 (Lines837). STC01: A2:20 (accepted for processing) for an active member, F2:109 (denied,
     // entity not eligible) for an inactive one, A4:35 (claim not found) for an unknown one.
     static string Reply277(X12 rq)
     {
@@ -349,9 +354,37 @@ static class Program
                 string amt = El(claim.FirstOrDefault(x => x[0] == "AMT" && El(x, 1) == "T3"), 2);
                 body.Add(rq.Seg("TRN", "2", El(s, 2)));
                 body.Add(rq.Seg("STC", status, today, "", amt, amt == "" ? "" : "0"));
+                body.AddRange(claim.Where(x => x[0] != "DMG" && x[0] != "AMT" && x[0] != "SVC").Select(x => rq.Seg(x)));
+                body.AddRange(Lines837(rq, El(claim.FirstOrDefault(x => x[0] == "REF" && El(x, 1) == "EJ"), 2), status, today));
+                i += claim.Count;
             }
         }
         return Wrap(rq, "277", "HN", body);
+    }
+
+    // The service lines of the claim whose CLM01 is the 276's patient control number (REF*EJ), from the
+    // newest batch submitted with PutFile that holds it: SVC (SV1 procedure, charge, units), STC, DTP*472.
+    static List<string> Lines837(X12 rq, string pcn, string status, string today)
+    {
+        var o = new List<string>();
+        string dir = Path.Combine(RunDir, "submitted");
+        if (pcn == "" || !Directory.Exists(dir)) return o;
+        foreach (string f in Directory.GetFiles(dir, "*", SearchOption.AllDirectories).OrderByDescending(File.GetLastWriteTimeUtc))
+        {
+            X12 b;
+            try { b = new X12(Text(File.ReadAllBytes(f))); } catch (Exception e) when (e is X12Exception || e is InvalidDataException) { continue; }
+            int at = b.Segs.FindIndex(x => x[0] == "CLM" && El(x, 1) == pcn);
+            if (at < 0) continue;
+            foreach (string[] x in b.Segs.Skip(at + 1).TakeWhile(x => x[0] != "CLM" && x[0] != "HL" && x[0] != "SE"))
+                if (x[0] == "SV1")
+                {
+                    o.Add(rq.Seg("SVC", El(x, 1).Replace(b.C, rq.C), El(x, 2), "0", "", "", "", El(x, 4)));
+                    o.Add(rq.Seg("STC", status, today));
+                }
+                else if (x[0] == "DTP" && El(x, 1) == "472" && o.Count > 0) o.Add(rq.Seg("DTP", "472", El(x, 2), El(x, 3)));
+            break;
+        }
+        return o;
     }
 
     // ISA/GS/ST ... SE/GE/IEA around a reply, sender and receiver swapped.

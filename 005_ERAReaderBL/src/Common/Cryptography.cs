@@ -7,11 +7,11 @@ namespace ERAReader.BL.Common
     {
         public static string Encrypt(this string plainText)
         {
-            string passPhrase = "<PASS_PHRASE>";           // can be any string            
-            string saltValue = "<SALT_VALUE>";             // can be any string            
+            string passPhrase = "PASSPHRASE_PLACEHOLDER";           // can be any string            
+            string saltValue = "SALT_PLACEHOLDER";             // can be any string            
             string hashAlgorithm = "SHA1";              // can be "MD5"            
             int passwordIterations = 2;                 // can be any number            
-            string initVector = "<INIT_VECTOR_16>";     // must be 16 bytes           
+            string initVector = "@1B2c3D4e5F6g7H8";     // must be 16 bytes           
             int keySize = 256;                          // can be 192 or 128            
 
             byte[] initVectorBytes = System.Text.Encoding.ASCII.GetBytes(initVector);
@@ -35,11 +35,11 @@ namespace ERAReader.BL.Common
 
         public static string Decrypt(this string cipherText)
         {
-            string passPhrase = "<PASS_PHRASE>";          // can be any string
-            string saltValue = "<SALT_VALUE>";        // can be any string
+            string passPhrase = "PASSPHRASE_PLACEHOLDER";          // can be any string
+            string saltValue = "SALT_PLACEHOLDER";        // can be any string
             string hashAlgorithm = "SHA1";             // can be "MD5"
             int passwordIterations = 2;                  // can be any number
-            string initVector = "<INIT_VECTOR_16>"; // must be 16 bytes
+            string initVector = "@1B2c3D4e5F6g7H8"; // must be 16 bytes
             int keySize = 256;                          // must be 256
 
             byte[] initVectorBytes = System.Text.Encoding.ASCII.GetBytes(initVector);
