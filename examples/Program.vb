@@ -9,7 +9,9 @@ Module Program
         Dim jobs As New List(Of KeyValuePair(Of String, Action)) From {
             New KeyValuePair(Of String, Action)("J20", AddressOf J20),
             New KeyValuePair(Of String, Action)("J24", AddressOf J24),
-            New KeyValuePair(Of String, Action)("J25", AddressOf J25)
+            New KeyValuePair(Of String, Action)("J25", AddressOf J25),
+            New KeyValuePair(Of String, Action)("J26", AddressOf J26),
+            New KeyValuePair(Of String, Action)("J27", AddressOf J27)
         }
         For Each job In jobs
             If only = "" OrElse only = job.Key Then

@@ -131,7 +131,7 @@ namespace ERAReader.DAL
         /// Tables[1] holds one row per claim for the requested page, and Tables[2] holds the
         /// account balance. Total rows and total pages come back as output parameters.
         /// </summary>
-        public PatientAccountStatus GetPatientAccountStatus(decimal ClientId, decimal PatientID, short PageSize, short PageNumber)
+        public PatientAccountStatus GetPatientAccountStatus(decimal ClientId, decimal PatientID, short PageNumber, short PageSize)
         {
             DataSet getPATNTACSTAT = new DataSet();
             using (SqlConnection myConnection = new SqlConnection(DBDataContext.ConnectionString))

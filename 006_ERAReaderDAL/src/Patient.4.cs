@@ -34,8 +34,9 @@ namespace ERAReader.DAL
                        a.N_Dependant_IDF.Equals(pPatientID) && a.B_Is_Deleted==false && a.B_InActive==false && a.N_Dependant_IDF!=null
                        select new BO.InsuranceCopay ()
                        {
-                           PCPCopay = Convert.ToDecimal(a.N_PCP_Copay),
-                           SpecialistCopay = Convert.ToDecimal(a.N_Specialist_Copay),                               
+                           PCPCopay = Convert.ToDecimal(a.N_PCP_Copay ?? 0),
+                           SpecialistCopay = Convert.ToDecimal(a.N_Specialist_Copay ?? 0),                               
+                           VisitCoPay = Convert.ToDecimal(a.VisitCoPay ?? 0),
                            InsID =a.N_INS_ID,
                            InsuranceName =p.VC_Insurance_Company_Name,
                            InsuranceType =a.VC_Insurance_Type,

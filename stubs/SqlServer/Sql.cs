@@ -196,6 +196,7 @@ namespace SqlServerStandIn
         {
             var s = o.Where(x => x.Sig).ToList();
             if (s.Count == 1) return s[0].K == K.Str || (s[0].K == K.Var && textVar(s[0].T));
+            if (s.SkipWhile(x => x.Is("(")).First().T == "CONCAT(") return true;       // a chain rewritten before
             for (int k = 0; k + 2 < s.Count; k++)
                 if ((s[k].IsWord("CONVERT") && s[k + 1].Is("(") && MapType(s.GetRange(k + 2, 1))?.StartsWith("CHAR") == true)
                     || (s[k].IsWord("AS") && MapType(s.GetRange(k + 1, 1))?.StartsWith("CHAR") == true))
@@ -203,6 +204,7 @@ namespace SqlServerStandIn
             return false;
         }
 
+        static readonly HashSet<string> Keywords = new HashSet<string> { "SELECT", "IN", "EXISTS", "VALUES", "AND", "OR", "NOT", "WHERE", "ON", "THEN", "ELSE", "WHEN", "AS", "BY", "FROM", "JOIN", "CASE" };
         static int Prev(List<Tok> l, int i) { do i--; while (i >= 0 && !l[i].Sig); return i; }
 
         // first token of the operand that ends just before the operator at op
@@ -213,8 +215,7 @@ namespace SqlServerStandIn
             if (l[k].Is(")"))
             {
                 for (int d = 0; k >= 0; k--) { if (l[k].Is(")")) d++; else if (l[k].Is("(") && --d == 0) break; }
-                int f = Prev(l, k);
-                if (f >= 0 && l[f].K == K.Word) k = f;
+                if (k > 0 && l[k - 1].K == K.Word && !Keywords.Contains(l[k - 1].U)) k--;     // a function call
             }
             else if (l[k].IsWord("END"))
                 for (int d = 0; k >= 0; k--) { if (l[k].IsWord("END")) d++; else if (l[k].IsWord("CASE") && --d == 0) break; }

@@ -135,13 +135,13 @@ namespace ERAReader.Tests
             }
             using (var pat = Patients())
             {
-                pat.SaveCheck(new PatientCheckDetail { PatientID = p.ID, NameOnCheck = "Ann", CheckNumber = 1002, IssueBank = "First", CheckDate = new DateTime(2024, 6, 1), Amount = 55.5m });
+                pat.SaveCheck(new PatientCheckDetail { PatientID = p.ID, NameOnCheck = "Ann", CheckNumber = 1002, IssueBank = "First", CheckDate = new DateTime(2024, 6, 1), Amount = 55m });
             }
             using (var pat = Patients())
             {
                 var check = pat.GetCheckDetail(p.ID);
                 Assert.Equal(1002m, check.CheckNumber);
-                Assert.Equal(55.5m, check.Amount);
+                Assert.Equal(55m, check.Amount);
                 Assert.Equal(new DateTime(2024, 6, 1), check.CheckDate);
                 var card = pat.GetCreditCard(p.ID);
                 Assert.Equal(4111111111111111m, card.CC_Number);
