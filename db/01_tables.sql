@@ -425,6 +425,7 @@ CREATE TABLE IF NOT EXISTS `tbl_Emdeon_GetFiles` (
   `SDT_Received_On` DATETIME(3) NULL,
   `VC_ReceivedBy` VARCHAR(50) NULL,
   `B_Read_Status` BIT NULL,
+  `VC_CHouse` VARCHAR(50) NULL,
   PRIMARY KEY (`N_Response_Id`)
 );
 
@@ -574,26 +575,26 @@ CREATE TABLE IF NOT EXISTS `tbl_Specialty_Type` (
 CREATE TABLE IF NOT EXISTS `tbl_SubWorkOrder` (
   `SubWorkOrderID` DECIMAL(18,0) NOT NULL,
   `WorkOrderID` DECIMAL(18,0) NULL,
-  `DateOfService` VARCHAR(255) NULL,
+  `DateOfService` DATETIME(3) NULL,
   `ClaimsEntered` INT NOT NULL,
   `EnteredBy` DECIMAL(18,0) NULL,
-  `EnteredOn` VARCHAR(255) NULL,
+  `EnteredOn` DATETIME(3) NULL,
   `ErrorCount` INT NOT NULL,
   `AuditCount` INT NOT NULL,
   `AuditedBy` DECIMAL(18,0) NULL,
-  `AuditDate` VARCHAR(255) NULL,
+  `AuditDate` DATETIME(3) NULL,
   `AuditErrorCount` INT NOT NULL,
   `AuditErrorHold` INT NOT NULL,
   `EDITransmitted` INT NOT NULL,
-  `EDITransmissionDate` VARCHAR(255) NULL,
+  `EDITransmissionDate` DATETIME(3) NULL,
   `EDITransmittedBy` DECIMAL(18,0) NULL,
   `EDISessionNumber` VARCHAR(50) NULL,
   `PaperTransmitted` INT NOT NULL,
-  `PaperTransmissionDate` VARCHAR(255) NULL,
+  `PaperTransmissionDate` DATETIME(3) NULL,
   `PaperTransmittedBy` DECIMAL(18,0) NULL,
   `PaperSessionNumber` VARCHAR(50) NULL,
-  `Created_On` VARCHAR(255) NULL,
-  `Modified_On` VARCHAR(255) NULL,
+  `Created_On` DATETIME(3) NULL,
+  `Modified_On` DATETIME(3) NULL,
   `Created_By` DECIMAL(18,0) NULL,
   `Modified_By` DECIMAL(18,0) NULL,
   `IsClaimCompleted` BIT NULL,
@@ -818,7 +819,7 @@ CREATE TABLE IF NOT EXISTS `tbl_Race` (
   `Name` VARCHAR(50) NULL,
   `ClientID` DECIMAL(18,0) NULL,
   `CanDelete` BIT NOT NULL,
-  `ISShortList` VARCHAR(255) NULL,
+  `ISShortList` BIT NOT NULL,
   `HealthFusion_ID` DECIMAL(18,0) NULL,
   PRIMARY KEY (`ID`)
 );
@@ -2417,7 +2418,7 @@ CREATE TABLE IF NOT EXISTS `tbl_In_Client_Provider` (
   `SDT_DateTo` DATETIME(3) NULL,
   `Medisoft_Code` VARCHAR(10) NULL,
   `VC_Code` VARCHAR(2) NULL,
-  `IsDefault` VARCHAR(255) NULL,
+  `IsDefault` BIT NOT NULL,
   PRIMARY KEY (`N_PRO_ID`)
 );
 
@@ -2490,6 +2491,8 @@ CREATE TABLE IF NOT EXISTS `tbl_Insurance` (
   `VC_HF_Payer_ID` VARCHAR(20) NULL,
   `HF_Claim_PayerID` VARCHAR(20) NULL,
   `Emdeon837ID` VARCHAR(50) NULL,
+  `VC_insurance_Payer_Id` VARCHAR(50) NULL,
+  `VC_Claim_Filling_Indicator` VARCHAR(50) NULL,
   PRIMARY KEY (`N_Insurance_ID`)
 );
 
@@ -2764,7 +2767,7 @@ CREATE TABLE IF NOT EXISTS `tbl_migration_Secondary_type` (
   `ins_type` VARCHAR(255) NULL,
   `case_num` VARCHAR(50) NULL,
   `ins_name` VARCHAR(100) NULL,
-  `ins_id` VARCHAR(255) NULL,
+  `ins_id` DECIMAL(18,2) NULL,
   `policy_num` VARCHAR(50) NULL,
   `group_num` VARCHAR(50) NULL,
   `capitated` VARCHAR(50) NULL,
@@ -2785,7 +2788,7 @@ CREATE TABLE IF NOT EXISTS `tbl_Migration_Summary` (
   `TotalClaims` INT NULL,
   `MigratedClaims` INT NULL,
   `TotalTransactions` INT NULL,
-  `MigratedTransactions` VARCHAR(255) NULL,
+  `MigratedTransactions` INT NULL,
   PRIMARY KEY (`ID`)
 );
 
@@ -3053,7 +3056,7 @@ CREATE TABLE IF NOT EXISTS `tbl_Patient_Insurance_Info` (
   `N_Remaining_Deductible` DECIMAL(18,0) NULL,
   `N_CoInsurance_Perc` DECIMAL(18,0) NULL,
   `VC_PCPName` VARCHAR(100) NULL,
-  `SDT_EligibilityCheckDate` VARCHAR(255) NULL,
+  `SDT_EligibilityCheckDate` DATETIME(3) NULL,
   PRIMARY KEY (`N_INS_ID`)
 );
 
@@ -3409,7 +3412,7 @@ CREATE TABLE IF NOT EXISTS `tbl_migration_Tertiary_type` (
   `ins_type` VARCHAR(255) NULL,
   `case_num` VARCHAR(50) NULL,
   `ins_name` VARCHAR(100) NULL,
-  `ins_id` VARCHAR(255) NULL,
+  `ins_id` DECIMAL(18,2) NULL,
   `policy_num` VARCHAR(50) NULL,
   `group_num` VARCHAR(50) NULL,
   `capitated` VARCHAR(50) NULL,

@@ -2,11 +2,12 @@
 -- tables of 01_tables.sql; the client list and the NPI lookup are procedures.
 
 DELIMITER //
--- DAL Client.GetClientList (IsClientCodeExist; J6's client list): every client not deleted.
+-- DAL Client.GetClientList (IsClientCodeExist; J6's client list): every client not deleted that
+-- has a name (BL decrypts each name it gets).
 CREATE OR REPLACE PROCEDURE prc_GetClient_For_ERAReader()
 BEGIN
   SELECT N_Client_ID, VC_Client_Name, VC_AX_Client_ID FROM tbl_In_Client
-  WHERE IFNULL(B_Is_Deleted, 0) = 0 ORDER BY N_Client_ID;
+  WHERE IFNULL(B_Is_Deleted, 0) = 0 AND IFNULL(VC_Client_Name, '') <> '' ORDER BY N_Client_ID;
 END//
 
 -- DAL Client.GetClientIdNPI: the client whose (encrypted) NPI equals NPI; reads column ClientID.

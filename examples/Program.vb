@@ -8,6 +8,7 @@ Module Program
         Dim only = If(args.Length > 0, args(0).ToUpper(), "")
         Dim jobs As New List(Of KeyValuePair(Of String, Action)) From {
             New KeyValuePair(Of String, Action)("J20", AddressOf J20),
+            New KeyValuePair(Of String, Action)("J21", AddressOf J21),
             New KeyValuePair(Of String, Action)("J24", AddressOf J24),
             New KeyValuePair(Of String, Action)("J25", AddressOf J25),
             New KeyValuePair(Of String, Action)("J26", AddressOf J26),

@@ -2,17 +2,20 @@
 # The database the code's SqlClient talks to: MariaDB (own data directory under run/, loopback
 # only) behind the SQL Server stand-in of stubs/SqlServer on 127.0.0.1:1433.
 #   scripts/db.sh start   start MariaDB, load db/ (00_init.sql, then db/*.sql in name order),
-#                         build and start the stand-in, wait until 127.0.0.1:1433 accepts
+#                         build and start the stand-in, wait until 127.0.0.1:$SQL_PORT accepts
 #   scripts/db.sh load    reload db/ into the running MariaDB (drops and recreates `dbo`)
 #   scripts/db.sh stop    stop the stand-in and MariaDB
-# Both are idempotent. Needs Debian's mariadb-server and the .NET SDK (`dotnet`).
-# DB_PORT (default 3307) is MariaDB's TCP port; run/mariadb.sock its socket.
+# start and stop are idempotent. Needs Debian's mariadb-server and the .NET SDK (`dotnet`).
+# DB_PORT (default 3307) is MariaDB's TCP port, run/mariadb.sock its socket; SQL_PORT (1433) the
+# stand-in's.
 set -euo pipefail
 ROOT=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)
 RUN=$ROOT/run
 DATA=$RUN/mariadb
 SOCK=$RUN/mariadb.sock
+[ ${#SOCK} -le 100 ] || SOCK=/tmp/mariadb-$(echo "$ROOT" | md5sum | cut -c1-8).sock   # socket paths are short
 PORT=${DB_PORT:-3307}
+SQL_PORT=${SQL_PORT:-1433}
 ME=$(id -un)
 STANDIN=$ROOT/stubs/SqlServer
 DLL=$STANDIN/bin/Release/SqlServerStandIn.dll
@@ -20,7 +23,7 @@ DLL=$STANDIN/bin/Release/SqlServerStandIn.dll
 sql() { mariadb --no-defaults --socket="$SOCK" --user="$ME" --default-character-set=utf8mb4 "$@"; }
 alive() { [ -f "$1" ] && kill -0 "$(cat "$1")" 2>/dev/null; }
 up() { sql -e 'SELECT 1' >/dev/null 2>&1; }
-listening() { (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; }
+listening() { (exec 3<>/dev/tcp/127.0.0.1/"$SQL_PORT") 2>/dev/null; }
 wait_for() { for _ in $(seq 1 120); do "$@" && return 0; sleep 0.5; done; return 1; }
 gone() { ! alive "$1"; }
 
@@ -54,13 +57,13 @@ start() {
       || { tail -30 "$RUN/sqlserver-build.log" >&2; exit 1; }
   fi
   if ! alive "$RUN/sqlserver.pid"; then
-    listening && { echo "db.sh: 127.0.0.1:1433 is held by another process" >&2; exit 1; }
-    nohup dotnet "$DLL" 1433 "Server=$SOCK;Protocol=Unix;User ID=sa;Password=sa" \
+    listening && { echo "db.sh: 127.0.0.1:$SQL_PORT is held by another process" >&2; exit 1; }
+    nohup dotnet "$DLL" "$SQL_PORT" "Server=$SOCK;Protocol=Unix;User ID=sa;Password=sa" \
       </dev/null >>"$RUN/sqlserver.log" 2>&1 &
     echo $! >"$RUN/sqlserver.pid"
   fi
   wait_for listening || { echo "db.sh: the stand-in did not start" >&2; tail -20 "$RUN/sqlserver.log" >&2; exit 1; }
-  echo "SQL Server stand-in on 127.0.0.1:1433 (MariaDB on 127.0.0.1:$PORT, $SOCK)"
+  echo "SQL Server stand-in on 127.0.0.1:$SQL_PORT (MariaDB on 127.0.0.1:$PORT, $SOCK)"
 }
 
 stop() {

@@ -356,6 +356,7 @@ Public Class EligibilityCheck
         Dim lst271Response As New List(Of Emdoen271Response)
 
         If IsError = False Then
+            SyncLock Me ' completions come back on pool threads; _Ins271 and the parse state are shared
             Try
 
                 Dim db As New DBHelper(strConString)
@@ -383,6 +384,7 @@ Public Class EligibilityCheck
             Finally
                 If strExp Is Nothing Then strExp = ""
             End Try
+            End SyncLock
         Else
             elgib._status = "Error"
             elgib._IsError = True
@@ -734,6 +736,7 @@ Public Class EligibilityCheck
         End Try
 
         If IsError = False Then
+            SyncLock Me
             Try
 
                 Dim ID271 As Integer
@@ -757,6 +760,7 @@ Public Class EligibilityCheck
             Finally
                 If strExp Is Nothing Then strExp = ""
             End Try
+            End SyncLock
         Else
             elgib._status = "Error"
             elgib._IsError = True
@@ -1052,6 +1056,7 @@ Public Class EligibilityCheck
         End Try
 
         If IsError = False Then
+            SyncLock Me
             Try
 
                 Dim ID271 As Integer
@@ -1075,6 +1080,7 @@ Public Class EligibilityCheck
             Finally
                 If strExp Is Nothing Then strExp = ""
             End Try
+            End SyncLock
         Else
             elgib._status = "Error"
             elgib._IsError = True

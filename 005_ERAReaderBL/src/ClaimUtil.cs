@@ -288,14 +288,14 @@ namespace ERAReader.BL
                            Append(dtTime.Month).Append("_").
                            Append(dtTime.Day);
 
-                    string strZipPath = @"C:\JallalorClaimSubmission\Ixtavio\RESPONSE\ZIPFILES\" + @"\" + sbDate.ToString();
+                    string strZipPath = "C:/JallalorClaimSubmission/Ixtavio/RESPONSE/ZIPFILES/" + "/" + sbDate.ToString();
 
                     if (!Directory.Exists(strZipPath))
                         Directory.CreateDirectory(strZipPath);
-                    strZipPath = strZipPath + @"\" + sbZipFileName.ToString() + ".zip";
+                    strZipPath = strZipPath + "/" + sbZipFileName.ToString() + ".zip";
 
                     string extractPath = @"";
-                    extractPath = @"C:\JallalorClaimSubmission\Ixtavio\RESPONSE\UNZIPFILES\" + @"\" + sbDate.ToString();
+                    extractPath = "C:/JallalorClaimSubmission/Ixtavio/RESPONSE/UNZIPFILES/" + "/" + sbDate.ToString();
                     if (!Directory.Exists(extractPath))
                         Directory.CreateDirectory(extractPath);
 
@@ -315,7 +315,7 @@ namespace ERAReader.BL
                             {
                                 zEntry.Extract(extractPath, ExtractExistingFileAction.OverwriteSilently);
 
-                                FileStream fsFile = new FileStream(extractPath + "\\" + zEntry.FileName, FileMode.Open, FileAccess.Read);
+                                FileStream fsFile = new FileStream(extractPath + "/" + zEntry.FileName, FileMode.Open, FileAccess.Read);
                                 StreamReader readData = new StreamReader(fsFile);
 
 
@@ -343,7 +343,7 @@ namespace ERAReader.BL
 
                                 fsFile.Close();
 
-                                File.Delete(extractPath + "\\" + zEntry.FileName);
+                                File.Delete(extractPath + "/" + zEntry.FileName);
 
                             }
 

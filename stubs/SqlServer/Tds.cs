@@ -52,8 +52,12 @@ namespace SqlServerStandIn
             if (x.lastDone >= 0) lastDone = (int)m.Length + x.lastDone;
             Bytes(x.ToArray());
         }
-        // the last DONE of a batch must not say that more follows
-        public void Final() { if (lastDone >= 0) { var buf = m.GetBuffer(); buf[lastDone + 1] &= 0xFE; } else Done(0xFD, 0, 0); }
+        // a batch ends with a DONE that does not say that more follows
+        public void Final()
+        {
+            var buf = m.GetBuffer();
+            if (lastDone >= 0 && buf[lastDone] == 0xFD) buf[lastDone + 1] &= 0xFE; else Done(0xFD, 0, 0);
+        }
 
         public Wr Error(int number, string msg, int cls = 16)
         {
@@ -256,7 +260,7 @@ namespace SqlServerStandIn
         {
             var ci = CultureInfo.InvariantCulture;
             bool nul = v == null || v is DBNull;
-            if (!nul && v is byte[] raw && !Binary && Type != 0xA5) v = Encoding.UTF8.GetString(raw);
+            if (!nul && v is byte[] raw && !Binary) v = Encoding.UTF8.GetString(raw);
             switch (Type)
             {
                 case 0x26:
@@ -311,7 +315,7 @@ namespace SqlServerStandIn
                     if (nul) w.U8(0); else w.U8(16).Bytes((v is Guid g ? g : Guid.Parse(v.ToString())).ToByteArray());
                     break;
                 default:
-                    byte[] data = nul ? null : Binary || Type == 0xA5 ? (byte[])v : IsUnicode(Type) ? Encoding.Unicode.GetBytes(ToStr(v)) : Ansi.GetBytes(ToStr(v));
+                    byte[] data = nul ? null : Binary ? (byte[])v : IsUnicode(Type) ? Encoding.Unicode.GetBytes(ToStr(v)) : Ansi.GetBytes(ToStr(v));
                     if (Plp)
                     {
                         if (nul) { w.I64(-1); break; }

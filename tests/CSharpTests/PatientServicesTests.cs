@@ -66,8 +66,8 @@ namespace ERAReader.Tests
         [Fact]
         public void SavedPatientIsFoundAndDeleted()
         {
-            string u = Unique(), last = "Rec" + u;
-            decimal client = NewClient("AX" + u);
+            string u = Unique(), last = "Rec" + u, ax = "AX" + Guid.NewGuid().ToString("N").Substring(0, 6);
+            decimal client = NewClient(ax);
             var p = NewPatient(client, last);
             Assert.True(p.ID > 0);
 
@@ -82,8 +82,12 @@ namespace ERAReader.Tests
                 Assert.Equal(p.ID, pat.GetPatientInformationByName(client, last, "Ann", new DateTime(1980, 3, 14)).Single().ID);
                 Assert.Equal(p.ID, pat.GetPatientInformationByAddress(client, last, "Ann", new DateTime(1980, 3, 14), "1 Main St").Single().ID);
                 Assert.Empty(pat.GetPatientInformationByAddress(client, last, "Ann", new DateTime(1980, 3, 14), "2 Main St"));
-                Assert.Equal(last.Substring(0, 3) + "An000", pat.AutoGenerateChartNumber("Ann", last, client.ToString()));
+                Assert.Equal(last.Substring(0, 3) + "An000", pat.AutoGenerateChartNumber("Ann", last, ax));
+                Assert.Equal(p.ID, pat.GetPatients(client.ToString()).Single().ID);
+                pat.UpdatePatientAddressInfo(new BO.Patient { ID = p.ID, Address1 = "9 Oak Ave", City = "Macon", ModifiedByID = "tester" });
             }
+            using (var pat = Patients())
+                Assert.Equal(p.ID, pat.GetPatientInformationByAddress(client, last, "Ann", new DateTime(1980, 3, 14), "9 Oak Ave").Single().ID);
             using (var pat = Patients())
             {
                 Assert.True(pat.Delete(p.ID));
@@ -120,6 +124,14 @@ namespace ERAReader.Tests
                 Assert.Equal("CHILD", subscriber.DependantRelationship);
                 Assert.Equal("Sub" + u, pat.GetSubscriberInsuranceInfo(dep.ID.ToString()).LastName);
                 Assert.True(pat.IsPatientInsuranceInfoExist(sub.ID, ins, "POL" + u, client, dep.ID));
+                pat.UpdatePatientPCPInfo(new BO.Patient { ID = sub.ID, PatientInsuranceInfoID = own.PatientInsuranceInfoID, PCPName = "Dr Who", ModifiedByID = "tester" });
+                Assert.True(pat.PatientImageAttachment(new PatientImageAttachment { p_N_Patient_ID = sub.ID, p_XMLSchemaForImages = "/Images/Image", p_XMLMappingForImages = 1,
+                    p_XMLDocumentForImages = "<Images><Image VC_File_Type=\"Front\" VC_Attachment_File_Path=\"cards/" + u + ".png\" VC_Attachment_Mime_Type=\"image/png\"/></Images>" }));
+            }
+            using (var pat = Patients())
+            {
+                Assert.Equal("Dr Who", pat.GetPatientInsuranceInfo(sub.ID.ToString()).PCPName);
+                Assert.Equal("cards/" + u + ".png", pat.GetPatientInsuranceImage(sub.ID, "Front").InsuranceImagePath);
             }
         }
 
@@ -187,6 +199,7 @@ namespace ERAReader.Tests
                 var h = pat.GetPatientCopayHistory(p.ID).Single();
                 Assert.Equal(15m, h.CopayBalance);
                 Assert.Equal("Doc" + u, h.ProviderLastName);
+                Assert.True(pat.HasAppointment(p.ID));
             }
             using (var db = Db())
                 Assert.Equal(17.5m, db.tbl_HH_Copay_Histories.Single(h => h.PatientID == p.ID).CoPayBalance);

@@ -6,6 +6,9 @@ Public Class ClaimStatus276Tests
     Private ReadOnly cs As String = Configuration.ConfigurationManager.AppSettings("constring")
     Private ReadOnly user As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityId")
     Private ReadOnly pwd As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityPassword")
+    Public Sub New()
+        Console.Error.WriteLine("PROBE-NEW " & Configuration.ConfigurationManager.AppSettings.Count & " " & Environment.StackTrace.Length)
+    End Sub
     Private Shared seq As Long = (DateTime.Now.Ticks \ 10000) Mod 100000000L * 100
 
     Private Function Rows(ByVal text As String, ParamArray ByVal values() As Object) As DataTable
@@ -60,6 +63,7 @@ Public Class ClaimStatus276Tests
 
     <Fact>
     Public Sub PendingClaimsGetTheir277StoredWithClaimAndServiceLines()
+        Console.Error.WriteLine("PROBE " & AppDomain.CurrentDomain.SetupInformation.ConfigurationFile & Configuration.ConfigurationManager.AppSettings.Count & " [" & cs & "] [" & user & "] [" & pwd & "]")
         Dim active = PendingClaim("MBR100001", "DOE", "JOHN", "S"), inactive = PendingClaim("MBR100003", "POE", "MARY", "C")
         Call New EligibilityCheckHelper.EDI276Request(cs, user, pwd, "X12").Get276RequestData()
         For Each c In {(No:=active, Policy:="MBR100001", Category:="A2", Status:="20"), (No:=inactive, Policy:="MBR100003", Category:="F2", Status:="109")}
