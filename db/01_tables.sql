@@ -167,6 +167,20 @@ CREATE TABLE IF NOT EXISTS `tbl_Emdeon_ERA_ClaimService_HC_Remarks` (
   PRIMARY KEY (`N_ID`)
 );
 
+CREATE TABLE IF NOT EXISTS `tbl_Emdeon_ERA_ClaimServices` (
+  `N_Service_Id` DECIMAL(18,0) NOT NULL,
+  `N_ERAClaim_IdF` DECIMAL(18,0) NULL,
+  `Procedure_Code` VARCHAR(20) NULL,
+  `Units` DECIMAL(18,0) NULL,
+  `Service_Date_From` DATETIME(3) NULL,
+  `Service_Date_To` DATETIME(3) NULL,
+  `Charge_Amount` DECIMAL(18,2) NULL,
+  `Allowed_Amount` DECIMAL(18,2) NULL,
+  `Line_Item_Control_Number` VARCHAR(50) NULL,
+  `Modifiers` VARCHAR(100) NULL,
+  PRIMARY KEY (`N_Service_Id`)
+);
+
 CREATE TABLE IF NOT EXISTS `tbl_Remittance_Advice_Remark_Codes` (
   `N_Id` DECIMAL(18,0) NOT NULL,
   `Code` VARCHAR(10) NULL,
@@ -871,22 +885,22 @@ CREATE TABLE IF NOT EXISTS `tbl_ProviderAdjustment` (
   `SDT_FiscalPeriod` DATETIME(3) NULL,
   `VC_AdjustmentReasonCode1` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier1` VARCHAR(50) NULL,
-  `Monetary_Amount1` DECIMAL(18,0) NULL,
+  `Monetary_Amount1` DECIMAL(18,2) NULL,
   `VC_AdjustmentReasonCode2` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier2` VARCHAR(50) NULL,
-  `Monetary_Amount2` DECIMAL(18,0) NULL,
+  `Monetary_Amount2` DECIMAL(18,2) NULL,
   `VC_AdjustmentReasonCode3` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier3` VARCHAR(50) NULL,
-  `Monetary_Amount3` DECIMAL(18,0) NULL,
+  `Monetary_Amount3` DECIMAL(18,2) NULL,
   `VC_AdjustmentReasonCode4` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier4` VARCHAR(50) NULL,
-  `Monetary_Amount4` DECIMAL(18,0) NULL,
+  `Monetary_Amount4` DECIMAL(18,2) NULL,
   `VC_AdjustmentReasonCode5` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier5` VARCHAR(50) NULL,
-  `Monetary_Amount5` DECIMAL(18,0) NULL,
+  `Monetary_Amount5` DECIMAL(18,2) NULL,
   `VC_AdjustmentReasonCode6` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier6` VARCHAR(50) NULL,
-  `Monetary_Amount6` DECIMAL(18,0) NULL,
+  `Monetary_Amount6` DECIMAL(18,2) NULL,
   PRIMARY KEY (`N_PID`)
 );
 
@@ -3477,6 +3491,10 @@ END//
 CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimService_Transactions_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimService_Transactions` FOR EACH ROW BEGIN
   IF NEW.`N_Trn_Id` IS NULL OR NEW.`N_Trn_Id` = 0 THEN SET NEW.`N_Trn_Id` = (SELECT IFNULL(MAX(`N_Trn_Id`), 0) + 1 FROM `tbl_Emdeon_ERA_ClaimService_Transactions`); END IF;
   SET @scope_identity = NEW.`N_Trn_Id`;
+END//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimServices_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimServices` FOR EACH ROW BEGIN
+  IF NEW.`N_Service_Id` IS NULL OR NEW.`N_Service_Id` = 0 THEN SET NEW.`N_Service_Id` = (SELECT IFNULL(MAX(`N_Service_Id`), 0) + 1 FROM `tbl_Emdeon_ERA_ClaimServices`); END IF;
+  SET @scope_identity = NEW.`N_Service_Id`;
 END//
 CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimService_HC_Remarks_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimService_HC_Remarks` FOR EACH ROW BEGIN
   IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_Emdeon_ERA_ClaimService_HC_Remarks`); END IF;

@@ -13,22 +13,29 @@ CREATE OR REPLACE PROCEDURE prc_Xml_Rows(IN tbl VARCHAR(64), IN keyCol VARCHAR(6
 BEGIN
   DECLARE n INT DEFAULT IF(IFNULL(xmlSchema, '') = '' OR IFNULL(xmlDoc, '') = '', 0,
     ExtractValue(xmlDoc, CONCAT('count(', xmlSchema, ')')));
-  DECLARE i INT DEFAULT 1;
-  DECLARE pre VARCHAR(8100);
   DECLARE pk VARCHAR(64) DEFAULT (SELECT c.COLUMN_NAME FROM information_schema.columns c
     WHERE c.TABLE_SCHEMA = DATABASE() AND c.TABLE_NAME = tbl AND c.COLUMN_KEY = 'PRI' LIMIT 1);
-  DECLARE cols, vals, sets LONGTEXT;
+  DECLARE names LONGTEXT DEFAULT (SELECT GROUP_CONCAT(c.COLUMN_NAME ORDER BY c.ORDINAL_POSITION) FROM information_schema.columns c
+    WHERE c.TABLE_SCHEMA = DATABASE() AND c.TABLE_NAME = tbl AND c.COLUMN_NAME <> pk
+      AND NOT (keyVal IS NOT NULL AND c.COLUMN_NAME = keyCol) AND FIND_IN_SET(c.COLUMN_NAME, IFNULL(fixedCols, '')) = 0);
+  DECLARE nc INT DEFAULT IFNULL(CHAR_LENGTH(names) - CHAR_LENGTH(REPLACE(names, ',', '')) + 1, 0);
+  DECLARE i, k INT DEFAULT 1;
+  DECLARE pre VARCHAR(8100);
+  DECLARE col VARCHAR(64);
+  DECLARE cols, vals, sets, v LONGTEXT;
   SET @xml_doc = xmlDoc, @xml_key = keyVal;
   WHILE i <= n DO
     SET pre = CONCAT(xmlSchema, '[', i, ']/', IF(xmlMap = 2, '', '@'));
-    SET @xml_pk = NULLIF(ExtractValue(xmlDoc, CONCAT(pre, pk)), '');
-    SELECT GROUP_CONCAT('`', c.COLUMN_NAME, '`' ORDER BY c.ORDINAL_POSITION),
-      GROUP_CONCAT('NULLIF(ExtractValue(@xml_doc, ', QUOTE(CONCAT(pre, c.COLUMN_NAME)), '), '''')' ORDER BY c.ORDINAL_POSITION),
-      GROUP_CONCAT('`', c.COLUMN_NAME, '` = NULLIF(ExtractValue(@xml_doc, ', QUOTE(CONCAT(pre, c.COLUMN_NAME)), '), '''')' ORDER BY c.ORDINAL_POSITION)
-      INTO cols, vals, sets
-    FROM information_schema.columns c WHERE c.TABLE_SCHEMA = DATABASE() AND c.TABLE_NAME = tbl AND c.COLUMN_NAME <> pk
-      AND NOT (keyVal IS NOT NULL AND c.COLUMN_NAME = keyCol) AND FIND_IN_SET(c.COLUMN_NAME, IFNULL(fixedCols, '')) = 0
-      AND ExtractValue(xmlDoc, CONCAT('count(', pre, c.COLUMN_NAME, ')')) > 0;
+    SET @xml_pk = NULLIF(ExtractValue(xmlDoc, CONCAT(pre, pk)), ''), cols = NULL, vals = NULL, sets = NULL, k = 1;
+    WHILE k <= nc DO
+      SET col = SUBSTRING_INDEX(SUBSTRING_INDEX(names, ',', k), ',', -1);
+      IF ExtractValue(xmlDoc, CONCAT('count(', pre, col, ')')) > 0 THEN
+        SET v = CONCAT('NULLIF(ExtractValue(@xml_doc, ', QUOTE(CONCAT(pre, col)), '), '''')');
+        SET cols = CONCAT_WS(',', cols, CONCAT('`', col, '`')), vals = CONCAT_WS(',', vals, v),
+          sets = CONCAT_WS(',', sets, CONCAT('`', col, '` = ', v));
+      END IF;
+      SET k = k + 1;
+    END WHILE;
     IF IFNULL(@xml_pk, 0) > 0 THEN
       SET @xml_sql = IF(sets IS NULL, NULL, CONCAT('UPDATE `', tbl, '` SET ', sets, ' WHERE `', pk, '` = @xml_pk'));
     ELSE
@@ -248,7 +255,7 @@ DELIMITER ;
 
 -- The patient list columns (prc_S_tbl_PatientResult) that the lookups share.
 CREATE OR REPLACE VIEW vw_Patient_List AS
-SELECT CAST(0 AS UNSIGNED) AS inv_bool, p.N_Patient_ID,
+SELECT dbo.mssql_bit(0) AS inv_bool, p.N_Patient_ID,
   CONCAT(IFNULL(p.VC_Last_Name, ''), ', ', IFNULL(p.VC_First_Name, ''), IF(IFNULL(p.VC_Middle_Name, '') = '', '', CONCAT(' ', p.VC_Middle_Name))) AS PNAME,
   CONCAT(TIMESTAMPDIFF(YEAR, p.SDT_DOB, CURDATE()), ' Years') AS Age, p.VC_First_Name, p.VC_Last_Name, p.VC_Middle_Name,
   p.VC_Suffix_Name, p.VC_Gender, p.SDT_DOB, DATE_FORMAT(p.SDT_DOB, '%m/%d/%Y') AS PSDT_DOB, p.VC_SSNumber, p.VC_Address_1,
@@ -709,7 +716,7 @@ END//
 DELIMITER ;
 
 -- Reference data the 271 lookups read (X12 codes): EB01 eligibility/benefit, EB03 service types,
--- EB04 insurance types, AAA reject reasons, III place-of-service codes. Added once.
+-- EB04 insurance types, III place-of-service codes (AAA reasons: 20_eligibility.sql). Added once.
 INSERT INTO tbl_EB_Master (N_EB_ID, VC_EB_Code, VC_EB_Type)
 SELECT 0, c, t FROM (SELECT '1' c, 'Active Coverage' t UNION ALL SELECT '6', 'Inactive' UNION ALL SELECT 'A', 'Co-Insurance'
   UNION ALL SELECT 'B', 'Co-Payment' UNION ALL SELECT 'C', 'Deductible' UNION ALL SELECT 'F', 'Limitations'
@@ -732,14 +739,6 @@ SELECT 0, c, t FROM (SELECT 'C1' c, 'Commercial' t UNION ALL SELECT 'HM', 'Healt
   UNION ALL SELECT 'PR', 'Preferred Provider Organization (PPO)' UNION ALL SELECT 'MA', 'Medicare Part A'
   UNION ALL SELECT 'MB', 'Medicare Part B' UNION ALL SELECT 'MC', 'Medicaid' UNION ALL SELECT 'POS', 'Point of Service (POS)') x
 WHERE NOT EXISTS (SELECT 1 FROM tbl_Insurance_Type_Code m WHERE m.VC_Ins_Code = x.c);
-
-INSERT INTO tbl_AAA_Code (N_AAA_ID, N_AAA_Code, VC_AAA_DESC)
-SELECT 0, c, t FROM (SELECT 15 c, 'Required application data missing' t UNION ALL SELECT 41, 'Authorization/Access Restrictions'
-  UNION ALL SELECT 42, 'Unable to Respond at Current Time' UNION ALL SELECT 43, 'Invalid/Missing Provider Identification'
-  UNION ALL SELECT 72, 'Invalid/Missing Subscriber/Insured ID' UNION ALL SELECT 73, 'Invalid/Missing Subscriber/Insured Name'
-  UNION ALL SELECT 75, 'Subscriber/Insured Not Found' UNION ALL SELECT 76, 'Duplicate Subscriber/Insured ID Number'
-  UNION ALL SELECT 79, 'Invalid Participant Identification') x
-WHERE NOT EXISTS (SELECT 1 FROM tbl_AAA_Code m WHERE m.N_AAA_Code = x.c);
 
 INSERT INTO tbl_Industry_Codes (N_Ind_ID, N_Ind_Code, VC_Ind_Name)
 SELECT 0, c, t FROM (SELECT 11 c, 'Office' t UNION ALL SELECT 21, 'Inpatient Hospital' UNION ALL SELECT 22, 'Outpatient Hospital'

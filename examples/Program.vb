@@ -9,6 +9,8 @@ Module Program
         Dim jobs As New List(Of KeyValuePair(Of String, Action)) From {
             New KeyValuePair(Of String, Action)("J20", AddressOf J20),
             New KeyValuePair(Of String, Action)("J21", AddressOf J21),
+            New KeyValuePair(Of String, Action)("J22", AddressOf J22),
+            New KeyValuePair(Of String, Action)("J23", AddressOf J23),
             New KeyValuePair(Of String, Action)("J24", AddressOf J24),
             New KeyValuePair(Of String, Action)("J25", AddressOf J25),
             New KeyValuePair(Of String, Action)("J26", AddressOf J26),

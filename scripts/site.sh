@@ -24,7 +24,8 @@ wait_port() {
 }
 
 start() {
-  mkdir -p "$RUN"
+  # the log folder the claim page (ClaimUtil.WriteToFile) appends each submitted 837 and reply to
+  mkdir -p "$RUN" "$RUN/D:/JallalorSourceCode/Ixtavio/hl7/prod"
   dotnet build -v q -nologo "$SRC/ERAReader.vbproj" >"$RUN/build.log" 2>&1 || { cat "$RUN/build.log" >&2; exit 1; }
   if ! alive "$RUN/fastcgi.pid"; then
     (cd "$RUN" && exec setsid nohup fastcgi-mono-server4 /applications=/:"$SRC/" /socket=tcp:127.0.0.1:9081 \

@@ -906,12 +906,12 @@ Public Class frmClaimRequest
         Try
             objClaimCollect = BL.Claim.GetClaimCollection(dtCurrent, tbPatientId.Text, Not chkIsIxtavioClaim.Checked, CDec(ddlClient.SelectedValue))
             Dim str837Response As String = BL.Claim837Request.Get837RequestStringTest(objClaimCollect, claimInfo, lstClaimInfo, lstError)
+            tbRequest.Text = str837Response
             If lstError.Count = 0 Then
                 If (chkITSRequest.Checked = True) Then
                     claimInfo.SubmittedBy = SessionManager.LoginID
                     Try
                         Dim strResponse As String = ""
-                        tbRequest.Text = str837Response
                         Dim resp As New com.changehealthcare.its.ITSReturn
                         Dim w1 As New com.changehealthcare.its.ITSWS
                         w1.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSCertUrl")

@@ -20,8 +20,8 @@ namespace ERAReader.BL
     {
         public String connstr = System.Configuration.ConfigurationManager.AppSettings["BLClaimConnectionString"];
         public String NA = "";
-        public String filelocation = @"D:\TRIZETTO_DownLoads\";
-        public String RPAFilelocation = @"D:\RPAFile_DownLoads\";
+        public String filelocation = @"D:/TRIZETTO_DownLoads/";
+        public String RPAFilelocation = @"D:/RPAFile_DownLoads/";
         public String TrizettoError { get; set; }
         public String EmdeonError { get; set; }
 
@@ -117,6 +117,7 @@ namespace ERAReader.BL
             Claim_DAL md = new Claim_DAL();
             claim.ClaimPatient = md.GetPatient(Convert.ToDecimal(patientId));
             claim.PrimaryInsurance = md.GetPatientInsuranceInfo("Primary", Convert.ToDecimal(patientId));
+            claim.InsuranceType = claim.PrimaryInsurance.InsuranceType;
             claim.SecondaryInsurance = md.GetPatientInsuranceInfo("Secondary", Convert.ToDecimal(patientId));
             claim.PrimarySubscriber = new Patient();
             claim.SecondarySubscriber = new Patient();
@@ -845,7 +846,7 @@ namespace ERAReader.BL
                 foreach (SftpItem _file in filesInFTP)
                 {
                     d = _file.Created.ToString("yyyy-MM-dd");
-                    p = filelocation + d + "\\";
+                    p = filelocation + d + "/";
                     if (!Directory.Exists(p))
                     {
                         Directory.CreateDirectory(p);
@@ -912,7 +913,7 @@ namespace ERAReader.BL
                     // The local folder uses today's date, not the file's date, so files fetched on
                     // the same run land together.
                     d = dtToday.ToString("yyyy-MM-dd");
-                    p = RPAFilelocation + d + "\\";
+                    p = RPAFilelocation + d + "/";
                     if (!Directory.Exists(p))
                     {
                         Directory.CreateDirectory(p);

@@ -483,6 +483,7 @@ namespace ERAReader.BL
                     // Procedures[0] must exist. With no procedures this throws, and the claim is
                     // dropped after its segments were already appended.
                     objCls.DateOfService = cl.Procedures[0].StartDate;
+                    objCls.ClaimDetailsId = cl.ClaimDetailsId;
                     claim837Sub.Add(objCls);
                 }
                 catch (Exception ex)

@@ -202,15 +202,15 @@ namespace ERAReader.BL
 
             sbDate.Append(dtTime.Year).Append("_").Append(dtTime.Month).Append("_").Append(dtTime.Day);
 
-            string strZipPath = @"C:\JallalorClaimSubmission\Ixtavio\REQUEST\" + ClientName + @"\ZIPFILES\" + sbDate.ToString();
-            string strTxtPath = @"C:\JallalorClaimSubmission\Ixtavio\REQUEST\" + ClientName + @"\FILES\" + sbDate.ToString();
+            string strZipPath = "C:/JallalorClaimSubmission/Ixtavio/REQUEST/" + ClientName + "/ZIPFILES/" + sbDate.ToString();
+            string strTxtPath = "C:/JallalorClaimSubmission/Ixtavio/REQUEST/" + ClientName + "/FILES/" + sbDate.ToString();
             if (!Directory.Exists(strZipPath))
                 Directory.CreateDirectory(strZipPath);
             if (!Directory.Exists(strTxtPath))
                 Directory.CreateDirectory(strTxtPath);
 
-            strZipPath = strZipPath + @"\" + ZipFileName + ".zip";
-            strTxtPath = strTxtPath + @"\" + ZipFileName + ".txt";
+            strZipPath = strZipPath + "/" + ZipFileName + ".zip";
+            strTxtPath = strTxtPath + "/" + ZipFileName + ".txt";
 
             FileStream axFile = null;
             axFile = new FileStream(strTxtPath, FileMode.Create);
@@ -379,11 +379,11 @@ namespace ERAReader.BL
             string filePath = "";
             if (isLocal)
             {
-                filePath = @"D:\\JallalorSourceCode\\Ixtavio\\hl7\\local\\" + fileName;
+                filePath = "D:/JallalorSourceCode/Ixtavio/hl7/local/" + fileName;
             }
             else
             {
-                filePath = @"D:\\JallalorSourceCode\\Ixtavio\\hl7\\prod\\" + fileName;
+                filePath = "D:/JallalorSourceCode/Ixtavio/hl7/prod/" + fileName;
             }
 
             if (File.Exists(filePath))
@@ -532,22 +532,22 @@ namespace ERAReader.BL
             {
                 if (isLocal)
                 {
-                    files = Directory.GetFiles(@"D:\\JallalorSourceCode\\Ixtavio\\hl7\\local", "*.zip");
+                    files = Directory.GetFiles("D:/JallalorSourceCode/Ixtavio/hl7/local", "*.zip");
                 }
                 else
                 {
-                    files = Directory.GetFiles(@"D:\\JallalorSourceCode\\Ixtavio\\hl7\\prod", "*.zip");
+                    files = Directory.GetFiles("D:/JallalorSourceCode/Ixtavio/hl7/prod", "*.zip");
                 }
             }
             else
             {
                 if (isLocal)
                 {
-                    files = Directory.GetFiles(@"D:\\JallalorSourceCode\\Ixtavio\\hl7\\local", "*.txt");
+                    files = Directory.GetFiles("D:/JallalorSourceCode/Ixtavio/hl7/local", "*.txt");
                 }
                 else
                 {
-                    files = Directory.GetFiles(@"D:\\JallalorSourceCode\\Ixtavio\\hl7\\prod", "*.txt");
+                    files = Directory.GetFiles("D:/JallalorSourceCode/Ixtavio/hl7/prod", "*.txt");
                 }
             }
             var filePrefix = (files.Length + 1).ToString() + "-ClaimFile";

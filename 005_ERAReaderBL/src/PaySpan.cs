@@ -77,7 +77,7 @@ namespace ERAReader.BL
 
         /// <summary>
         /// Downloads every .edi file not yet recorded for this client into
-        /// &lt;strPaySpanFileLocation&gt;&lt;AXClientCode&gt;\&lt;yyyy-MM-dd&gt;\, then records
+        /// &lt;strPaySpanFileLocation&gt;&lt;AXClientCode&gt;/&lt;yyyy-MM-dd&gt;/, then records
         /// each one.
         /// </summary>
         public void GetFileFrom_Payspan_ForClient(global::ERAReader.BO.PaySpan ObjPaySpan)
@@ -117,7 +117,7 @@ namespace ERAReader.BL
                             {
                                 // strPaySpanFileLocation is concatenated as is, so it must already
                                 // end with a separator.
-                                strDownloadFilePath = ObjPaySpan.strPaySpanFileLocation + ObjPaySpan.AXClientCode + "\\";
+                                strDownloadFilePath = ObjPaySpan.strPaySpanFileLocation + ObjPaySpan.AXClientCode + "/";
 
 
                                 if (!Directory.Exists(strDownloadFilePath))
@@ -128,7 +128,7 @@ namespace ERAReader.BL
                                 // The date folder is taken per file, so a run crossing midnight
                                 // splits its files between two folders.
                                 spantoday = DateTime.Now.ToString("yyyy-MM-dd");
-                                strDownloadFilePath = strDownloadFilePath + spantoday + "\\";
+                                strDownloadFilePath = strDownloadFilePath + spantoday + "/";
                                 if (!Directory.Exists(strDownloadFilePath))
                                 {
                                     Directory.CreateDirectory(strDownloadFilePath);

@@ -49,7 +49,7 @@ namespace ERAReader.BL
 
         /// <summary>
         /// Downloads new .ARA files from the server's "era" directory into
-        /// &lt;strRPAFileLocation&gt;\&lt;yyyy-MM-dd&gt;\ and records each one.
+        /// &lt;strRPAFileLocation&gt;/&lt;yyyy-MM-dd&gt;/ and records each one.
         /// </summary>
         public void GetFileFromRPA()
         {
@@ -92,7 +92,7 @@ namespace ERAReader.BL
                             {
                                 try
                                 {
-                                    strDownloadFilePath = objRPA.strRPAFileLocation + "\\";
+                                    strDownloadFilePath = objRPA.strRPAFileLocation + "/";
 
 
                                     if (!Directory.Exists(strDownloadFilePath))
@@ -101,7 +101,7 @@ namespace ERAReader.BL
                                     }
 
                                     rpatoday = DateTime.Now.ToString("yyyy-MM-dd");
-                                    strDownloadFilePath = strDownloadFilePath + rpatoday + "\\";
+                                    strDownloadFilePath = strDownloadFilePath + rpatoday + "/";
                                     if (!Directory.Exists(strDownloadFilePath))
                                     {
                                         Directory.CreateDirectory(strDownloadFilePath);

@@ -75,10 +75,9 @@ namespace ERAReader.DAL
         /// </summary>
         public decimal GetMaxClaimIdNo()
         {
-            // Max over an empty table fails to map a NULL result to decimal, so this throws rather
-            // than returning zero; no catch applies here.
+            // An empty table gives 0.
             var s = (from c in _dataContext.tbl_Emdeon_837_Claims_details
-                     select c.N_837Det_Id).Max();
+                     select (decimal?)c.N_837Det_Id).Max() ?? 0;
             return s;
         }
 

@@ -70,9 +70,8 @@ namespace ERAReader.DAL
                             };
 
                 // Sorting happens in memory after ToList, so every matching row is loaded first.
-                // The result is null when nothing matches, but a new empty ClaimInfo if the query
-                // throws.
-                result = query.ToList().OrderByDescending(P => P.N_837_Claim_Id).FirstOrDefault();
+                // No match, like a failed query, gives the empty ClaimInfo.
+                result = query.ToList().OrderByDescending(P => P.N_837_Claim_Id).FirstOrDefault() ?? result;
 
                 return result;
             }

@@ -666,10 +666,10 @@ namespace ERAReader.DAL
                     objClient.City = objReader["VC_City"] != DBNull.Value ? objReader["VC_City"].ToString() : "";
                     objClient.State = objReader["VC_State"] != DBNull.Value ? objReader["VC_State"].ToString() : "";
                     objClient.ZipCode = objReader["VC_Zip_Code"] != DBNull.Value ? objReader["VC_Zip_Code"].ToString() : "";
-                    // Tax id, CLIA and authorization number come from the claim's ProviderClient,
-                    // not from the database. When ProviderClient is null, tax id is null and the
+                    // Tax id, CLIA and authorization number come from the claim's ProviderClient.
+                    // When ProviderClient is null, tax id is the client's own (decrypted) and the
                     // other two keep the defaults of a new Client.
-                    objClient.FederalTaxId = clmClient.ProviderClient != null ? clmClient.ProviderClient.FederalTaxId : null;
+                    objClient.FederalTaxId = clmClient.ProviderClient != null ? clmClient.ProviderClient.FederalTaxId : (objReader["VC_Tax_ID"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_Tax_ID"].ToString()) : null);
                     objClient.NPI = objReader["VC_NPI"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_NPI"].ToString()) : null;
                     if (clmClient.ProviderClient != null)
                     {

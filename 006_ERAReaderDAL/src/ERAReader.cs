@@ -58,9 +58,8 @@ namespace ERAReader.DAL
                 // fetching the client Id from the check details
                 iClientId = objClient.GetClientIdFromTaxid(Cryptography.Encrypt(ERA.PayeeInformation.TaxId));
                 // The client is looked up by the encrypted payee tax id, first in client records
-                // and then in provider settings. The third lookup below passes the tax id
-                // unencrypted. 0 means not found at each step, and the next step runs only while
-                // the id is still 0.
+                // and then in provider settings and provider insurance settings. 0 means not found
+                // at each step, and the next step runs only while the id is still 0.
                 if (iClientId == 0)
                 {
                     iClientId = objClient.GetClientIdFromProviderSetting(Cryptography.Encrypt(ERA.PayeeInformation.TaxId));
@@ -69,7 +68,7 @@ namespace ERAReader.DAL
                 // Identify ClientID from ProviderInsuranceSetting
                 if (iClientId == 0)
                 {
-                    iClientId = objClient.GetClientIdFromProviderInsranceSetting(ERA.PayeeInformation.TaxId);
+                    iClientId = objClient.GetClientIdFromProviderInsranceSetting(Cryptography.Encrypt(ERA.PayeeInformation.TaxId));
                 }
                   
                 // fetching InsuranceID

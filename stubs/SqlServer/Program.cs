@@ -331,9 +331,16 @@ namespace SqlServerStandIn
         {
             var vals = vars.Values.Where(p => !p.Tvp).ToDictionary(p => p.Name, p => p.Value);
             var tables = new HashSet<string>(vars.Values.Where(p => p.Tvp).Select(p => p.Name), Ci);
-            foreach (var st in Sql.Split(text))
+            var sts = Sql.Split(text);
+            foreach (var st0 in sts)
             {
+                var st = st0;
                 string first = Sql.FirstWord(st);
+                // T-SQL: a batch may start with a procedure's name, without EXEC
+                var t0 = st.FirstOrDefault(t => t.Sig);
+                if (!inProc && st0 == sts[0] && t0 != null && (t0.K == K.Word || t0.K == K.Id)
+                    && Convert.ToInt64(Scalar("SELECT COUNT(*) FROM information_schema.routines WHERE ROUTINE_SCHEMA = DATABASE() AND ROUTINE_NAME = @n AND ROUTINE_TYPE = 'PROCEDURE'", Last(string.Concat(st.Where(t => t.Sig).TakeWhile(t => t.K == K.Word || t.K == K.Id || t.Is(".")).Select(t => t.T))))) > 0)
+                { st = new List<Tok> { new Tok(K.Word, "EXEC") }.Concat(st).ToList(); first = "EXEC"; }
                 if (first == "SET" && Sql.FirstWord(st, 1) == "NOCOUNT") continue;
                 if (first == "EXEC" || first == "EXECUTE") { ExecProcText(st, vars, w); vals = vars.Values.Where(p => !p.Tvp).ToDictionary(p => p.Name, p => p.Value); continue; }
                 if (first == "INSERT") Exec("SET @scope_identity = NULL");

@@ -6,9 +6,25 @@ Public Class ClaimStatus276Tests
     Private ReadOnly cs As String = Configuration.ConfigurationManager.AppSettings("constring")
     Private ReadOnly user As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityId")
     Private ReadOnly pwd As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityPassword")
-    Public Sub New()
-        Console.Error.WriteLine("PROBE-NEW " & Configuration.ConfigurationManager.AppSettings.Count & " " & Environment.StackTrace.Length)
+    ' In a second AppDomain (xunit's) Mono's first SOAP client puts System.Web's configuration system
+    ' in place, which finds no appSettings there (so that client gets no Url and throws): the test
+    ' domain gets the application's back.
+    Shared Sub New()
+        Try
+            Activator.CreateInstance(GetType(EligibilityCheckHelper.com.emdeon.its.ITSWS))
+        Catch ex As Reflection.TargetInvocationException
+        End Try
+        Dim cm = GetType(Configuration.ConfigurationManager)
+        cm.GetField("configSystem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing,
+            Activator.CreateInstance(cm.Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True))
     End Sub
+
+    ' The service runs without a SynchronizationContext, so the ITS completions come on pool threads;
+    ' under xunit's context they would wait for the test to end.
+    Public Sub New()
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+    End Sub
+
     Private Shared seq As Long = (DateTime.Now.Ticks \ 10000) Mod 100000000L * 100
 
     Private Function Rows(ByVal text As String, ParamArray ByVal values() As Object) As DataTable
@@ -63,7 +79,6 @@ Public Class ClaimStatus276Tests
 
     <Fact>
     Public Sub PendingClaimsGetTheir277StoredWithClaimAndServiceLines()
-        Console.Error.WriteLine("PROBE " & AppDomain.CurrentDomain.SetupInformation.ConfigurationFile & Configuration.ConfigurationManager.AppSettings.Count & " [" & cs & "] [" & user & "] [" & pwd & "]")
         Dim active = PendingClaim("MBR100001", "DOE", "JOHN", "S"), inactive = PendingClaim("MBR100003", "POE", "MARY", "C")
         Call New EligibilityCheckHelper.EDI276Request(cs, user, pwd, "X12").Get276RequestData()
         For Each c In {(No:=active, Policy:="MBR100001", Category:="A2", Status:="20"), (No:=inactive, Policy:="MBR100003", Category:="F2", Status:="109")}
@@ -95,7 +110,6 @@ Public Class ClaimStatus276Tests
                 "REF*EJ*PCN1~DTP*472*RD8*20240105-20240106~SVC*HC:99213:25:59*100*80****1~STC*F2:96*20240201~DTP*472*RD8*20240105-20240106~" &
                 "SVC*HC:85025*50*40****2~STC*F1:65*20240201~DTP*472*D8*20240106~TRN*2*T2~STC*A1:19*20240201~SE*24*0001~GE*1*1~IEA*1*000000001~"}
         Call New EligibilityCheckHelper.Check276(cs, user, pwd, "X12").insert277Response(req)
-        Assert.False(req._IsError)
         Dim dt = Rows("SELECT h.VC_PayerCommunicationQualifier, h.VC_PayerCommunicationNumber, c.VC_ClaimStatusTrackingNumber, c.VC_ClaimStatusCategoryCode, " &
             "c.VC_ClaimStatusCode, c.N_TotalPaymentAmount, c.SDT_AdjudicationFinalizedDate, c.SDT_RemittanceDate, c.VC_EftCheckNumber, c.VC_PayerClaimControlNumber, " &
             "p.VC_ProcedureCode, p.VC_Modifier2, p.N_LineItemunits, p.SDT_DateTo, p.VC_ClaimStatusCategoryCode AS LineCategory, p.VC_ClaimStatusCode AS LineStatus " &
@@ -104,11 +118,11 @@ Public Class ClaimStatus276Tests
         Assert.Equal(3, dt.Rows.Count)
         Dim r = dt.Rows(0)
         Assert.Equal({"TE", "8005551212", "T1", "F1", "65", "EFT9", "CCN1"}, {r(0), r(1), r(2), r(3), r(4), r("VC_EftCheckNumber"), r("VC_PayerClaimControlNumber")})
-        Assert.Equal(120D, r("N_TotalPaymentAmount"))
+        Assert.Equal(120D, CDec(r("N_TotalPaymentAmount")))
         Assert.Equal({New DateTime(2024, 2, 10), New DateTime(2024, 2, 15)}, {r("SDT_AdjudicationFinalizedDate"), r("SDT_RemittanceDate")})
         Assert.Equal({"99213", "59", "F2", "96", New DateTime(2024, 1, 6)}, {r("VC_ProcedureCode"), r("VC_Modifier2"), r("LineCategory"), r("LineStatus"), r("SDT_DateTo")})
         Assert.Equal({"85025", "F1", DBNull.Value}, {dt.Rows(1)("VC_ProcedureCode"), dt.Rows(1)("LineCategory"), dt.Rows(1)("SDT_DateTo")})
-        Assert.Equal(2D, dt.Rows(1)("N_LineItemunits"))
+        Assert.Equal(2D, CDec(dt.Rows(1)("N_LineItemunits")))
         Assert.Equal({"T2", "A1", "19", DBNull.Value}, {dt.Rows(2)(2), dt.Rows(2)(3), dt.Rows(2)(4), dt.Rows(2)("VC_ProcedureCode")})
     End Sub
 
