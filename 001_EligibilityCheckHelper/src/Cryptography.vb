@@ -6,11 +6,11 @@ Imports System.Security.Cryptography
 Public Class Cryptography
     Public Shared Function Encrypt(ByVal plainText As String) As String
 
-        Dim passPhrase As String = "YOUR_PASSPHRASE"        ' can be any string
-        Dim saltValue As String = "YOUR_SALT_VALUE"        ' can be any string
+        Dim passPhrase As String = "PASSPHRASE_PLACEHOLDER"        ' can be any string
+        Dim saltValue As String = "SALT_PLACEHOLDER"        ' can be any string
         Dim hashAlgorithm As String = "SHA1"             ' can be "MD5"
         Dim passwordIterations As Integer = 2                  ' can be any number
-        Dim initVector As String = "YOUR_16_BYTE_IV!" ' must be 16 bytes
+        Dim initVector As String = "@1B2c3D4e5F6g7H8" ' must be 16 bytes
         Dim keySize As Integer = 256                ' can be 192 or 128
 
 
@@ -59,11 +59,11 @@ Public Class Cryptography
     Public Shared Function Decrypt(ByVal cipherText As String) As String
 
 
-        Dim passPhrase As String = "YOUR_PASSPHRASE"        ' can be any string
-        Dim saltValue As String = "YOUR_SALT_VALUE"        ' can be any string
+        Dim passPhrase As String = "PASSPHRASE_PLACEHOLDER"        ' can be any string
+        Dim saltValue As String = "SALT_PLACEHOLDER"        ' can be any string
         Dim hashAlgorithm As String = "SHA1"             ' can be "MD5"
         Dim passwordIterations As Integer = 2                  ' can be any number
-        Dim initVector As String = "YOUR_16_BYTE_IV!" ' must be 16 bytes
+        Dim initVector As String = "@1B2c3D4e5F6g7H8" ' must be 16 bytes
         Dim keySize As Integer = 256                ' can be 192 or 128
 
         Dim initVectorBytes As Byte()
