@@ -1471,7 +1471,7 @@ Public Class frmClaimRequest
                             If (check837Request) Then
                                 If Replace(strTempRes_999(Index999).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "IK3" Then
                                     claimInfoError = New BO.ErrorLog()
-                                    claimInfoError.Error = GetDescriptionFromLoop(Replace(strTempRes_999(Index999).Split("*").GetValue(3).ToString().Trim(), vbCrLf, "")) + vbCrLf + GetImplementationSegementationErrorCode(Replace(strTempRes_999(Index999).Split("*").GetValue(3).ToString().Trim(), vbCrLf, ""))
+                                    claimInfoError.Error = GetDescriptionFromLoop(Replace(strTempRes_999(Index999).Split("*").GetValue(3).ToString().Trim(), vbCrLf, "")) + vbCrLf + GetImplementationSegementationErrorCode(Replace(strTempRes_999(Index999).Split("*").GetValue(4).ToString().Trim(), vbCrLf, ""))
                                     claimInfoError.LoggedBy = "EMDEON"
                                     claimInfoError.ReportType = "999"
                                     lstError.Add(claimInfoError)

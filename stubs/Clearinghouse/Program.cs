@@ -3,7 +3,8 @@
 //    ending in ITSWS.asmx): GetFile (the files waiting in mailbox/<message type>/ as a base64 zip, then
 //    the mailbox is emptied), PutFile (keeps the submitted batch in submitted/<message type>/ and answers
 //    "Accepted,<tracking number>"), SendRequest (a base64 270 or 276 in, the 271 or 277 computed from its
-//    own segments and from members.txt out, base64);
+//    own segments and from members.txt out, base64; a 277's service lines come from the claim's
+//    submitted 837);
 //  - CAQH CORE real-time (SOAP 1.2, action RealTimeTransaction, path /core): a 270 payload in the
 //    COREEnvelopeRealTimeRequest, the 271 computed the same way out, with ErrorCode Success.
 // Logins (logins.txt: user|password) and members (members.txt) are read from the data folder on every
@@ -331,8 +332,9 @@ static class Program
     }
 
     // 277: the 276's HL tree answered; each claim (TRN*1) becomes TRN*2 + STC + its REF and DTP, with
-    // AMT*T3 as STC04, then the claim's service lines from the submitted 837 (Lines837). STC01: A2:20 (accepted for processing) for an active member, F2:109 (denied,
-    // entity not eligible) for an inactive one, A4:35 (claim not found) for an unknown one.
+    // AMT*T3 as STC04, then the claim's service lines from the submitted 837 (Lines837). STC01: A2:20
+    // (accepted for processing) for an active member, F2:109 (denied, entity not eligible) for an
+    // inactive one, A4:35 (claim not found) for an unknown one.
     static string Reply277(X12 rq)
     {
         DateTime now = DateTime.Now;

@@ -29,20 +29,22 @@ namespace ERAReader.Tests
 
         // A submitted 837 batch (tracking number, ISA control number, client) with claims 1001, 1002, ...
         // in ST order; returns the batch id, det holds the claim (detail) ids.
-        static decimal Batch(out string tracking, out decimal isa, out decimal[] det, decimal client = 0, int claims = 2)
+        decimal Batch(out string tracking, out decimal isa, out decimal[] det, decimal client = 0)
         {
             long u = Unique();
             tracking = u.ToString();
             isa = u % 1000000000;
             var head = new ClaimInfo { VC_837 = "ISA*", SubmittedBy = "segtest", ISA_Ctrl_Num = isa, GS_Ctrl_Num = isa, Emdeon_Tracking_Num = tracking, ClientId = client };
-            det = Enumerable.Range(0, claims).Select(i => (decimal)(u + i)).ToArray();
+            long first; lock (Rnd) first = 1000000000L + Rnd.Next(0, 450000000) * 2L; // claim numbers within Int32, as the page reads them
+            det = Enumerable.Range(0, 2).Select(i => (decimal)(first + i)).ToArray();
             var rows = det.Select((d, i) => new ClaimInfo { ClaimDetailsId = d, ST_Ctrl_Num = 1001 + i, Claim_Ixtavio_Id = "C" + d, Total_Amount = 10, DateOfService = DateTime.Today }).ToList();
             decimal id = 0;
             BL.Claim837Request.Save837RequestDetails(head, rows, new List<ErrorLog>(), ref id);
+            batches.Add(id);
             return id;
         }
 
-        readonly List<decimal> created = new List<decimal>();
+        readonly List<decimal> created = new List<decimal>(), batches = new List<decimal>();
 
         // A pending response stored as the mailbox readers store it; returns its id.
         decimal Pending(string text, string fileName = null)
@@ -53,10 +55,11 @@ namespace ERAReader.Tests
             return created[created.Count - 1];
         }
 
-        // What a test leaves pending is marked read, so that the page's buttons do not pick it up.
+        // What a test leaves pending is marked read (batches: closed), so that the page's buttons do not pick it up.
         public void Dispose()
         {
             foreach (var id in created) Sql("UPDATE tbl_Emdeon_GetFiles SET B_Read_Status = 1 WHERE N_Response_Id = @p0", id);
+            foreach (var id in batches) Sql("UPDATE tbl_Emdeon_837_Claims SET B_Status = 1 WHERE N_837Cl_Id = @p0", id);
         }
 
         static ClaimInfo Lookup(string type, string tracking = null, decimal st = 0, decimal claim = 0, decimal isa = 0, decimal client = 0)

@@ -16,7 +16,7 @@ namespace ERAReader.Tests
     public class Sftp277Tests
     {
         static readonly Random Rnd = new Random();
-        const string Local = "run/tests/277/";
+        static readonly string Local = Path.GetFullPath("run/tests/277") + "/";
 
         static string Unique() { return DateTime.Now.ToString("HHmmss") + Rnd.Next(1000, 10000); }
 

@@ -19,12 +19,6 @@ Public Class ClaimStatus276Tests
             Activator.CreateInstance(cm.Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True))
     End Sub
 
-    ' The service runs without a SynchronizationContext, so the ITS completions come on pool threads;
-    ' under xunit's context they would wait for the test to end.
-    Public Sub New()
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
-    End Sub
-
     Private Shared seq As Long = (DateTime.Now.Ticks \ 10000) Mod 100000000L * 100
 
     Private Function Rows(ByVal text As String, ParamArray ByVal values() As Object) As DataTable

@@ -54,11 +54,13 @@ namespace ERAReader.BO.Common
         }
 
         /// <summary>
-        /// Clearinghouse step a claim reached, stored in ClaimInfo.EmdeonClaimStatus.
+        /// Clearinghouse step a claim reached, stored in ClaimInfo.EmdeonClaimStatus and from there in
+        /// the 837 claim's N_Status, which holds ClaimStatus numbers (2 = Submitted when saved).
         /// </summary>
         public enum Emdeon_ClaimStatus
         {
-            Accepted_999 = 1, Rejected_999, RPT52_Accepted, RPT52_Rejected, RPT53_Accepted, RPT53_Rejected
+            Accepted_999 = ClaimStatus.Accepted999, Rejected_999 = ClaimStatus.Rejected, RPT52_Accepted = ClaimStatus.CHCleared,
+            RPT52_Rejected = ClaimStatus.Rejected, RPT53_Accepted = ClaimStatus.Accepted, RPT53_Rejected = ClaimStatus.Rejected
         }
 
         public enum Reports
