@@ -57,11 +57,11 @@ CREATE TABLE IF NOT EXISTS tbl_PaySpan_Downloaded_ERA_Files (
 
 DELIMITER //
 -- Admin.InsertAuditTrail (3 and 4 arguments; without the type it is NULL).
-CREATE OR REPLACE PROCEDURE prc_I_tbl_Audit_Trail(IN VC_Login_ID VARCHAR(50), IN VC_Audit_Desc VARCHAR(200),
+CREATE OR REPLACE PROCEDURE prc_I_tbl_Audit_Trail(IN VC_Login_ID VARCHAR(50), IN VC_Audit_Desc LONGTEXT,
   IN VC_Audit_IP_Address VARCHAR(50), IN VC_Audit_Type INT)
 BEGIN
   INSERT INTO tbl_Audit_Trail (VC_Login_ID, VC_Audit_Desc, SDT_Audit_Date, VC_Audit_IP_Address, VC_Audit_Type)
-  VALUES (VC_Login_ID, VC_Audit_Desc, NOW(3), VC_Audit_IP_Address, VC_Audit_Type);
+  VALUES (VC_Login_ID, LEFT(VC_Audit_Desc, 200), NOW(3), VC_Audit_IP_Address, VC_Audit_Type);
 END//
 
 -- A pending response (DAL Claim.SaveGetFileResponseDetails, RPA/PaySpan.InsertToGetFile).
