@@ -35,31 +35,8 @@ CREATE TABLE IF NOT EXISTS tbl_271_Response (
 
 -- The type of the table-valued @prmtbl271Response: create271ResponseTable's columns in its order
 -- (matched by position); always empty (db/README.md).
-CREATE TABLE IF NOT EXISTS prc_Insert271Response_ELGREADER_prmtbl271Response (
-  N_ClaimNumber DECIMAL(18,0) NULL,
-  VC_PatientName VARCHAR(200) NULL,
-  N_InsuranceID DECIMAL(18,0) NULL,
-  VC_InsuranceName VARCHAR(255) NULL,
-  VC_Status VARCHAR(50) NULL,
-  VC_ClaimCreatedBy VARCHAR(100) NULL,
-  SDT_CreatedOn DATETIME(3) NULL,
-  VC_271_Description LONGTEXT NULL,
-  N_ClientID DECIMAL(18,0) NULL,
-  N_PatientID DECIMAL(18,0) NULL,
-  VC_Other_Insurance VARCHAR(255) NULL,
-  VC_Source VARCHAR(50) NULL,
-  VC_HeathPlanID VARCHAR(80) NULL,
-  B_Is_Error BOOLEAN NULL,
-  VC_InsurancePlan VARCHAR(50) NULL,
-  VC_Other_Insurance_PolicyNo VARCHAR(80) NULL,
-  VC_Has_Other_Payer VARCHAR(10) NULL,
-  VC_Other_Insurance_StartDate VARCHAR(20) NULL,
-  VC_Other_Insurance_EndDate VARCHAR(20) NULL,
-  VC_Subscriber_FN VARCHAR(100) NULL,
-  VC_Subscriber_LN VARCHAR(100) NULL,
-  VC_Dependent_FN VARCHAR(100) NULL,
-  VC_Dependent_LN VARCHAR(100) NULL
-);
+CREATE OR REPLACE TABLE prc_Insert271Response_ELGREADER_prmtbl271Response SELECT * FROM tbl_271_Response LIMIT 0;
+ALTER TABLE prc_Insert271Response_ELGREADER_prmtbl271Response DROP N_ID, DROP B_Is_Gen_Service, DROP VC_Request_Source;
 
 -- Who ran an eligibility check and when (prc_Save_ElgbCheckerDet); the page shows the last one.
 CREATE TABLE IF NOT EXISTS tbl_ElgbChecker_Details (

@@ -6,19 +6,6 @@ Public Class ClaimStatus276Tests
     Private ReadOnly cs As String = Configuration.ConfigurationManager.AppSettings("constring")
     Private ReadOnly user As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityId")
     Private ReadOnly pwd As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityPassword")
-    ' In a second AppDomain (xunit's) Mono's first SOAP client puts System.Web's configuration system
-    ' in place, which finds no appSettings there (so that client gets no Url and throws): the test
-    ' domain gets the application's back.
-    Shared Sub New()
-        Try
-            Activator.CreateInstance(GetType(EligibilityCheckHelper.com.emdeon.its.ITSWS))
-        Catch ex As Reflection.TargetInvocationException
-        End Try
-        Dim cm = GetType(Configuration.ConfigurationManager)
-        cm.GetField("configSystem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing,
-            Activator.CreateInstance(cm.Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True))
-    End Sub
-
     Private Shared seq As Long = (DateTime.Now.Ticks \ 10000) Mod 100000000L * 100
 
     Private Function Rows(ByVal text As String, ParamArray ByVal values() As Object) As DataTable
