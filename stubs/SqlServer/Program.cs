@@ -206,8 +206,7 @@ namespace SqlServerStandIn
             }
             w.EnvChange(1, database, "master");
             w.EnvChange(7, TypeInfo.DefaultCollation, new byte[0]);
-            var ack = new Wr().U8(1).U8(0x74).U8(0).U8(0).U8(4).BStr("Microsoft SQL Server").U8(15).U8(0).U8(0x07).U8(0xD0).ToArray();
-            w.U8(0xAD).U16(ack.Length).Bytes(ack);
+            w.Token(0xAD, new Wr().U8(1).U8(0x74).U8(0).U8(0).U8(4).BStr("Microsoft SQL Server").U8(15).U8(0).U8(0x07).U8(0xD0));
             w.EnvChange(4, packetSize.ToString(CultureInfo.InvariantCulture), "4096");
             w.Done(0xFD, 0, 0);
             return true;
@@ -273,8 +272,9 @@ namespace SqlServerStandIn
             var r = new Rd(body, SkipHeaders(body));
             int req = r.U16();
             byte[] id() => BitConverter.GetBytes(tranId);
-            void Begin(int iso)
+            void Begin()
             {
+                int iso = r.U8(); r.BStr();
                 string[] levels = { null, "READ UNCOMMITTED", "READ COMMITTED", "REPEATABLE READ", "SERIALIZABLE", "REPEATABLE READ" };
                 if (iso > 0 && iso < levels.Length) Exec("SET TRANSACTION ISOLATION LEVEL " + levels[iso]);
                 Exec("START TRANSACTION");
@@ -284,14 +284,14 @@ namespace SqlServerStandIn
             }
             switch (req)
             {
-                case 5: { int iso = r.U8(); r.BStr(); Begin(iso); break; }
+                case 5: Begin(); break;
                 case 7: case 8:
                     string save = r.BStr();
                     if (req == 8 && save != "") { Exec($"ROLLBACK TO SAVEPOINT `{save}`"); break; }
                     Exec(req == 7 ? "COMMIT" : "ROLLBACK");
                     inTran = false;
                     w.EnvChange(req == 7 ? 9 : 10, new byte[0], id());
-                    if (!r.End && (r.U8() & 1) != 0) { int iso = r.U8(); r.BStr(); Begin(iso); }
+                    if (!r.End && (r.U8() & 1) != 0) Begin();
                     break;
                 case 9: Exec($"SAVEPOINT `{r.BStr()}`"); break;
                 default: throw new TdsError(50000, $"Transaction request {req} is not served by the SQL Server stand-in.");
@@ -329,23 +329,43 @@ namespace SqlServerStandIn
 
         void ExecText(string text, Dictionary<string, Param> vars, Wr w, bool inProc)
         {
-            var vals = vars.Values.Where(p => !p.Tvp).ToDictionary(p => p.Name, p => p.Value);
             var tables = new HashSet<string>(vars.Values.Where(p => p.Tvp).Select(p => p.Name), Ci);
             var sts = Sql.Split(text);
-            foreach (var st0 in sts)
+            // T-SQL: a batch may start with a procedure's name, without EXEC
+            if (!inProc && sts.Count > 0 && StartsWithProc(sts[0])) sts[0].Insert(0, new Tok(K.Word, "EXEC"));
+            foreach (var st in sts)
             {
-                var st = st0;
                 string first = Sql.FirstWord(st);
-                // T-SQL: a batch may start with a procedure's name, without EXEC
-                var t0 = st.FirstOrDefault(t => t.Sig);
-                if (!inProc && st0 == sts[0] && t0 != null && (t0.K == K.Word || t0.K == K.Id)
-                    && Convert.ToInt64(Scalar("SELECT COUNT(*) FROM information_schema.routines WHERE ROUTINE_SCHEMA = DATABASE() AND ROUTINE_NAME = @n AND ROUTINE_TYPE = 'PROCEDURE'", Last(string.Concat(st.Where(t => t.Sig).TakeWhile(t => t.K == K.Word || t.K == K.Id || t.Is(".")).Select(t => t.T))))) > 0)
-                { st = new List<Tok> { new Tok(K.Word, "EXEC") }.Concat(st).ToList(); first = "EXEC"; }
+                var vals = Values(vars);
                 if (first == "SET" && Sql.FirstWord(st, 1) == "NOCOUNT") continue;
-                if (first == "EXEC" || first == "EXECUTE") { ExecProcText(st, vars, w); vals = vars.Values.Where(p => !p.Tvp).ToDictionary(p => p.Name, p => p.Value); continue; }
+                if (first == "EXEC" || first == "EXECUTE") { ExecProcText(st, vars, w); continue; }
                 if (first == "INSERT") Exec("SET @scope_identity = NULL");
                 Run(Sql.Rewrite(st, tables, v => vals.TryGetValue(v, out var x) && x is string), vals, w, inProc, first == "INSERT" ? 0xC3 : first == "UPDATE" ? 0xC5 : first == "DELETE" ? 0xC4 : 0);
             }
+        }
+
+        static Dictionary<string, object> Values(Dictionary<string, Param> vars) => vars.Values.Where(p => !p.Tvp).ToDictionary(p => p.Name, p => p.Value);
+
+        static readonly HashSet<string> Verbs = new HashSet<string>(new[] { "SELECT", "INSERT", "UPDATE", "DELETE", "SET", "DECLARE", "EXEC", "EXECUTE",
+            "IF", "BEGIN", "WITH", "TRUNCATE", "CREATE", "DROP", "ALTER", "COMMIT", "ROLLBACK" }, StringComparer.OrdinalIgnoreCase);
+
+        bool StartsWithProc(List<Tok> st)
+        {
+            int i = 0;
+            string name = ProcName(st.Where(t => t.Sig).ToList(), ref i);
+            return name != "" && !Verbs.Contains(name) && Exists("SELECT COUNT(*) FROM information_schema.routines WHERE ROUTINE_SCHEMA = DATABASE() AND ROUTINE_NAME = @n AND ROUTINE_TYPE = 'PROCEDURE'", Last(name));
+        }
+
+        // [schema.]name, read from s[i] on
+        static string ProcName(List<Tok> s, ref int i)
+        {
+            var name = new StringBuilder();
+            for (bool dot = true; i < s.Count && (s[i].Is(".") || (dot && (s[i].K == K.Word || s[i].K == K.Id))); i++)
+            {
+                dot = s[i].Is(".");
+                name.Append(s[i].T);
+            }
+            return name.ToString();
         }
 
         // EXEC [@rv =] proc [@name =] value [OUTPUT], ...
@@ -355,12 +375,7 @@ namespace SqlServerStandIn
             int i = 1;
             string ret = null;
             if (i + 1 < s.Count && s[i].K == K.Var && s[i + 1].Is("=")) { ret = s[i].T; i += 2; }
-            var name = new StringBuilder();
-            for (bool dot = true; i < s.Count && (s[i].Is(".") || (dot && (s[i].K == K.Word || s[i].K == K.Id))); i++)
-            {
-                dot = s[i].Is(".");
-                name.Append(s[i].T);
-            }
+            string name = ProcName(s, ref i);
             var args = new List<Arg>();
             if (i < s.Count)
                 foreach (var a in Sql.Args(s, i - 1, s.Count))
@@ -379,8 +394,7 @@ namespace SqlServerStandIn
                     else arg.Expr = Sql.Rewrite(Sql.Lex(string.Join(" ", v.Select(t => t.T))), new string[0]);
                     args.Add(arg);
                 }
-            var vals = vars.Values.Where(p => !p.Tvp).ToDictionary(p => p.Name, p => p.Value);
-            int status = CallProc(name.ToString(), args, vals, w);
+            int status = CallProc(name, args, Values(vars), w);
             if (ret != null && vars.TryGetValue(ret, out var rp)) rp.Value = status;
         }
 
@@ -431,7 +445,6 @@ namespace SqlServerStandIn
                 }
                 return status;
             }
-            catch (MySqlException e) { throw Map(e); }
             finally { foreach (var a in tvps) Exec($"DROP TEMPORARY TABLE IF EXISTS `{a.Name}`"); }
         }
 
@@ -442,7 +455,7 @@ namespace SqlServerStandIn
             var candidates = new[] { Last(p.Ti.TvpType ?? ""), routine == null ? "" : routine + "_" + name }.Where(c => c != "").ToList();
             string like = null;
             foreach (var c in candidates)
-                if (Convert.ToInt64(Scalar("SELECT COUNT(*) FROM information_schema.tables WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @n AND TABLE_TYPE = 'BASE TABLE'", c)) > 0) { like = c; break; }
+                if (Exists("SELECT COUNT(*) FROM information_schema.tables WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @n AND TABLE_TYPE = 'BASE TABLE'", c)) { like = c; break; }
             if (like == null)
                 throw new TdsError(2715, $"No table declares the type of table-valued parameter {p.Name}: add an empty table `{string.Join("` or `", candidates)}` to db/ (db/README.md).");
             var cols = new List<string>();
@@ -472,39 +485,35 @@ namespace SqlServerStandIn
         {
             var w = new Wr();
             int done = inProc ? 0xFF : 0xFD;
-            try
+            using (var cmd = Cmd(sql, vals))
+            using (var r = cmd.ExecuteReader())
             {
-                using (var cmd = Cmd(sql, vals))
-                using (var r = cmd.ExecuteReader())
+                bool any = false;
+                do
                 {
-                    bool any = false;
-                    do
+                    if (r.FieldCount == 0) continue;
+                    any = true;
+                    var cols = r.GetColumnSchema();
+                    var rows = new List<object[]>();
+                    while (r.Read()) { var row = new object[r.FieldCount]; r.GetValues(row); rows.Add(row); }
+                    var types = cols.Select((c, i) => ColType(c, r.GetFieldType(i), rows, i)).ToList();
+                    w.U8(0x81).U16(cols.Count);
+                    for (int i = 0; i < cols.Count; i++)
                     {
-                        if (r.FieldCount == 0) continue;
-                        any = true;
-                        var cols = r.GetColumnSchema();
-                        var rows = new List<object[]>();
-                        while (r.Read()) { var row = new object[r.FieldCount]; r.GetValues(row); rows.Add(row); }
-                        var types = cols.Select((c, i) => ColType(c, r.GetFieldType(i), rows, i)).ToList();
-                        w.U8(0x81).U16(cols.Count);
-                        for (int i = 0; i < cols.Count; i++)
-                        {
-                            w.I32(0).U16(0x0001);
-                            types[i].Write(w);
-                            w.BStr(cols[i].ColumnName ?? "");
-                        }
-                        foreach (var row in rows)
-                        {
-                            w.U8(0xD1);
-                            for (int i = 0; i < row.Length; i++) types[i].WriteValue(w, row[i]);
-                        }
-                        w.Done(done, 0x11, rows.Count);
-                    } while (r.NextResult());
-                    r.Close();
-                    if (!any) w.Done(done, countCmd != 0 && r.RecordsAffected >= 0 ? 0x11 : 0x01, Math.Max(0, r.RecordsAffected), countCmd);
-                }
+                        w.I32(0).U16(0x0001);
+                        types[i].Write(w);
+                        w.BStr(cols[i].ColumnName ?? "");
+                    }
+                    foreach (var row in rows)
+                    {
+                        w.U8(0xD1);
+                        for (int i = 0; i < row.Length; i++) types[i].WriteValue(w, row[i]);
+                    }
+                    w.Done(done, 0x11, rows.Count);
+                } while (r.NextResult());
+                r.Close();
+                if (!any) w.Done(done, countCmd != 0 && r.RecordsAffected >= 0 ? 0x11 : 0x01, Math.Max(0, r.RecordsAffected), countCmd);
             }
-            catch (MySqlException e) { throw Map(e); }
             to.Append(w);
         }
 
@@ -550,13 +559,12 @@ namespace SqlServerStandIn
 
         void Exec(string sql, Dictionary<string, object> vals = null)
         {
-            try { using (var cmd = Cmd(sql, vals)) cmd.ExecuteNonQuery(); }
-            catch (MySqlException e) { throw Map(e); }
+            using (var cmd = Cmd(sql, vals)) cmd.ExecuteNonQuery();
         }
 
-        object Scalar(string sql, string n)
+        bool Exists(string sql, string n)
         {
-            using (var cmd = Cmd(sql, new Dictionary<string, object> { ["@n"] = n })) return cmd.ExecuteScalar();
+            using (var cmd = Cmd(sql, new Dictionary<string, object> { ["@n"] = n })) return Convert.ToInt64(cmd.ExecuteScalar()) > 0;
         }
 
         static string Last(string name)
@@ -568,11 +576,12 @@ namespace SqlServerStandIn
         }
 
         // MariaDB error numbers -> the SQL Server numbers the code may test
+        static readonly Dictionary<int, int> Numbers = new Dictionary<int, int> { [1062] = 2627, [1146] = 208, [1305] = 2812, [1054] = 207, [1451] = 547, [1452] = 547,
+                [1048] = 515, [1364] = 515, [1064] = 102, [1049] = 4060, [1406] = 8152, [1213] = 1205, [1205] = 1222 };
+
         static TdsError Map(MySqlException e)
         {
-            var numbers = new Dictionary<int, int> { [1062] = 2627, [1146] = 208, [1305] = 2812, [1054] = 207, [1451] = 547, [1452] = 547,
-                [1048] = 515, [1364] = 515, [1064] = 102, [1049] = 4060, [1406] = 8152, [1213] = 1205, [1205] = 1222 };
-            return new TdsError(numbers.TryGetValue(e.Number, out int n) ? n : 50000, e.Message);
+            return new TdsError(Numbers.TryGetValue(e.Number, out int n) ? n : 50000, e.Message);
         }
 
         void Error(Wr w, Exception e)

@@ -33,8 +33,9 @@ namespace SqlServerStandIn
         int lastDone = -1;
         public Wr U8(int v) { m.WriteByte((byte)v); return this; }
         public Wr U16(int v) => U8(v).U8(v >> 8);
-        public Wr I32(long v) { for (int i = 0; i < 4; i++) U8((int)(v >> (8 * i))); return this; }
-        public Wr I64(long v) { for (int i = 0; i < 8; i++) U8((int)(v >> (8 * i))); return this; }
+        public Wr Le(long v, int n) { for (int i = 0; i < n; i++) U8((int)(v >> (8 * i))); return this; }
+        public Wr I32(long v) => Le(v, 4);
+        public Wr I64(long v) => Le(v, 8);
         public Wr Bytes(byte[] v) { m.Write(v, 0, v.Length); return this; }
         public Wr Str(string s) => Bytes(Encoding.Unicode.GetBytes(s));
         public Wr BStr(string s) { if (s.Length > 128) s = s.Substring(0, 128); return U8(s.Length).Str(s); }
@@ -61,20 +62,13 @@ namespace SqlServerStandIn
 
         public Wr Error(int number, string msg, int cls = 16)
         {
-            var d = new Wr().I32(number).U8(1).U8(cls).UStr(msg.Length > 4000 ? msg.Substring(0, 4000) : msg)
-                .BStr("SQLSTANDIN").BStr("").I32(1).ToArray();
-            return U8(0xAA).U16(d.Length).Bytes(d);
+            return Token(0xAA, new Wr().I32(number).U8(1).U8(cls).UStr(msg.Length > 4000 ? msg.Substring(0, 4000) : msg)
+                .BStr("SQLSTANDIN").BStr("").I32(1));
         }
-        public Wr EnvChange(int type, string nv, string ov)
-        {
-            var d = new Wr().U8(type).BStr(nv).BStr(ov).ToArray();
-            return U8(0xE3).U16(d.Length).Bytes(d);
-        }
-        public Wr EnvChange(int type, byte[] nv, byte[] ov)
-        {
-            var d = new Wr().U8(type).U8(nv.Length).Bytes(nv).U8(ov.Length).Bytes(ov).ToArray();
-            return U8(0xE3).U16(d.Length).Bytes(d);
-        }
+        public Wr EnvChange(int type, string nv, string ov) => Token(0xE3, new Wr().U8(type).BStr(nv).BStr(ov));
+        public Wr EnvChange(int type, byte[] nv, byte[] ov) => Token(0xE3, new Wr().U8(type).U8(nv.Length).Bytes(nv).U8(ov.Length).Bytes(ov));
+        // a token with a 2-byte length before its body
+        public Wr Token(int token, Wr body) { var d = body.ToArray(); return U8(token).U16(d.Length).Bytes(d); }
     }
 
     sealed class TypeInfo
@@ -267,7 +261,7 @@ namespace SqlServerStandIn
                     if (nul) { w.U8(0); break; }
                     long x = v is bool bb ? (bb ? 1 : 0) : Convert.ToInt64(v, ci);
                     w.U8(Len);
-                    for (int i = 0; i < Len; i++) w.U8((int)(x >> (8 * i)));
+                    w.Le(x, Len);
                     break;
                 case 0x68:
                     if (nul) w.U8(0); else w.U8(1).U8(ToBool(v) ? 1 : 0);
@@ -307,7 +301,7 @@ namespace SqlServerStandIn
                     w.U8(tl + (Type == 0x29 ? 0 : Type == 0x2A ? 3 : 5));
                     long ticks = at.TimeOfDay.Ticks;
                     for (int s = Scale; s < 7; s++) ticks /= 10;
-                    for (int i = 0; i < tl; i++) w.U8((int)(ticks >> (8 * i)));
+                    w.Le(ticks, tl);
                     if (Type != 0x29) WriteDate(w, at);
                     if (Type == 0x2B) w.U16(offset);
                     break;
@@ -333,7 +327,7 @@ namespace SqlServerStandIn
             }
         }
 
-        static void WriteDate(Wr w, DateTime d) { int days = (d.Date - DateTime.MinValue).Days; w.U8(days).U8(days >> 8).U8(days >> 16); }
+        static void WriteDate(Wr w, DateTime d) { int days = (d.Date - DateTime.MinValue).Days; w.Le(days, 3); }
         static bool ToBool(object v) => v is string s ? s == "1" || s.Equals("true", StringComparison.OrdinalIgnoreCase) : Convert.ToBoolean(v, CultureInfo.InvariantCulture);
         static DateTime ToDate(object v) => v is DateTime d ? d : v is DateTimeOffset o ? o.DateTime : DateTime.Parse(v.ToString(), CultureInfo.InvariantCulture);
         static string ToStr(object v) => v is DateTime d ? d.ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture)
