@@ -10,7 +10,6 @@ Public Class Check276
     Private ClaimStatusPassowrd As String
     Private ClaimStatusMessageType As String
     Private strExp As String = Nothing
-    Private _obj276 As New ClaimStatus()
 
     ''' <summary>
     ''' The credentials and message type are kept and passed unchanged on every send.

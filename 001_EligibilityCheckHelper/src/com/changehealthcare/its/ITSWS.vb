@@ -31,10 +31,10 @@ Namespace com.changehealthcare.its
         End Sub
     End Class
 
-    <System.Xml.Serialization.XmlType([Namespace]:="https://ITSWebService.emdeon.com/")>
+    ''' <summary>The ITSReturn of com.emdeon.its (ErrorCode, Response) under this namespace.</summary>
+    <System.Xml.Serialization.XmlType("ChangeHealthCareITSReturn", [Namespace]:="https://ITSWebService.emdeon.com/")>
     Public Class ITSReturn
-        Public Property ErrorCode As Integer
-        Public Property Response As String
+        Inherits com.emdeon.its.ITSReturn
     End Class
 
     Public Delegate Sub SendRequestCompletedEventHandler(ByVal sender As Object, ByVal e As SendRequestCompletedEventArgs)
