@@ -53,20 +53,14 @@ namespace ERAReader.BL
 
         #region ReadRemittanceAdvice
         /// <summary>
-        /// Splits the 835 text into remittance advices. Separators come from the ISA when the text
-        /// starts with one; a segregated response (ST..SE only) uses '~', '*' and ':'.
+        /// Splits the 835 text into remittance advices. A segregated response holds ST..SE only,
+        /// with '~', '*' and ':' as separators.
         /// </summary>
         public List<RemittanceAdvice> ReadRemittanceAdvice(string strERA)
         {
             List<RemittanceAdvice> lstERA = new List<RemittanceAdvice>();
             string text = strERA.TrimStart();
             char elementSep = '*', componentSep = ':', segmentTerm = '~';
-            if (text.StartsWith("ISA") && text.Length > 105)
-            {
-                elementSep = text[3];
-                componentSep = text[104];
-                segmentTerm = text[105];
-            }
 
             RemittanceAdvice era = null;
             ClaimPaymentInformation claim = null;
