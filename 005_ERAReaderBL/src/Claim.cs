@@ -1259,7 +1259,7 @@ namespace ERAReader.BL
                                         {
                                             NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
                                             c = new Client();
-                                            intClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(NPICode));
+                                            intClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
                                         }
                                         else
                                             intClientId = 0;
@@ -1411,7 +1411,7 @@ namespace ERAReader.BL
                                         {
                                             NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
                                             c = new Client();
-                                            intClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(NPICode));
+                                            intClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
                                         }
                                         else
                                             intClientId = 0;
@@ -1558,7 +1558,7 @@ namespace ERAReader.BL
                                             {
                                                 NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
                                                 c = new Client();
-                                                intClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(NPICode));
+                                                intClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
                                             }
                                             else
                                                 intClientId = 0;
@@ -1974,7 +1974,7 @@ namespace ERAReader.BL
                                 {
                                     HLLoop2NM1Num = CHECKNULL(arr[j], '*', 9);
                                     Client c = new Client();
-                                    ClaimClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2NM1Num));
+                                    ClaimClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(HLLoop2NM1Num));
                                 }
 
                                 // This fallback runs only while the client id is still 0, so an
@@ -1985,13 +1985,13 @@ namespace ERAReader.BL
                                     {
                                         HLLoop2TRNTaxID = CHECKNULL(arr[j], '*', 2);
                                         Client c = new Client();
-                                        ClaimClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
+                                        ClaimClientId = c.GetClientIdFromTaxid(DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
 
                                         if (ClaimClientId == 0)
-                                            ClaimClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
+                                            ClaimClientId = c.GetClientIdFromProviderSetting(DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
 
                                         if (ClaimClientId == 0)
-                                            ClaimClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
+                                            ClaimClientId = c.GetClientIdFromProviderInsranceSetting(DAL.Cryptography.Encrypt(HLLoop2TRNTaxID));
                                     }
                                 }
 
@@ -2264,32 +2264,32 @@ namespace ERAReader.BL
                                         // element 22, and finally from element 51 as an NPI. Each
                                         // value is encrypted before lookup, and each later source
                                         // is tried only while the id is still 0.
-                                        ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                        ClientId = c.GetClientIdFromTaxid(DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderSetting(DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderInsranceSetting(DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
                                         {
                                             REC = CHECKNULL(arr[j], '|', 22);
                                             c = new Client();
-                                            ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromTaxid(DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderSetting(DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderInsranceSetting(DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         if (ClientId == 0)
                                         {
                                             REC = CHECKNULL(arr[j], '|', 51);
                                             c = new Client();
-                                            ClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         ClaimInfo ci = new ClaimInfo();
@@ -2656,13 +2656,13 @@ namespace ERAReader.BL
                                     {
                                         String REC = CHECKNULL(arr[j], '|', 8);
                                         Client c = new Client();
-                                        ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                        ClientId = c.GetClientIdFromTaxid(DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderSetting(DAL.Cryptography.Encrypt(REC));
 
                                         if (ClientId == 0)
-                                            ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromProviderInsranceSetting(DAL.Cryptography.Encrypt(REC));
                                     }
 
                                     if (CHECKNULL(arr[j], '|', 0) == "CI")
@@ -2678,33 +2678,33 @@ namespace ERAReader.BL
                                         {
                                             String REC = CHECKNULL(arr[j], '|', 20);
                                             Client c = new Client();
-                                            ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromTaxid(DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderSetting(DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderInsranceSetting(DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         if (ClientId == 0)
                                         {
                                             String REC = CHECKNULL(arr[j], '|', 22);
                                             Client c = new Client();
-                                            ClientId = c.GetClientIdFromTaxid(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdFromTaxid(DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderSetting(DAL.Cryptography.Encrypt(REC));
 
                                             if (ClientId == 0)
-                                                ClientId = c.GetClientIdFromProviderInsranceSetting(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                                ClientId = c.GetClientIdFromProviderInsranceSetting(DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         if (ClientId == 0)
                                         {
                                             String REC = CHECKNULL(arr[j], '|', 51);
                                             Client c = new Client();
-                                            ClientId = c.GetClientIdNPI(global::ERAReader.DAL.Cryptography.Encrypt(REC));
+                                            ClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(REC));
                                         }
 
                                         ClaimInfo ci = new ClaimInfo();

@@ -38,7 +38,7 @@ namespace ERAReader.BL
             }
         }
 
-        public List<global::ERAReader.BO.PaySpan> GetPaySpanLoginDetails()
+        public List<BO.PaySpan> GetPaySpanLoginDetails()
         {
             using (IPaySpan objrpaDAL = new global::ERAReader.DAL.PaySpan())
             {
@@ -54,9 +54,9 @@ namespace ERAReader.BL
         public void GetFileFromPayspan()
         {
 
-            List<global::ERAReader.BO.PaySpan> paySpandetais = GetPaySpanLoginDetails();
+            List<BO.PaySpan> paySpandetais = GetPaySpanLoginDetails();
 
-            foreach (global::ERAReader.BO.PaySpan item in paySpandetais)
+            foreach (BO.PaySpan item in paySpandetais)
             {
                 try
                 {
@@ -80,7 +80,7 @@ namespace ERAReader.BL
         /// &lt;strPaySpanFileLocation&gt;&lt;AXClientCode&gt;/&lt;yyyy-MM-dd&gt;/, then records
         /// each one.
         /// </summary>
-        public void GetFileFrom_Payspan_ForClient(global::ERAReader.BO.PaySpan ObjPaySpan)
+        public void GetFileFrom_Payspan_ForClient(BO.PaySpan ObjPaySpan)
         {
 
             try
@@ -209,14 +209,14 @@ namespace ERAReader.BL
             return folder + name;
         }
 
-        public bool Is_PaySpanFile_Downloaded(global::ERAReader.BO.PaySpan obj)
+        public bool Is_PaySpanFile_Downloaded(BO.PaySpan obj)
         {
             using (IPaySpan objrpaDAL = new global::ERAReader.DAL.PaySpan())
             {
                 return objrpaDAL.Is_PaySpanFile_Downloaded(obj);
             }
         }
-        public void InsertdownloadedpayspanfileInfo(global::ERAReader.BO.PaySpan objBO)
+        public void InsertdownloadedpayspanfileInfo(BO.PaySpan objBO)
         {
             using (IPaySpan objIPaySpanDAL = new global::ERAReader.DAL.PaySpan())
             {
@@ -252,7 +252,7 @@ namespace ERAReader.BL
                 if (unereadFilese.Tables.Count > 0 && unereadFilese.Tables[0].Rows.Count > 0)
                 {
 
-                    List<global::ERAReader.BO.PaySpan> objPaySpanList = new List<global::ERAReader.BO.PaySpan>();
+                    List<BO.PaySpan> objPaySpanList = new List<BO.PaySpan>();
 
                     foreach (DataRow erafile in unereadFilese.Tables[0].Rows)
                     {
@@ -277,7 +277,7 @@ namespace ERAReader.BL
                                 _StreamReader.Close();
 
 
-                                global::ERAReader.BO.PaySpan objBO = new BO.PaySpan();
+                                BO.PaySpan objBO = new BO.PaySpan();
                                 objBO.IxtavioLoginId = this._IxtavioLoginId;
 
                                 objBO.ReadFile_Content = filecontent;

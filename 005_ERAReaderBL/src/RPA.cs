@@ -38,7 +38,7 @@ namespace ERAReader.BL
             }
         }
 
-        public global::ERAReader.BO.RPA GetRPALoginDetails()
+        public BO.RPA GetRPALoginDetails()
         {
             using (IRPA objrpaDAL = new global::ERAReader.DAL.RPA())
             {
@@ -54,7 +54,7 @@ namespace ERAReader.BL
         public void GetFileFromRPA()
         {
 
-            global::ERAReader.BO.RPA rpaLoginDetails = GetRPALoginDetails();
+            BO.RPA rpaLoginDetails = GetRPALoginDetails();
             try
             {
                 LogFunctionflow("Method :GetFileFromRPA() , Login To RPA -" + DateTime.Now.ToString());
@@ -83,7 +83,7 @@ namespace ERAReader.BL
 
                             // A fresh object is created per file, so strRPAFileLocation here is
                             // whatever BO.RPA sets by default, not a value from the login details.
-                            global::ERAReader.BO.RPA objRPA = new global::ERAReader.BO.RPA();
+                            BO.RPA objRPA = new BO.RPA();
                             objRPA.strCHouse = chouse;
                             objRPA.strFileName = file.Name;
 
@@ -176,14 +176,14 @@ namespace ERAReader.BL
             return folder + name;
         }
 
-        public bool Is_RPAFileDownloaded(global::ERAReader.BO.RPA obj)
+        public bool Is_RPAFileDownloaded(BO.RPA obj)
         {
             using (IRPA objrpaDAL = new global::ERAReader.DAL.RPA())
             {
                 return objrpaDAL.Is_RPAFileDownloaded(obj);
             }
         }
-        public void InsertdownloadedRPAfileInfo(global::ERAReader.BO.RPA objBO)
+        public void InsertdownloadedRPAfileInfo(BO.RPA objBO)
         {
             using (IRPA objIRPADAL = new global::ERAReader.DAL.RPA())
             {
@@ -218,7 +218,7 @@ namespace ERAReader.BL
                 if (unereadFilese.Tables.Count > 0 && unereadFilese.Tables[0].Rows.Count > 0)
                 {
 
-                    List<global::ERAReader.BO.RPA> objRPAList = new List<global::ERAReader.BO.RPA>();
+                    List<BO.RPA> objRPAList = new List<BO.RPA>();
 
                     foreach (DataRow erafile in unereadFilese.Tables[0].Rows)
                     {
@@ -242,7 +242,7 @@ namespace ERAReader.BL
                                 _StreamReader.Close();
 
 
-                                global::ERAReader.BO.RPA objBO = new BO.RPA();
+                                BO.RPA objBO = new BO.RPA();
                                 objBO.IxtavioLoginId = this._IxtavioLoginId;
 
                                 objBO.ReadFile_Content = filecontent;

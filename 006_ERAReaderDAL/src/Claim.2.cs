@@ -12,11 +12,11 @@ namespace ERAReader.DAL
     public partial class Claim : IClaim837, IDisposable
     {
         #region "Transaction-837"
-        public global::ERAReader.BO.Client GetHospitalLocation(global::ERAReader.BO.Claim clmClient)
+        public BO.Client GetHospitalLocation(BO.Claim clmClient)
         {
             using (SqlConnection conn = new SqlConnection(DBDataContext.ConnectionString))
             {
-                global::ERAReader.BO.Client oClient = null;
+                BO.Client oClient = null;
                 try
                 {
                     SqlCommand cmd = conn.CreateCommand();
@@ -33,7 +33,7 @@ namespace ERAReader.DAL
                     // empty Client.
                     if (objReader.Read())
                     {
-                        oClient = new global::ERAReader.BO.Client();
+                        oClient = new BO.Client();
                         // Name and NPI fall back to null, but the address parts fall back to "".
                         // Callers can therefore test for a missing name or NPI with a null check,
                         // while the address parts are always non-null.
@@ -76,11 +76,11 @@ namespace ERAReader.DAL
             throw new Exception("Error occured in " + segment + " function.", ex);
         }
 
-        public global::ERAReader.BO.Claim GetClaimDetail(decimal claimId, decimal clientId)
+        public BO.Claim GetClaimDetail(decimal claimId, decimal clientId)
         {
             using (SqlConnection conn = new SqlConnection(DBDataContext.ConnectionString))
             {
-                global::ERAReader.BO.Claim Claims = null;
+                BO.Claim Claims = null;
                 try
                 {
                     SqlCommand cmd = conn.CreateCommand();
@@ -115,11 +115,11 @@ namespace ERAReader.DAL
             }
         }
 
-        public global::ERAReader.BO.Patient GetPatient(decimal patientId)
+        public BO.Patient GetPatient(decimal patientId)
         {
             using (SqlConnection conn = new SqlConnection(DBDataContext.ConnectionString))
             {
-                global::ERAReader.BO.Patient oPatient = null;
+                BO.Patient oPatient = null;
                 try
                 {
                     SqlCommand cmd = conn.CreateCommand();
@@ -156,13 +156,13 @@ namespace ERAReader.DAL
         /// Primary_Insurance_Id) must be non-null, or Convert throws and the caller's handler
         /// rethrows.
         /// </summary>
-        private static global::ERAReader.BO.Claim LoadClaimInfo(SqlDataReader objReader)
+        private static BO.Claim LoadClaimInfo(SqlDataReader objReader)
         {
-            global::ERAReader.BO.Claim oClaim = new global::ERAReader.BO.Claim();
+            BO.Claim oClaim = new BO.Claim();
             // The appointment and provider objects are created up front so the hospitalization
             // dates and CLIA, authorization and tax id can be set on them below.
             oClaim.ClaimAppointment = new Appointment();
-            oClaim.ProviderClient = new global::ERAReader.BO.Client();
+            oClaim.ProviderClient = new BO.Client();
             oClaim.ChartNumber = (objReader["Chart_Number"] != DBNull.Value ? objReader["Chart_Number"].ToString() : null);
             // PatientID goes through Int64 before widening to decimal, so a fractional value would
             // be rounded to a whole number.
@@ -217,9 +217,9 @@ namespace ERAReader.DAL
         /// guard, so they must always be filled. Optional text fields become null and missing dates
         /// become null.
         /// </summary>
-        private static global::ERAReader.BO.Patient LoadPatientInfo(SqlDataReader objReader)
+        private static BO.Patient LoadPatientInfo(SqlDataReader objReader)
         {
-            global::ERAReader.BO.Patient oPatient = new global::ERAReader.BO.Patient();
+            BO.Patient oPatient = new BO.Patient();
             oPatient.ID = Convert.ToInt64(objReader["N_Patient_ID"]);
             oPatient.FirstName = (objReader["VC_First_Name"] != DBNull.Value ? objReader["VC_First_Name"].ToString() : null);
             oPatient.LastName = (objReader["VC_Last_Name"] != DBNull.Value ? objReader["VC_Last_Name"].ToString() : null);

@@ -13,7 +13,7 @@ namespace ERAReader.DAL
         /// Sets the status on each listed claim for this client; submitter, batch and billing
         /// fields change only when the status is Submitted. Claims not found are skipped.
         /// </summary>
-        public void UpdateClaimEntryStatus(ClaimCollection oClaims, global::ERAReader.BO.Common.ConstantsEnums.ClaimStatus c,
+        public void UpdateClaimEntryStatus(ClaimCollection oClaims, BO.Common.ConstantsEnums.ClaimStatus c,
                                             string userID, bool isResubmission, decimal clientId, decimal batchId)
         {
             tbl_Claim claim;
@@ -28,7 +28,7 @@ namespace ERAReader.DAL
                 if (claim != null)
                 {
                     claim.N_Status_ID = Convert.ToInt32(c);
-                    if (c == global::ERAReader.BO.Common.ConstantsEnums.ClaimStatus.Submitted)
+                    if (c == BO.Common.ConstantsEnums.ClaimStatus.Submitted)
                     {
                         // Resubmissions record the resubmitter and date separately, leaving the
                         // original submitter and submission date untouched.
@@ -97,7 +97,7 @@ namespace ERAReader.DAL
             }
         }
 
-        public void UpdateStatus(string ClaimId, global::ERAReader.BO.Common.ConstantsEnums.ClaimStatus c, decimal clientId)
+        public void UpdateStatus(string ClaimId, BO.Common.ConstantsEnums.ClaimStatus c, decimal clientId)
         {
             // Claims whose current status is 3, 15 or 10 are excluded, so their status is never
             // changed by this method.
@@ -185,7 +185,7 @@ namespace ERAReader.DAL
         }
 
 
-        public void UpdateEmdeonClaimStatus(decimal ClaimId, global::ERAReader.BO.Common.ConstantsEnums.ClaimStatus c, decimal clientId)
+        public void UpdateEmdeonClaimStatus(decimal ClaimId, BO.Common.ConstantsEnums.ClaimStatus c, decimal clientId)
         {
             // The status update is keyed only by detail id; clientId is not used in the lookup.
             tbl_Emdeon_837_Claims_detail oClient = _dataContext.tbl_Emdeon_837_Claims_details.Where(p => p.N_837Det_Id.Equals(Convert.ToDecimal(ClaimId))).SingleOrDefault();

@@ -169,10 +169,10 @@ namespace ERAReader.DAL
         /// </summary>
         /// <param name="providerId">provider user id</param>
         /// <returns></returns>
-        public global::ERAReader.BO.Provider GetProvider(decimal providerId, string medisoftCode)
+        public BO.Provider GetProvider(decimal providerId, string medisoftCode)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            global::ERAReader.BO.Provider objProvider = null;
+            BO.Provider objProvider = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -196,7 +196,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objProvider = new global::ERAReader.BO.Provider();
+                    objProvider = new BO.Provider();
                     // Names, tax id and NPI are stored encrypted and decrypted here. Middle name
                     // and address are read as plain text. A null column skips decryption and
                     // yields null.
@@ -236,10 +236,10 @@ namespace ERAReader.DAL
         /// Referring providers come from a different proc. Only first and last names, middle name
         /// and NPI are filled. Here the names are read as plain text and only the NPI is decrypted.
         /// </summary>
-        public global::ERAReader.BO.Provider GetReferringProvider(decimal providerId)
+        public BO.Provider GetReferringProvider(decimal providerId)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            global::ERAReader.BO.Provider objProvider = null;
+            BO.Provider objProvider = null;
 
             try
             {
@@ -254,7 +254,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objProvider = new global::ERAReader.BO.Provider();
+                    objProvider = new BO.Provider();
                     objProvider.FirstName = objReader["FirstName"] != DBNull.Value ? objReader["FirstName"].ToString() : null;
                     objProvider.LastName = objReader["LastName"] != DBNull.Value ? objReader["LastName"].ToString() : null;
                     objProvider.MiddleInitial = objReader["MiddleName"] != DBNull.Value ? objReader["MiddleName"].ToString() : "";
@@ -369,7 +369,7 @@ namespace ERAReader.DAL
         private string GetSpecialityCode(string sSpecTaxonomy, string sSpecType)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            global::ERAReader.BO.Provider objProvider = null;
+            BO.Provider objProvider = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -388,7 +388,7 @@ namespace ERAReader.DAL
                 if (objReader.Read())
                 {
                     // A Provider is used only as a holder for the code read from the first row.
-                    objProvider = new global::ERAReader.BO.Provider();
+                    objProvider = new BO.Provider();
 
                     objProvider.SpecialityCode = objReader["VC_Sp_Code"] != DBNull.Value ? objReader["VC_Sp_Code"].ToString() : "";
 
@@ -422,10 +422,10 @@ namespace ERAReader.DAL
         /// </summary>
         /// <param name="providerId">provider user id</param>
         /// <returns></returns>
-        public global::ERAReader.BO.Provider GetReferringProvider(decimal providerId, string medisoftCode)
+        public BO.Provider GetReferringProvider(decimal providerId, string medisoftCode)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            global::ERAReader.BO.Provider objProvider = null;
+            BO.Provider objProvider = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -449,7 +449,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objProvider = new global::ERAReader.BO.Provider();
+                    objProvider = new BO.Provider();
                     objProvider.FirstName = objReader["VC_First_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_First_Name"].ToString()) : null;
                     objProvider.LastName = objReader["VC_Last_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_Last_Name"].ToString()) : null;
                     objProvider.Address1 = objReader["VC_Address_1"] != DBNull.Value ? objReader["VC_Address_1"].ToString() : "";
@@ -639,10 +639,10 @@ namespace ERAReader.DAL
         /// The billing clinic is keyed by clmClient.ClientId, so clmClient must not be null. Only
         /// the first row is used. Errors go to HandleException, and null is returned.
         /// </summary>
-        public global::ERAReader.BO.Client GetClient(global::ERAReader.BO.Claim clmClient)
+        public BO.Client GetClient(global::ERAReader.BO.Claim clmClient)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            global::ERAReader.BO.Client objClient = null;
+            BO.Client objClient = null;
 
             try
             {
@@ -658,7 +658,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objClient = new global::ERAReader.BO.Client();
+                    objClient = new BO.Client();
                     // Client name and NPI are decrypted. Address fields are read as plain text.
                     objClient.ClientName = objReader["VC_Client_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_Client_Name"].ToString()) : null;
                     objClient.Address1 = objReader["VC_Address_1"] != DBNull.Value ? objReader["VC_Address_1"].ToString() : "";
@@ -700,10 +700,10 @@ namespace ERAReader.DAL
         /// </summary>
         /// <param name="clmClient">claim holding the facility id</param>
         /// <returns></returns>
-        public global::ERAReader.BO.Client GetServiceFacilityLocation(global::ERAReader.BO.Claim clmClient)
+        public BO.Client GetServiceFacilityLocation(global::ERAReader.BO.Claim clmClient)
         {
             SqlConnection objDbConnection = new SqlConnection(DBDataContext.ConnectionString);
-            global::ERAReader.BO.Client objClient = null;
+            BO.Client objClient = null;
             try
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
@@ -717,7 +717,7 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 if (objReader.Read())
                 {
-                    objClient = new global::ERAReader.BO.Client();
+                    objClient = new BO.Client();
                     // Same field mapping as GetClient, except for tax id, CLIA and authorization
                     // number, which are not filled for a service location.
                     objClient.ClientName = objReader["VC_Client_Name"] != DBNull.Value ? Cryptography.Decrypt(objReader["VC_Client_Name"].ToString()) : null;

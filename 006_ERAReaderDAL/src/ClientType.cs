@@ -97,18 +97,18 @@ namespace ERAReader.DAL
             }            
         }
 
-        public IList<global::ERAReader.BO.ClientType> GetClientProviderInfo(decimal clientID)
+        public IList<BO.ClientType> GetClientProviderInfo(decimal clientID)
         {
             // Yields an empty list when no client matches the ID; duplicate IDs give one entry
             // each.
-            var clientRules = _dataContext.tbl_In_Clients.Where(x => x.N_Client_ID.Equals(clientID)).Select(c => new global::ERAReader.BO.ClientType()
+            var clientRules = _dataContext.tbl_In_Clients.Where(x => x.N_Client_ID.Equals(clientID)).Select(c => new BO.ClientType()
             {
                 Taxonomy = c.VC_Speciality_Taxonomy,
                 zip = c.VC_Zip_Code
             });
 
             // ToList runs the query now, while the data context is still alive.
-            return clientRules.ToList<global::ERAReader.BO.ClientType>();
+            return clientRules.ToList<BO.ClientType>();
         }
     }
 }

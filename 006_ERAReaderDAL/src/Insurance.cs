@@ -201,7 +201,7 @@ namespace ERAReader.DAL
             {
                 id = ((from p in _dataContext.tbl_271s select p.N_ID).Max()) + 1;
             }
-            global::ERAReader.DAL.DataAccess.tbl_271 tbl = new DataAccess.tbl_271();
+            DAL.DataAccess.tbl_271 tbl = new DataAccess.tbl_271();
             tbl.N_ID = id;
             tbl.N_Patient_IDF = objIns.PatientID;
             tbl.N_Client_IDF = clientID;

@@ -11,7 +11,7 @@ namespace ERAReader.DAL
     {
         #region Methods
         #region Public Methods
-        public global::ERAReader.BO.PatientCreditCardDetail GetCreditCard(decimal Id)
+        public BO.PatientCreditCardDetail GetCreditCard(decimal Id)
         {
             var cardDetail = _dataContext.tbl_Patient_Credit_Card_Details.Where(c => c.N_Patient_ID.Equals(Id)).Select(c => new BO.PatientCreditCardDetail() 
             { 
@@ -28,7 +28,7 @@ namespace ERAReader.DAL
         }
 
 
-        public global::ERAReader.BO.Patient GetPatientInformation(string pInsurance, string pPolicyNumber, DateTime pDob) 
+        public BO.Patient GetPatientInformation(string pInsurance, string pPolicyNumber, DateTime pDob) 
         {
             var insurance = _dataContext.tbl_Insurances.Where(p => p.VC_Insurance_Company_Name.Equals(pInsurance)).ToList().FirstOrDefault();
             // Any exception in this block, not only a missing insurer, falls back to matching on
@@ -92,7 +92,7 @@ namespace ERAReader.DAL
             }            
         }
 
-        public IList<global::ERAReader.BO.PatientEmergencyContact> GetPatientEmergencyContacts(decimal pPatientID)
+        public IList<BO.PatientEmergencyContact> GetPatientEmergencyContacts(decimal pPatientID)
         {                            
             // Highest ID first. An empty list is returned when the patient has no contacts.
             var pec = _dataContext.tbl_Patient_Emergency_Contact_Persons.Where(a=>a.N_Patient_IDF.Equals(pPatientID))
@@ -108,7 +108,7 @@ namespace ERAReader.DAL
         /// Active patients of the client with the same last name, first name and birth date,
         /// leaving out the patient PID (0 leaves out none).
         /// </summary>
-        public IList<global::ERAReader.BO.Patient> GetPatientInformationByName(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, decimal PID = 0)
+        public IList<BO.Patient> GetPatientInformationByName(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, decimal PID = 0)
         {
             return Converters.PatientConverter.ToModel(SamePatients(pClientID, pLastName, pFirstName, pDOB, PID));
         }
@@ -116,7 +116,7 @@ namespace ERAReader.DAL
         /// <summary>
         /// As GetPatientInformationByName, also matching the first address line.
         /// </summary>
-        public IList<global::ERAReader.BO.Patient> GetPatientInformationByAddress(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, string Address, decimal PID = 0)
+        public IList<BO.Patient> GetPatientInformationByAddress(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, string Address, decimal PID = 0)
         {
             return Converters.PatientConverter.ToModel(SamePatients(pClientID, pLastName, pFirstName, pDOB, PID).Where(p => p.VC_Address_1.Equals(Address)));
         }
@@ -124,7 +124,7 @@ namespace ERAReader.DAL
         /// <summary>
         /// As GetPatientInformationByName, also matching both address lines.
         /// </summary>
-        public IList<global::ERAReader.BO.Patient> GetPatientInformationByNameConvertPatient(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, string Address1, string Address2, decimal PID = 0)
+        public IList<BO.Patient> GetPatientInformationByNameConvertPatient(decimal pClientID, string pLastName, string pFirstName, DateTime pDOB, string Address1, string Address2, decimal PID = 0)
         {
             return Converters.PatientConverter.ToModel(SamePatients(pClientID, pLastName, pFirstName, pDOB, PID).Where(p => p.VC_Address_1.Equals(Address1) && p.VC_Address_2.Equals(Address2)));
         }

@@ -95,7 +95,7 @@ namespace ERAReader.DAL
                     if (pPatient.EmergencyContact != null)
                     {
 
-                        global::ERAReader.BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
+                        BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
                         objPatientEmerg.Phone = pPatient.EmergencyContact;
                         SavePatientEmergencyContact(PatientID, objPatientEmerg);
                     }
@@ -290,7 +290,7 @@ namespace ERAReader.DAL
                     // " trims to length 0 and is skipped.
                     if (pPatient.EmergencyContact != null && pPatient.EmergencyContact.Trim().Length > 0)
                     {
-                        global::ERAReader.BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
+                        BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
                         objPatientEmerg.Phone = pPatient.EmergencyContact;
                         SavePatientEmergencyContact(PatientID, objPatientEmerg);
                     }
@@ -517,7 +517,7 @@ namespace ERAReader.DAL
                     // Skips a null or blank emergency phone, the same as in PAT.
                     if (pPatient.EmergencyContact != null && pPatient.EmergencyContact.Trim().Length > 0)
                     {
-                        global::ERAReader.BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
+                        BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
                         objPatientEmerg.Phone = pPatient.EmergencyContact;
                         SavePatientEmergencyContact(PatientID, objPatientEmerg);
                     }
@@ -597,7 +597,7 @@ namespace ERAReader.DAL
                     if (pPatient.EmergencyContact != null)
                     {
 
-                        global::ERAReader.BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
+                        BO.PatientEmergencyContact objPatientEmerg = new BO.PatientEmergencyContact();
                         objPatientEmerg.Phone = pPatient.EmergencyContact;
                         SavePatientEmergencyContact(PatientID, objPatientEmerg);
                     }

@@ -10,7 +10,7 @@ namespace ERAReader.DAL
     {
         #region IPatient Members
 
-        public void UpdatePatientInsuranceInfo(global::ERAReader.BO.Patient pPatient)
+        public void UpdatePatientInsuranceInfo(BO.Patient pPatient)
         {
             // InsuranceType is compared exactly here ("Primary", "Secondary", "Tertiary"), unlike
             // the case-insensitive match in the query.
@@ -86,7 +86,7 @@ namespace ERAReader.DAL
             #endregion
         }
 
-        public decimal InsertPatientInsuranceInfo(global::ERAReader.BO.Patient pPatient)
+        public decimal InsertPatientInsuranceInfo(BO.Patient pPatient)
         {
             try
             {
@@ -138,7 +138,7 @@ namespace ERAReader.DAL
             }
         }
 
-        public void UpdateRelationShipInInsurance(global::ERAReader.BO.Patient pPatient)
+        public void UpdateRelationShipInInsurance(BO.Patient pPatient)
         {
             // The row must both belong to this dependant and match PatientInsuranceInfoID, and be
             // active and undeleted; otherwise nothing is changed.
@@ -159,7 +159,7 @@ namespace ERAReader.DAL
             _dataContext.SubmitChanges();
         }
 
-        public void UpdateInsuranceForInsuranceDetails(global::ERAReader.BO.Patient pPatient)
+        public void UpdateInsuranceForInsuranceDetails(BO.Patient pPatient)
         {
             tbl_Patient_Insurance_Info _tbl_PatientInsurance = _dataContext.tbl_Patient_Insurance_Infos.Where(p => p.N_Dependant_IDF.Equals(pPatient.ID) && p.B_InActive == false && p.B_Is_Deleted == false && p.N_INS_ID == pPatient.PatientInsuranceInfoID).SingleOrDefault();
             if (_tbl_PatientInsurance != null)
@@ -192,9 +192,9 @@ namespace ERAReader.DAL
 
             // Only active, undeleted patients of the given client are matched, and chart numbers
             // are compared exactly.
-            IQueryable<global::ERAReader.BO.Patient> v_Patient = (from a in _dataContext.tbl_Patients
+            IQueryable<BO.Patient> v_Patient = (from a in _dataContext.tbl_Patients
                                                 where a.N_Client_IDF.Equals(ClientId) && a.VC_Chart_Number.Equals(sChartNo) && a.B_Is_Deleted == false && a.B_Is_InActive == false
-                                                select new global::ERAReader.BO.Patient()
+                                                select new BO.Patient()
                                                 {
                                                     ID = a.N_Patient_ID
 

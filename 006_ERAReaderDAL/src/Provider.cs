@@ -36,9 +36,9 @@ namespace ERAReader.DAL
         /// </summary>
         /// <param name="ClientID"></param>
         /// <returns></returns>
-        public IList<global::ERAReader.BO.Provider> GetAssignedProvider(string ClientID)
+        public IList<BO.Provider> GetAssignedProvider(string ClientID)
         {
-            IList<global::ERAReader.BO.Provider> providerIList = new List<global::ERAReader.BO.Provider>();
+            IList<BO.Provider> providerIList = new List<BO.Provider>();
             // An empty ClientID returns providers of every client, while a non-empty value is
             // converted to a decimal and matched to one client.
             if(ClientID == "")
@@ -46,7 +46,7 @@ namespace ERAReader.DAL
                 // The inner join drops any provider whose client id has no matching client row.
                 providerIList = (from p in _dataContext.tbl_In_Client_Providers join cl in _dataContext.tbl_In_Clients
                                      on p.N_Client_IDF equals cl.N_Client_ID
-                                 select new global::ERAReader.BO.Provider
+                                 select new BO.Provider
                                  {
                                      ID = p.N_PRO_ID,
                                      ClientID = p.N_Client_IDF,
@@ -60,7 +60,7 @@ namespace ERAReader.DAL
                                      AX_ClientID = cl.VC_AX_Client_ID,
                                      Code = p.VC_Code == null ? "":p.VC_Code,
                                      CLIANum = cl.VC_CLIA,
-                                 }).ToList<global::ERAReader.BO.Provider>();
+                                 }).ToList<BO.Provider>();
             }
             else
             {
@@ -70,7 +70,7 @@ namespace ERAReader.DAL
                                  join cl in _dataContext.tbl_In_Clients
                                  on p.N_Client_IDF equals cl.N_Client_ID
                                  where p.N_Client_IDF.Equals(Convert.ToDecimal(ClientID))
-                                 select new global::ERAReader.BO.Provider
+                                 select new BO.Provider
                               {
                                   ID = p.N_PRO_ID,
                                   ClientID = p.N_Client_IDF,
@@ -85,15 +85,15 @@ namespace ERAReader.DAL
                                   IsDefault = p.IsDefault,
                                   Code = p.VC_Code == null ? "":p.VC_Code,
                                   CLIANum = cl.VC_CLIA,
-                              }).ToList<global::ERAReader.BO.Provider>();
+                              }).ToList<BO.Provider>();
             }
 
             return providerIList;
         }
 
-        public IList<global::ERAReader.BO.Provider> GetFilteredAssignedProviders(string ClientID, string term, string type)
+        public IList<BO.Provider> GetFilteredAssignedProviders(string ClientID, string term, string type)
         {
-            IList<global::ERAReader.BO.Provider> providerIList = new List<global::ERAReader.BO.Provider>();
+            IList<BO.Provider> providerIList = new List<BO.Provider>();
             // Rows whose first or last name starts with term are kept; type is never read here.
             providerIList = ProviderConverter.ToModel
                             (
@@ -102,13 +102,13 @@ namespace ERAReader.DAL
             return providerIList;
         }
 
-        public global::ERAReader.BO.Provider GetProviderById(string ProviderID)
+        public BO.Provider GetProviderById(string ProviderID)
         {
             IQueryable<tbl_In_Client_Provider> providers = _dataContext.tbl_In_Client_Providers.Where(p => p.N_PRO_ID.Equals(ProviderID));
             // Only identity and name fields are filled; dates, credentials and client details stay
             // unset.
-            IQueryable<global::ERAReader.BO.Provider> provider = (from p in providers
-                                                         select new global::ERAReader.BO.Provider
+            IQueryable<BO.Provider> provider = (from p in providers
+                                                         select new BO.Provider
                                                          {
                                                              ID = p.N_PRO_ID,
                                                              ClientID = p.N_Client_IDF,
@@ -120,27 +120,27 @@ namespace ERAReader.DAL
                                                          });
             // The query runs when ToList is called, and FirstOrDefault then returns null when no
             // provider has this id.
-            return provider.ToList().FirstOrDefault<global::ERAReader.BO.Provider>();
+            return provider.ToList().FirstOrDefault<BO.Provider>();
         }
 
         /// <summary>
         /// Get Referring Provider by Id
         /// </summary>
         /// <returns></returns>
-        public global::ERAReader.BO.Provider GetRefProviderById(string refProviderID)
+        public BO.Provider GetRefProviderById(string refProviderID)
         {
             IQueryable<tbl_In_Client_ReferringProvider> refProvider = _dataContext.tbl_In_Client_ReferringProviders.Where(p => p.ID.Equals(refProviderID));
             // Only the name fields are mapped, and Name has no code suffix, unlike assigned
             // providers.
-            IQueryable<global::ERAReader.BO.Provider> provider = (from p in refProvider
-                                                          select new global::ERAReader.BO.Provider
+            IQueryable<BO.Provider> provider = (from p in refProvider
+                                                          select new BO.Provider
                                                           {
                                                               FirstName = p.FirstName,
                                                               LastName = p.LastName,
                                                               Name = p.LastName + ", " + p.FirstName,
                                                           });
             // Returns null when no referring provider has this id.
-            return provider.ToList().FirstOrDefault<global::ERAReader.BO.Provider>();
+            return provider.ToList().FirstOrDefault<BO.Provider>();
 
         }
 
@@ -148,9 +148,9 @@ namespace ERAReader.DAL
         /// Get list of Referring Providers
         /// </summary>
         /// <returns></returns>
-        public IList<global::ERAReader.BO.Provider> GetReferringProvider()
+        public IList<BO.Provider> GetReferringProvider()
         {
-            IList<global::ERAReader.BO.Provider> providerIList = new List<global::ERAReader.BO.Provider>();
+            IList<BO.Provider> providerIList = new List<BO.Provider>();
             // The converter is given the whole data context and decides which referring providers
             // to return.
             providerIList = ProviderConverter.ToModel(_dataContext);
