@@ -56,22 +56,25 @@ END//
 -- client's queued deletions up to DeletionDate as done.
 CREATE OR REPLACE PROCEDURE prc_DeleteMigration_Client(IN ClientId INT, IN DeletionDate DATETIME, IN IsPartial BOOLEAN)
 BEGIN
-  DELETE FROM tbl_migration_primary_type WHERE N_Patient_ID IN (SELECT p.N_Patient_ID FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
-  DELETE FROM tbl_migration_Secondary_type WHERE N_Patient_ID IN (SELECT p.N_Patient_ID FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
-  DELETE FROM tbl_migration_Tertiary_type WHERE N_Patient_ID IN (SELECT p.N_Patient_ID FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
-  DELETE FROM tbl_migration WHERE Chart_Number IN (SELECT p.VC_Chart_Number FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
-  DELETE FROM tbl_Migration_Copy WHERE Chart_Number IN (SELECT p.VC_Chart_Number FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
-  DELETE FROM tbl_Migration_Copy_P WHERE Chart_Number IN (SELECT p.VC_Chart_Number FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
-  DELETE FROM tbl_Migration_Copy_P_Relation_Case_Num WHERE Chart_Number IN (SELECT p.VC_Chart_Number FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
-  DELETE FROM tbl_Migration_Copy_T WHERE Chart_Number IN (SELECT p.VC_Chart_Number FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
+  CREATE OR REPLACE TEMPORARY TABLE tmp_DeleteMigration_Patients
+    SELECT p.N_Patient_ID, p.VC_Chart_Number FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId;
+  DELETE FROM tbl_migration_primary_type WHERE N_Patient_ID IN (SELECT t.N_Patient_ID FROM tmp_DeleteMigration_Patients t);
+  DELETE FROM tbl_migration_Secondary_type WHERE N_Patient_ID IN (SELECT t.N_Patient_ID FROM tmp_DeleteMigration_Patients t);
+  DELETE FROM tbl_migration_Tertiary_type WHERE N_Patient_ID IN (SELECT t.N_Patient_ID FROM tmp_DeleteMigration_Patients t);
+  DELETE FROM tbl_migration WHERE Chart_Number IN (SELECT t.VC_Chart_Number FROM tmp_DeleteMigration_Patients t);
+  DELETE FROM tbl_Migration_Copy WHERE Chart_Number IN (SELECT t.VC_Chart_Number FROM tmp_DeleteMigration_Patients t);
+  DELETE FROM tbl_Migration_Copy_P WHERE Chart_Number IN (SELECT t.VC_Chart_Number FROM tmp_DeleteMigration_Patients t);
+  DELETE FROM tbl_Migration_Copy_P_Relation_Case_Num WHERE Chart_Number IN (SELECT t.VC_Chart_Number FROM tmp_DeleteMigration_Patients t);
+  DELETE FROM tbl_Migration_Copy_T WHERE Chart_Number IN (SELECT t.VC_Chart_Number FROM tmp_DeleteMigration_Patients t);
   DELETE s FROM tbl_Migration_Summary s WHERE s.ClientID = ClientId;
   DELETE m FROM tbl_Medi_Phy m WHERE m.ClientID = ClientId AND m.MigrationDate IS NOT NULL;
   IF IFNULL(IsPartial, 0) = 0 THEN
     DELETE c FROM tbl_Claims c WHERE c.ClientID = ClientId AND c.MigrationDate IS NOT NULL;
     DELETE i FROM tbl_Patient_Insurance_Info i WHERE i.SDT_Migration_Date IS NOT NULL
-      AND i.N_Patient_IDF IN (SELECT p.N_Patient_ID FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId);
+      AND i.N_Patient_IDF IN (SELECT t.N_Patient_ID FROM tmp_DeleteMigration_Patients t);
     DELETE p FROM tbl_Patient p WHERE p.N_Client_IDF = ClientId AND p.SDT_Migration_Date IS NOT NULL;
   END IF;
+  DROP TEMPORARY TABLE tmp_DeleteMigration_Patients;
   UPDATE tbl_Deleted_Clients d SET d.B_Is_Deleted = 1
   WHERE d.N_Client_ID = ClientId AND d.SDT_Deletion_Date <= DeletionDate AND IFNULL(d.B_Is_Deleted, 0) = 0;
 END//

@@ -44,20 +44,8 @@ CREATE TABLE IF NOT EXISTS tbl_CH_ClaimStates (
 
 -- The type of the table-valued @CHClaimStatusDetails: GetClaimsTableType's columns in its order
 -- (matched by position); always empty (db/README.md).
-CREATE TABLE IF NOT EXISTS prc_Update_CH_ClaimStates_CHClaimStatusDetails (
-  ID INT NULL,
-  VC_FileName VARCHAR(255) NULL,
-  N_ClaimNumber BIGINT NULL,
-  VC_ClaimStatus VARCHAR(20) NULL,
-  VC_RejectionReason LONGTEXT NULL,
-  VC_ClearingHouse VARCHAR(20) NULL,
-  ClientID DECIMAL(18,0) NULL,
-  FilePath VARCHAR(500) NULL,
-  RPA_ICNNumber VARCHAR(50) NULL,
-  ProcesseddDate VARCHAR(50) NULL,
-  CH_TracerID VARCHAR(50) NULL,
-  PatientControlNumber VARCHAR(50) NULL
-);
+CREATE OR REPLACE TABLE prc_Update_CH_ClaimStates_CHClaimStatusDetails SELECT * FROM tbl_CH_ClaimStates LIMIT 0;
+ALTER TABLE prc_Update_CH_ClaimStates_CHClaimStatusDetails CHANGE N_ID ID INT NULL, DROP SDT_CreatedOn;
 
 DELIMITER //
 -- A row when the file was downloaded before (both clearing houses; RPA passes its folder too).

@@ -40,29 +40,21 @@ CREATE TABLE IF NOT EXISTS prc_InsertAcceptedClaim_Rejections LIKE prc_InsertRej
 DELIMITER //
 -- Unread segregated reports of one kind (the Read_* methods read vc_response and n_seg_id; RPT-53
 -- also the batch and claim the segregation tied it to).
-CREATE OR REPLACE PROCEDURE prc_Get_RPT52_X12()
+CREATE OR REPLACE PROCEDURE prc_Get_RPT_Unread(IN ResponseType VARCHAR(20))
 BEGIN
   SELECT N_Seg_Id AS n_seg_id, VC_Response AS vc_response FROM tbl_Emdeon_Segregated_Responses
-  WHERE VC_Response_Type = 'RPT-52' AND IFNULL(B_Read_Status, 0) = 0 ORDER BY N_Seg_Id;
+  WHERE VC_Response_Type = ResponseType AND IFNULL(B_Read_Status, 0) = 0 ORDER BY N_Seg_Id;
 END//
+
+CREATE OR REPLACE PROCEDURE prc_Get_RPT52_X12() CALL prc_Get_RPT_Unread('RPT-52')//
+CREATE OR REPLACE PROCEDURE prc_Get_RPT05_MRF() CALL prc_Get_RPT_Unread('RPT-05')//
+CREATE OR REPLACE PROCEDURE prc_Get_RPT11_MRF() CALL prc_Get_RPT_Unread('RPT-11')//
 
 CREATE OR REPLACE PROCEDURE prc_Get_RPT53_X12()
 BEGIN
   SELECT N_Seg_Id AS n_seg_id, VC_Response AS vc_response, N_837Cl_Idf, IFNULL(N_837Det_Idf, 0) AS N_837Det_Idf
   FROM tbl_Emdeon_Segregated_Responses
   WHERE VC_Response_Type = 'RPT-53' AND IFNULL(B_Read_Status, 0) = 0 ORDER BY N_Seg_Id;
-END//
-
-CREATE OR REPLACE PROCEDURE prc_Get_RPT05_MRF()
-BEGIN
-  SELECT N_Seg_Id AS n_seg_id, VC_Response AS vc_response FROM tbl_Emdeon_Segregated_Responses
-  WHERE VC_Response_Type = 'RPT-05' AND IFNULL(B_Read_Status, 0) = 0 ORDER BY N_Seg_Id;
-END//
-
-CREATE OR REPLACE PROCEDURE prc_Get_RPT11_MRF()
-BEGIN
-  SELECT N_Seg_Id AS n_seg_id, VC_Response AS vc_response FROM tbl_Emdeon_Segregated_Responses
-  WHERE VC_Response_Type = 'RPT-11' AND IFNULL(B_Read_Status, 0) = 0 ORDER BY N_Seg_Id;
 END//
 
 -- The statuses read from one kind of report (@Claims). Rows whose claim was not found (ids 0)
@@ -130,6 +122,18 @@ BEGIN
   CALL prc_GetEMDEONByReportType('RPT-11');
 END//
 
+-- Old readers: the claims (tbl_Claims) of the 837 claims in @Rejections get status prmStatus,
+-- unless their status is 3, 15 or 10.
+CREATE OR REPLACE PROCEDURE prc_Claims_Status_From_Rejections(IN prmStatus INT)
+BEGIN
+  UPDATE tbl_Claims c
+  JOIN tbl_Emdeon_837_Claims_details d ON CAST(c.Claim_Number AS CHAR) = d.VC_Claim_Ixtavio_Id
+  JOIN tbl_Emdeon_837_Claims h ON h.N_837Cl_Id = d.N_837_Idf AND h.ClientId = c.ClientID
+  JOIN Rejections t ON t.ClaimSubmissionNo = d.N_837Det_Id
+  SET c.N_Status_ID = prmStatus
+  WHERE IFNULL(c.N_Status_ID, 0) NOT IN (3, 15, 10);
+END//
+
 -- Old readers' acceptances (RPT-53, STC category A2): the payer accepted the claim (by its claim
 -- number, the 837 detail id).
 CREATE OR REPLACE PROCEDURE prc_InsertAcceptedClaim()
@@ -137,12 +141,7 @@ BEGIN
   UPDATE tbl_Emdeon_837_Claims_details d JOIN Rejections t ON t.ClaimSubmissionNo = d.N_837Det_Id
   SET d.N_Status = 9, d.B_277CA_RPT53_Claim_Status = 1, d.VC_Payer_Status_Category_Code = 'A2';
 
-  UPDATE tbl_Claims c
-  JOIN tbl_Emdeon_837_Claims_details d ON CAST(c.Claim_Number AS CHAR) = d.VC_Claim_Ixtavio_Id
-  JOIN tbl_Emdeon_837_Claims h ON h.N_837Cl_Id = d.N_837_Idf AND h.ClientId = c.ClientID
-  JOIN Rejections t ON t.ClaimSubmissionNo = d.N_837Det_Id
-  SET c.N_Status_ID = 9
-  WHERE IFNULL(c.N_Status_ID, 0) NOT IN (3, 15, 10);
+  CALL prc_Claims_Status_From_Rejections(9);
 END//
 
 -- Old readers' rejections (RPT-11 by the payer, RPT-05 by the clearinghouse): the message goes to
@@ -162,11 +161,6 @@ BEGIN
   WHERE NOT EXISTS (SELECT 1 FROM tbl_Emdeon_ClaimDetail_ErrorLog e WHERE e.N_ClaimDet_Idf = d.N_837Det_Id
     AND e.VC_ReportType = t.VC_Report_Type AND e.VC_Error <=> t.RejectionMessage);
 
-  UPDATE tbl_Claims c
-  JOIN tbl_Emdeon_837_Claims_details d ON CAST(c.Claim_Number AS CHAR) = d.VC_Claim_Ixtavio_Id
-  JOIN tbl_Emdeon_837_Claims h ON h.N_837Cl_Id = d.N_837_Idf AND h.ClientId = c.ClientID
-  JOIN Rejections t ON t.ClaimSubmissionNo = d.N_837Det_Id
-  SET c.N_Status_ID = 5
-  WHERE IFNULL(c.N_Status_ID, 0) NOT IN (3, 15, 10);
+  CALL prc_Claims_Status_From_Rejections(5);
 END//
 DELIMITER ;

@@ -62,8 +62,7 @@ BEGIN
   CALL prc_Xml_Rows('tbl_Patient_Emergency_Contact_Person', 'N_Patient_IDF', pid, NULL, NULL, sEmg, mEmg, dEmg);
   CALL prc_Xml_Rows('tbl_Patient_Employer_Details', 'N_Patient_IDF', pid, NULL, NULL, sEmp, mEmp, dEmp);
   CALL prc_Xml_Rows('tbl_Patient_Other_Provider_Info', 'N_Patient_IDF', pid, NULL, NULL, sOth, mOth, dOth);
-  CALL prc_Xml_Rows('tbl_Patient_Insurance_Info', 'N_Patient_IDF', pid, 'SDT_Modified_ON,B_Is_Deleted,B_InActive',
-    'NOW(3),0,0', sIns, mIns, dIns);
+  CALL prc_I_tbl_Patient_Insurance_Info(pid, sIns, mIns, dIns);
 END//
 
 -- UpdateApps: the insurance copied onto the patient's appointments (tbl_Appointments_Patient_
@@ -188,8 +187,7 @@ END//
 CREATE OR REPLACE PROCEDURE prc_U_Patient_Insurance(IN xmlSchemaInsurance VARCHAR(8000), IN xmlMapInsurance INT,
   IN xmlDocInsurance LONGTEXT, IN UpdateApps BOOLEAN)
 BEGIN
-  CALL prc_Xml_Rows('tbl_Patient_Insurance_Info', 'N_Patient_IDF', NULL, 'SDT_Modified_ON,B_Is_Deleted,B_InActive',
-    'NOW(3),0,0', xmlSchemaInsurance, xmlMapInsurance, xmlDocInsurance);
+  CALL prc_I_tbl_Patient_Insurance_Info(NULL, xmlSchemaInsurance, xmlMapInsurance, xmlDocInsurance);
   IF UpdateApps THEN CALL prc_Update_Apps_Insurance(NULL); END IF;
 END//
 
@@ -484,29 +482,37 @@ BEGIN
   DELETE FROM tbl_271_EB;
 END//
 
--- Insurance.Get271EB: the user's staged EB rows with the meaning of EB01 (tbl_EB_Master), of the
--- first EB03 service type (tbl_Service_Master) and of the III industry code (tbl_Industry_Codes);
--- Type, unless empty or 'ALL', keeps the rows whose EB03 holds that service type.
+DELIMITER ;
+
+-- The staged EB rows with the meaning of EB01 (tbl_EB_Master) and of the first EB03 service type
+-- (tbl_Service_Master), EB07 (the amount) as a number; Get271EB and Get271EB01 share them.
+CREATE OR REPLACE VIEW vw_271_EB AS
+SELECT (SELECT m.VC_EB_Type FROM tbl_EB_Master m WHERE m.VC_EB_Code = e.EB_01 LIMIT 1) AS VC_EB_Type,
+  (SELECT m.VC_Service_Type FROM tbl_Service_Master m WHERE m.VC_Service_Code = SUBSTRING_INDEX(e.EB_03, '^', 1) LIMIT 1) AS VC_Service_Type,
+  e.N_ID, e.EB_01, e.EB_02, e.EB_03, e.EB_04, e.EB_05, e.EB_06, CAST(e.EB_07 AS DECIMAL(12,2)) AS EB_07, e.EB_08, e.EB_09,
+  e.EB_10, e.EB_11, e.EB_12, e.EB_13, e.REF_01, e.REF_02, e.REF_03, e.DTP_01, e.DTP_02, e.DTP_03, e.MSG_01, e.III_01, e.III_02,
+  e.VC_User_ID
+FROM tbl_271_EB e;
+
+DELIMITER //
+-- Insurance.Get271EB: the user's staged EB rows (vw_271_EB) with the meaning of the III industry
+-- code (tbl_Industry_Codes); Type, unless empty or 'ALL', keeps the rows whose EB03 holds that service type.
 CREATE OR REPLACE PROCEDURE prc_Select_271(IN VC_User_ID VARCHAR(200), IN `Type` VARCHAR(50))
 BEGIN
-  SELECT (SELECT m.VC_EB_Type FROM tbl_EB_Master m WHERE m.VC_EB_Code = e.EB_01 LIMIT 1) AS VC_EB_Type,
-    (SELECT m.VC_Service_Type FROM tbl_Service_Master m WHERE m.VC_Service_Code = SUBSTRING_INDEX(e.EB_03, '^', 1) LIMIT 1) AS VC_Service_Type,
-    e.EB_01, e.EB_02, e.EB_03, e.EB_04, e.EB_05, e.EB_06, CAST(e.EB_07 AS DECIMAL(12,2)) AS EB_07, e.EB_08, e.EB_09, e.EB_10,
-    e.EB_11, e.EB_12, e.EB_13, e.REF_01, e.REF_02, e.REF_03, e.DTP_01, e.DTP_02, e.DTP_03, e.MSG_01, e.III_01,
+  SELECT e.VC_EB_Type, e.VC_Service_Type, e.EB_01, e.EB_02, e.EB_03, e.EB_04, e.EB_05, e.EB_06, e.EB_07, e.EB_08, e.EB_09,
+    e.EB_10, e.EB_11, e.EB_12, e.EB_13, e.REF_01, e.REF_02, e.REF_03, e.DTP_01, e.DTP_02, e.DTP_03, e.MSG_01, e.III_01,
     (SELECT m.VC_Ind_Name FROM tbl_Industry_Codes m WHERE CAST(m.N_Ind_Code AS CHAR) = e.III_02 LIMIT 1) AS VC_Ind_Name, e.VC_User_ID
-  FROM tbl_271_EB e
+  FROM vw_271_EB e
   WHERE e.VC_User_ID = VC_User_ID AND (IFNULL(`Type`, '') IN ('', 'ALL') OR FIND_IN_SET(`Type`, REPLACE(e.EB_03, '^', ',')) > 0)
   ORDER BY e.N_ID;
 END//
 
--- Insurance.Get271EB01: the user's staged EB rows whose EB01 (eligibility or benefit code) is Type.
+-- Insurance.Get271EB01: the user's staged EB rows (vw_271_EB) whose EB01 (eligibility or benefit code) is Type.
 CREATE OR REPLACE PROCEDURE prc_Select_271_EB01(IN VC_User_ID VARCHAR(200), IN `Type` VARCHAR(50))
 BEGIN
-  SELECT (SELECT m.VC_EB_Type FROM tbl_EB_Master m WHERE m.VC_EB_Code = e.EB_01 LIMIT 1) AS VC_EB_Type,
-    (SELECT m.VC_Service_Type FROM tbl_Service_Master m WHERE m.VC_Service_Code = SUBSTRING_INDEX(e.EB_03, '^', 1) LIMIT 1) AS VC_Service_Type,
-    e.EB_01, e.EB_02, e.EB_03, e.EB_04, e.EB_05, e.EB_06, CAST(e.EB_07 AS DECIMAL(12,2)) AS EB_07, e.EB_08, e.EB_09, e.EB_10,
-    e.EB_11, e.EB_12, e.EB_13, e.REF_01, e.REF_02, e.REF_03, e.DTP_01, e.DTP_02, e.DTP_03, e.MSG_01, e.VC_User_ID
-  FROM tbl_271_EB e WHERE e.VC_User_ID = VC_User_ID AND e.EB_01 = `Type` ORDER BY e.N_ID;
+  SELECT e.VC_EB_Type, e.VC_Service_Type, e.EB_01, e.EB_02, e.EB_03, e.EB_04, e.EB_05, e.EB_06, e.EB_07, e.EB_08, e.EB_09,
+    e.EB_10, e.EB_11, e.EB_12, e.EB_13, e.REF_01, e.REF_02, e.REF_03, e.DTP_01, e.DTP_02, e.DTP_03, e.MSG_01, e.VC_User_ID
+  FROM vw_271_EB e WHERE e.VC_User_ID = VC_User_ID AND e.EB_01 = `Type` ORDER BY e.N_ID;
 END//
 
 -- Insurance.Get271LS: the user's staged segments inside LS ... LE loops.
