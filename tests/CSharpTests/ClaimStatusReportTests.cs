@@ -1,11 +1,10 @@
 using System;
 using System.Collections.Generic;
-using System.Data.SqlClient;
 using System.Linq;
 using ERAReader.BO;
 using ERAReader.BO.Common;
-using ERAReader.DAL.DataAccess;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -17,25 +16,14 @@ namespace ERAReader.Tests
         static readonly Random Rnd = new Random();
         static long Unique() { lock (Rnd) return Rnd.Next(100000, 999999) * 1000000L + Rnd.Next(0, 999999); }
 
-        static object Sql(string text, params object[] values)
-        {
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand(text, conn))
-            {
-                for (int i = 0; i < values.Length; i++) cmd.Parameters.AddWithValue("@p" + i, values[i]);
-                conn.Open();
-                return cmd.ExecuteScalar();
-            }
-        }
-
         readonly List<decimal> batches = new List<decimal>(), segs = new List<decimal>(), files = new List<decimal>();
 
         // What a test leaves pending is marked read (batches: closed), so that the page's buttons do not pick it up.
         public void Dispose()
         {
-            foreach (var id in segs) Sql("UPDATE tbl_Emdeon_Segregated_Responses SET B_Read_Status = 1 WHERE N_Seg_Id = @p0", id);
-            foreach (var id in files) Sql("UPDATE tbl_Emdeon_GetFiles SET B_Read_Status = 1 WHERE N_Response_Id = @p0", id);
-            foreach (var id in batches) Sql("UPDATE tbl_Emdeon_837_Claims SET B_Status = 1 WHERE N_837Cl_Id = @p0", id);
+            foreach (var id in segs) Scalar("UPDATE tbl_Emdeon_Segregated_Responses SET B_Read_Status = 1 WHERE N_Seg_Id = @p0", id);
+            foreach (var id in files) Scalar("UPDATE tbl_Emdeon_GetFiles SET B_Read_Status = 1 WHERE N_Response_Id = @p0", id);
+            foreach (var id in batches) Scalar("UPDATE tbl_Emdeon_837_Claims SET B_Status = 1 WHERE N_837Cl_Id = @p0", id);
         }
 
         // A submitted 837 batch of n claims (tbl_Claims rows of status Submitted, their 837 claims in
@@ -47,7 +35,7 @@ namespace ERAReader.Tests
             client = u % 100000000 + 100000000;
             var head = new ClaimInfo { VC_837 = "ISA*", SubmittedBy = "h13test", ISA_Ctrl_Num = u % 1000000000, GS_Ctrl_Num = 1, Emdeon_Tracking_Num = tracking, ClientId = client };
             det = Enumerable.Range(0, n).Select(i => (decimal)(u + i)).ToArray();
-            foreach (var d in det) Sql("INSERT INTO tbl_Claims (Claim_Number, ClientID, N_Status_ID) VALUES (@p0, @p1, 2)", d, client);
+            foreach (var d in det) Scalar("INSERT INTO tbl_Claims (Claim_Number, ClientID, N_Status_ID) VALUES (@p0, @p1, 2)", d, client);
             var rows = det.Select((d, i) => new ClaimInfo { ClaimDetailsId = d, ST_Ctrl_Num = 1001 + i, Claim_Ixtavio_Id = d.ToString(), Total_Amount = 10, DateOfService = DateTime.Today }).ToList();
             decimal id = 0;
             BL.Claim837Request.Save837RequestDetails(head, rows, new List<ErrorLog>(), ref id);
@@ -58,9 +46,9 @@ namespace ERAReader.Tests
         // A report as the segregation stores it (unread); returns its id.
         decimal Seg(decimal batch, decimal claim, string type, string name, string text)
         {
-            Sql("INSERT INTO tbl_Emdeon_Segregated_Responses (N_837Cl_Idf, N_Response_Idf, VC_Response, VC_Response_Type, VC_Type_Name, N_837Det_Idf, B_Read_Status) VALUES (@p0, 0, @p1, @p2, @p3, @p4, 0)",
+            Scalar("INSERT INTO tbl_Emdeon_Segregated_Responses (N_837Cl_Idf, N_Response_Idf, VC_Response, VC_Response_Type, VC_Type_Name, N_837Det_Idf, B_Read_Status) VALUES (@p0, 0, @p1, @p2, @p3, @p4, 0)",
                 batch, text, type, name, claim);
-            segs.Add(Convert.ToDecimal(Sql("SELECT MAX(N_Seg_Id) FROM tbl_Emdeon_Segregated_Responses WHERE N_837Det_Idf = @p0 AND VC_Response_Type = @p1", claim, type)));
+            segs.Add(Convert.ToDecimal(Scalar("SELECT MAX(N_Seg_Id) FROM tbl_Emdeon_Segregated_Responses WHERE N_837Det_Idf = @p0 AND VC_Response_Type = @p1", claim, type)));
             return segs[segs.Count - 1];
         }
 
@@ -69,14 +57,14 @@ namespace ERAReader.Tests
         {
             string name = "H13" + Unique();
             new DAL.Claim().SaveGetFileResponseDetails(new List<ClaimInfo> { new ClaimInfo { Emdeon_Response = text, File_Name = name, ReceivedBy = "h13test", CHouse = "EMDEON" } });
-            files.Add(Convert.ToDecimal(Sql("SELECT MAX(N_Response_Id) FROM tbl_Emdeon_GetFiles WHERE VC_File_Name = @p0", name)));
+            files.Add(Convert.ToDecimal(Scalar("SELECT MAX(N_Response_Id) FROM tbl_Emdeon_GetFiles WHERE VC_File_Name = @p0", name)));
         }
 
-        static object Det(decimal claim, string column) => Sql("SELECT " + column + " FROM tbl_Emdeon_837_Claims_details WHERE N_837Det_Id = @p0", claim);
+        static object Det(decimal claim, string column) => Scalar("SELECT " + column + " FROM tbl_Emdeon_837_Claims_details WHERE N_837Det_Id = @p0", claim);
         static int Status(decimal claim) => Convert.ToInt32(Det(claim, "N_Status"));
-        static int ClaimState(decimal claim, decimal client) => Convert.ToInt32(Sql("SELECT N_Status_ID FROM tbl_Claims WHERE Claim_Number = @p0 AND ClientID = @p1", claim, client));
-        static string Errors(decimal claim) => string.Join("|", Convert.ToString(Sql("SELECT GROUP_CONCAT(CONCAT(VC_ReportType, ':', VC_LoggedBy, ':', VC_Error) ORDER BY N_Id SEPARATOR '|') FROM tbl_Emdeon_ClaimDetail_ErrorLog WHERE N_ClaimDet_Idf = @p0", claim)));
-        static bool Read(decimal seg) => Convert.ToBoolean(Sql("SELECT B_Read_Status FROM tbl_Emdeon_Segregated_Responses WHERE N_Seg_Id = @p0", seg));
+        static int ClaimState(decimal claim, decimal client) => Convert.ToInt32(Scalar("SELECT N_Status_ID FROM tbl_Claims WHERE Claim_Number = @p0 AND ClientID = @p1", claim, client));
+        static string Errors(decimal claim) => string.Join("|", Convert.ToString(Scalar("SELECT GROUP_CONCAT(CONCAT(VC_ReportType, ':', VC_LoggedBy, ':', VC_Error) ORDER BY N_Id SEPARATOR '|') FROM tbl_Emdeon_ClaimDetail_ErrorLog WHERE N_ClaimDet_Idf = @p0", claim)));
+        static bool Read(decimal seg) => Convert.ToBoolean(Scalar("SELECT B_Read_Status FROM tbl_Emdeon_Segregated_Responses WHERE N_Seg_Id = @p0", seg));
 
         // The 277CA of the clearinghouse (RPT-52) or of a payer (RPT-53; source NM1*PR) for one claim.
         static string X277(string source, string tracking, decimal claim, string stc, string trace) =>
@@ -134,7 +122,7 @@ namespace ERAReader.Tests
         public void MrfReportsRejectWithTheirMessages()
         {
             decimal batch = Batch(3, out string tracking, out decimal client, out decimal[] det);
-            Sql("UPDATE tbl_Claims SET N_Status_ID = 3 WHERE Claim_Number = @p0", det[2]);
+            Scalar("UPDATE tbl_Claims SET N_Status_ID = 3 WHERE Claim_Number = @p0", det[2]);
             Seg(batch, det[0], "RPT-05", "MRF", Mrf("05", tracking, det[0], "CE|1|20261212|3|4|ET" + det[0] + "|6|7|8|9|Subscriber ID invalid"));
             Seg(batch, det[1], "RPT-11", "MRF", Mrf("11", tracking, det[1], "PS|1|2|3|4|5|6|7|8|9|10|PAYER|12|13|Patient not found"));
             decimal quiet = Seg(batch, det[2], "RPT-11", "MRF", Mrf("11", tracking, det[2], "MT|1"));

@@ -1,10 +1,9 @@
 using System;
 using System.Data;
-using System.Data.SqlClient;
 using System.Linq;
 using ERAReader.BO;
-using ERAReader.DAL.DataAccess;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -13,32 +12,21 @@ namespace ERAReader.Tests
     {
         static readonly Random Rnd = new Random();
 
-        static object Sql(string text, params object[] values)
-        {
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand(text, conn))
-            {
-                for (int i = 0; i < values.Length; i++) cmd.Parameters.AddWithValue("@p" + i, values[i]);
-                conn.Open();
-                return cmd.ExecuteScalar();
-            }
-        }
-
         // A client with one migrated patient (chart number, insurance type row, staging row) and a summary.
         static int NewMigratedClient()
         {
             int id = Rnd.Next(10000000, 100000000);
-            Sql("INSERT INTO tbl_In_Client (N_Client_ID, VC_AX_Client_ID, B_Is_Deleted) VALUES (@p0, @p1, 0)", id, "AXT" + id);
-            Sql("INSERT INTO tbl_Patient (N_Patient_ID, N_Client_IDF, VC_Chart_Number, B_Is_InActive) VALUES (@p0, @p0, @p1, 0)", id, "CH" + id);
-            Sql("INSERT INTO tbl_migration (Chart_Number) VALUES (@p0)", "CH" + id);
-            Sql("INSERT INTO tbl_migration_primary_type (N_Patient_ID, ins_name) VALUES (@p0, 'X')", id);
-            Sql("INSERT INTO tbl_Migration_Summary (ClientID, TotalPatients) VALUES (@p0, 1)", id);
+            Scalar("INSERT INTO tbl_In_Client (N_Client_ID, VC_AX_Client_ID, B_Is_Deleted) VALUES (@p0, @p1, 0)", id, "AXT" + id);
+            Scalar("INSERT INTO tbl_Patient (N_Patient_ID, N_Client_IDF, VC_Chart_Number, B_Is_InActive) VALUES (@p0, @p0, @p1, 0)", id, "CH" + id);
+            Scalar("INSERT INTO tbl_migration (Chart_Number) VALUES (@p0)", "CH" + id);
+            Scalar("INSERT INTO tbl_migration_primary_type (N_Patient_ID, ins_name) VALUES (@p0, 'X')", id);
+            Scalar("INSERT INTO tbl_Migration_Summary (ClientID, TotalPatients) VALUES (@p0, 1)", id);
             return id;
         }
 
         static int MigratedRows(int id)
         {
-            return Convert.ToInt32(Sql("SELECT (SELECT COUNT(*) FROM tbl_migration WHERE Chart_Number = @p1)"
+            return Convert.ToInt32(Scalar("SELECT (SELECT COUNT(*) FROM tbl_migration WHERE Chart_Number = @p1)"
                 + " + (SELECT COUNT(*) FROM tbl_migration_primary_type WHERE N_Patient_ID = @p0)"
                 + " + (SELECT COUNT(*) FROM tbl_Migration_Summary WHERE ClientID = @p0)", id, "CH" + id));
         }
@@ -99,16 +87,16 @@ namespace ERAReader.Tests
         {
             int id = Rnd.Next(10000000, 100000000);
             var mig = new BL.DeleteMigration();
-            int lastLog = Convert.ToInt32(Sql("SELECT IFNULL(MAX(N_Log_ID), 0) FROM tbl_Log_Message"));
+            int lastLog = Convert.ToInt32(Scalar("SELECT IFNULL(MAX(N_Log_ID), 0) FROM tbl_Log_Message"));
 
             Exception ex = Assert.ThrowsAny<Exception>(() => mig.DeleteClients(new DeleteMigartion { ClientID = id, IsPartial = true }));
-            Assert.Equal(1, Convert.ToInt32(Sql("SELECT COUNT(*) FROM tbl_Log_Message WHERE N_Log_ID > @p0 AND VC_Type = 'Error' AND VC_Description LIKE @p1",
+            Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM tbl_Log_Message WHERE N_Log_ID > @p0 AND VC_Type = 'Error' AND VC_Description LIKE @p1",
                 lastLog, "%" + ex.Message + "%")));
 
             DeleteMigartion item = Item(id, DateTime.Now);
             item.errMsg = ex.Message;
             mig.LogError(item);
-            Assert.Equal(ex.Message, Sql("SELECT VC_Error FROM tbl_Deleted_Clients_Error WHERE N_Client_ID = @p0 AND B_Is_Insert = 0", id));
+            Assert.Equal(ex.Message, Scalar("SELECT VC_Error FROM tbl_Deleted_Clients_Error WHERE N_Client_ID = @p0 AND B_Is_Insert = 0", id));
         }
     }
 }

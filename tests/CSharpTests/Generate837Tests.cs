@@ -5,6 +5,7 @@ using ERAReader.BO;
 using ERAReader.DAL.DataAccess;
 using Xunit;
 using BLCrypt = ERAReader.BL.Common.Cryptography;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -13,7 +14,6 @@ namespace ERAReader.Tests
     public class Generate837Tests
     {
         static readonly Random Rnd = new Random();
-        static DBDataContext Db() { return new DBDataContext(DBDataContext.ConnectionString); }
 
         // A client (AXCLnnnn, listed on the claim page) with a provider, a payer, patient 1 insured
         // as self and patient 2 as 1's child; visit 1 has two lines, visit 2 one.

@@ -1,13 +1,11 @@
 using System;
 using System.Collections.Generic;
-using System.Data.SqlClient;
 using System.IO;
 using System.Linq;
 using ERAReader.BL.Common;
-using ERAReader.DAL.DataAccess;
 using Ionic.Zip;
-using Renci.SshNet;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -17,55 +15,19 @@ namespace ERAReader.Tests
     public class MailboxEraDownloadTests
     {
         static readonly Random Rnd = new Random();
-        const string SftpHost = "127.0.0.1", SftpUser = "sftpuser", SftpPassword = "sftppass";
-        const int SftpPort = 2222;
 
         static string Unique() { return DateTime.Now.ToString("HHmmss") + Rnd.Next(1000, 10000); }
 
-        static object Sql(string text, params object[] values)
-        {
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand(text, conn))
-            {
-                for (int i = 0; i < values.Length; i++) cmd.Parameters.AddWithValue("@p" + i, values[i]);
-                conn.Open();
-                return cmd.ExecuteScalar();
-            }
-        }
-
         static decimal NewClient(string axCode, string name)
         {
-            Sql("INSERT INTO tbl_In_Client (VC_Client_Name, VC_AX_Client_ID, B_Is_Deleted) VALUES (@p0, @p1, 0)", name.Encrypt(), axCode);
-            return Convert.ToDecimal(Sql("SELECT MAX(N_Client_ID) FROM tbl_In_Client WHERE VC_AX_Client_ID = @p0", axCode));
+            Scalar("INSERT INTO tbl_In_Client (VC_Client_Name, VC_AX_Client_ID, B_Is_Deleted) VALUES (@p0, @p1, 0)", name.Encrypt(), axCode);
+            return Convert.ToDecimal(Scalar("SELECT MAX(N_Client_ID) FROM tbl_In_Client WHERE VC_AX_Client_ID = @p0", axCode));
         }
 
         // Pending responses stored under that file name: "text|clearing house|read status" each.
-        static List<string> Pending(string fileName)
-        {
-            var rows = new List<string>();
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand("SELECT VC_Emdeon_Response, VC_CHouse, B_Read_Status FROM tbl_Emdeon_GetFiles WHERE VC_File_Name = @p0", conn))
-            {
-                cmd.Parameters.AddWithValue("@p0", fileName);
-                conn.Open();
-                using (var r = cmd.ExecuteReader())
-                    while (r.Read()) rows.Add(r.GetString(0) + "|" + r.GetString(1) + "|" + r.GetBoolean(2));
-            }
-            return rows;
-        }
-
-        // Puts files on the SFTP server (folder "" = the login's top folder) for the run, then removes them.
-        static void WithRemoteFiles(string folder, Dictionary<string, string> files, Action run)
-        {
-            using (var sftp = new SftpClient(SftpHost, SftpPort, SftpUser, SftpPassword))
-            {
-                sftp.Connect();
-                string dir = folder == "" ? sftp.WorkingDirectory : sftp.WorkingDirectory + "/" + folder;
-                foreach (var f in files) sftp.WriteAllText(dir + "/" + f.Key, f.Value);
-                try { run(); }
-                finally { foreach (var f in files.Keys) sftp.DeleteFile(dir + "/" + f); }
-            }
-        }
+        static List<string> Pending(string fileName) =>
+            Rows("SELECT VC_Emdeon_Response, VC_CHouse, B_Read_Status FROM tbl_Emdeon_GetFiles WHERE VC_File_Name = @p0", fileName)
+                .Select(r => (string)r[0] + "|" + (string)r[1] + "|" + (bool)r[2]).ToList();
 
         static void DownloadRpa()
         {
@@ -82,13 +44,19 @@ namespace ERAReader.Tests
         }
 
         // A PaySpan client whose login reaches the SFTP stand-in; its login is removed afterwards.
-        static void WithPaySpanClient(string u, Action<decimal> run)
+        static void WithPaySpanClient(string u, Action run)
         {
             decimal client = NewClient("AXT" + u, "PaySpan " + u);
-            Sql("INSERT INTO tbl_PaySpan_Sftp_Login (N_ClientIDF, VC_HostURL, VC_UserName, VC_Password, VC_ClearingHouse) VALUES (@p0, @p1, @p2, @p3, 'PAYSPAN')",
+            Scalar("INSERT INTO tbl_PaySpan_Sftp_Login (N_ClientIDF, VC_HostURL, VC_UserName, VC_Password, VC_ClearingHouse) VALUES (@p0, @p1, @p2, @p3, 'PAYSPAN')",
                 client, SftpHost + ":" + SftpPort, SftpUser, SftpPassword);
-            try { run(client); }
-            finally { Sql("DELETE FROM tbl_PaySpan_Sftp_Login WHERE N_ClientIDF = @p0", client); }
+            try { run(); }
+            finally { Scalar("DELETE FROM tbl_PaySpan_Sftp_Login WHERE N_ClientIDF = @p0", client); }
+        }
+
+        // Runs with a PaySpan client and these files in RPA's era/ folder (rpa) and in that client's top folder (paySpan).
+        static void WithEraFiles(string u, Dictionary<string, string> rpa, Dictionary<string, string> paySpan, Action run)
+        {
+            WithPaySpanClient(u, () => WithRemoteFiles("era", rpa, () => WithRemoteFiles("", paySpan, run)));
         }
 
         // J6: the list holds every AXCLnnnn client (name decrypted, upper case), ordered by code, and
@@ -106,7 +74,7 @@ namespace ERAReader.Tests
                 Assert.Equal(new[] { "AXCL" + n + "|CLINIC A" + u, "AXCL" + (n + 1) + "|CLINIC B" + u }, mine.Select(c => c.AX_Client_ID + "|" + c.ClientName));
                 Assert.DoesNotContain(list, c => c.ClientID == other);
             }
-            finally { Sql("DELETE FROM tbl_In_Client WHERE N_Client_ID IN (@p0, @p1, @p2)", a, b, other); }
+            finally { Scalar("DELETE FROM tbl_In_Client WHERE N_Client_ID IN (@p0, @p1, @p2)", a, b, other); }
         }
 
         // J7: each file of a GetFile reply (a base64 zip) becomes an unread EMDEON response with its
@@ -134,18 +102,17 @@ namespace ERAReader.Tests
         public void EraDownloadStoresRpaAndPaySpanFilesAsPendingResponses()
         {
             string u = Unique();
-            WithPaySpanClient(u, client =>
-                WithRemoteFiles("era", new Dictionary<string, string> { { "E" + u + ".ARA", "ISA*RPA*" + u + "~" } }, () =>
-                    WithRemoteFiles("", new Dictionary<string, string> { { "P" + u + "_835.edi", "ISA*PAYSPAN*" + u + "~" } }, () =>
-                    {
-                        DownloadRpa();
-                        DownloadPaySpan();
-                    })));
+            WithEraFiles(u, new Dictionary<string, string> { { "E" + u + ".ARA", "ISA*RPA*" + u + "~" } },
+                new Dictionary<string, string> { { "P" + u + "_835.edi", "ISA*PAYSPAN*" + u + "~" } }, () =>
+                {
+                    DownloadRpa();
+                    DownloadPaySpan();
+                });
 
             Assert.Equal(new[] { "ISA*RPA*" + u + "~|RPA|False" }, Pending("ERA_E" + u + ".ARA"));
             Assert.Equal(new[] { "ISA*PAYSPAN*" + u + "~|PAYSPAN|False" }, Pending("ERA_P" + u + "_835.edi"));
-            Assert.Equal(1, Convert.ToInt32(Sql("SELECT COUNT(*) FROM tbl_RPA_Downloaded_ERA_Files WHERE VC_FileName = @p0 AND B_Is_Read = 1", "E" + u + ".ARA")));
-            Assert.Equal(1, Convert.ToInt32(Sql("SELECT COUNT(*) FROM tbl_PaySpan_Downloaded_ERA_Files WHERE VC_FileName = @p0 AND B_Is_Read = 1", "P" + u + "_835.edi")));
+            Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM tbl_RPA_Downloaded_ERA_Files WHERE VC_FileName = @p0 AND B_Is_Read = 1", "E" + u + ".ARA")));
+            Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM tbl_PaySpan_Downloaded_ERA_Files WHERE VC_FileName = @p0 AND B_Is_Read = 1", "P" + u + "_835.edi")));
         }
 
         // RPA takes only names containing ".ARA" (case as written), PaySpan only names containing ".edi".
@@ -153,16 +120,15 @@ namespace ERAReader.Tests
         public void OnlyAraAndEdiNamesAreDownloaded()
         {
             string u = Unique();
-            WithPaySpanClient(u, client =>
-                WithRemoteFiles("era", new Dictionary<string, string> { { "E" + u + ".ara", "x" }, { "E" + u + ".txt", "x" } }, () =>
-                    WithRemoteFiles("", new Dictionary<string, string> { { "P" + u + ".EDI", "x" }, { "P" + u + ".edi", "ISA*" + u + "~" } }, () =>
-                    {
-                        DownloadRpa();
-                        DownloadPaySpan();
-                    })));
+            WithEraFiles(u, new Dictionary<string, string> { { "E" + u + ".ara", "x" }, { "E" + u + ".txt", "x" } },
+                new Dictionary<string, string> { { "P" + u + ".EDI", "x" }, { "P" + u + ".edi", "ISA*" + u + "~" } }, () =>
+                {
+                    DownloadRpa();
+                    DownloadPaySpan();
+                });
 
-            Assert.Equal(0, Convert.ToInt32(Sql("SELECT COUNT(*) FROM tbl_RPA_Downloaded_ERA_Files WHERE VC_FileName LIKE @p0", "E" + u + "%")));
-            Assert.Equal(new[] { "P" + u + ".edi" }, Convert.ToString(Sql("SELECT GROUP_CONCAT(VC_FileName) FROM tbl_PaySpan_Downloaded_ERA_Files WHERE VC_FileName LIKE @p0", "P" + u + "%")).Split(','));
+            Assert.Equal(0, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM tbl_RPA_Downloaded_ERA_Files WHERE VC_FileName LIKE @p0", "E" + u + "%")));
+            Assert.Equal(new[] { "P" + u + ".edi" }, Convert.ToString(Scalar("SELECT GROUP_CONCAT(VC_FileName) FROM tbl_PaySpan_Downloaded_ERA_Files WHERE VC_FileName LIKE @p0", "P" + u + "%")).Split(','));
             Assert.Equal(new[] { "ISA*" + u + "~|PAYSPAN|False" }, Pending("P" + u + ".edi"));
         }
 
@@ -171,20 +137,19 @@ namespace ERAReader.Tests
         public void AlreadyDownloadedFilesAreSkipped()
         {
             string u = Unique();
-            WithPaySpanClient(u, client =>
-                WithRemoteFiles("era", new Dictionary<string, string> { { "E" + u + ".ARA", "x" } }, () =>
-                    WithRemoteFiles("", new Dictionary<string, string> { { "P" + u + ".edi", "y" } }, () =>
-                    {
-                        DownloadRpa();
-                        DownloadPaySpan();
-                        DownloadRpa();
-                        DownloadPaySpan();
-                    })));
+            WithEraFiles(u, new Dictionary<string, string> { { "E" + u + ".ARA", "x" } },
+                new Dictionary<string, string> { { "P" + u + ".edi", "y" } }, () =>
+                {
+                    DownloadRpa();
+                    DownloadPaySpan();
+                    DownloadRpa();
+                    DownloadPaySpan();
+                });
 
             Assert.Single(Pending("ERA_E" + u + ".ARA"));
             Assert.Single(Pending("P" + u + ".edi"));
-            Assert.Equal(1, Convert.ToInt32(Sql("SELECT COUNT(*) FROM tbl_RPA_Downloaded_ERA_Files WHERE VC_FileName = @p0", "E" + u + ".ARA")));
-            Assert.Equal(1, Convert.ToInt32(Sql("SELECT COUNT(*) FROM tbl_PaySpan_Downloaded_ERA_Files WHERE VC_FileName = @p0", "P" + u + ".edi")));
+            Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM tbl_RPA_Downloaded_ERA_Files WHERE VC_FileName = @p0", "E" + u + ".ARA")));
+            Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM tbl_PaySpan_Downloaded_ERA_Files WHERE VC_FileName = @p0", "P" + u + ".edi")));
         }
     }
 }

@@ -1,10 +1,10 @@
 using System;
-using System.Data.SqlClient;
 using System.Linq;
 using ERAReader.BO;
 using ERAReader.DAL.DataAccess;
 using ERAReader.DAL.Interfaces;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -14,7 +14,6 @@ namespace ERAReader.Tests
     {
         static readonly Random Rnd = new Random();
         static string Unique() { lock (Rnd) return DateTime.Now.ToString("HHmmss") + Rnd.Next(1000, 9999); }
-        static DBDataContext Db() { return new DBDataContext(DBDataContext.ConnectionString); }
         static IPatient Patients() { return new DAL.Patient(); }
 
         static decimal NewClient(string code)
@@ -36,17 +35,6 @@ namespace ERAReader.Tests
                 db.tbl_Insurances.InsertOnSubmit(i);
                 db.SubmitChanges();
                 return i.N_Insurance_ID;
-            }
-        }
-
-        static void Exec(string sql, params SqlParameter[] prms)
-        {
-            using (var cn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand(sql, cn))
-            {
-                cmd.Parameters.AddRange(prms);
-                cn.Open();
-                cmd.ExecuteNonQuery();
             }
         }
 
@@ -299,8 +287,7 @@ namespace ERAReader.Tests
             string u = Unique();
             var p = NewPatient(NewClient("AX" + u), "Ins" + u);
             decimal ins = NewInsurance("Ins" + u, "IC" + u);
-            Exec("INSERT INTO tbl_Insurance_EDI (N_Insurance_EDI_ID, N_Insurance_IDF, N_Payer_ID) VALUES (@id, @ins, @payer)",
-                new SqlParameter("@id", decimal.Parse(u)), new SqlParameter("@ins", ins), new SqlParameter("@payer", "PY" + u));
+            Scalar("INSERT INTO tbl_Insurance_EDI (N_Insurance_EDI_ID, N_Insurance_IDF, N_Payer_ID) VALUES (@p0, @p1, @p2)", decimal.Parse(u), ins, "PY" + u);
             var when = new DateTime(2024, 7, 1);
             using (IInsurance i = new DAL.Insurance())
             {
@@ -323,8 +310,8 @@ namespace ERAReader.Tests
         {
             string u = Unique();
             decimal ixtavio = NewClient("AX" + u), other = NewClient("AY" + u);
-            Exec("INSERT INTO tbl_Client_Type (N_Client_IDF, VC_Client_Type) VALUES (@c, @t)", new SqlParameter("@c", ixtavio), new SqlParameter("@t", "Ixtavio"));
-            Exec("INSERT INTO tbl_Client_Type (N_Client_IDF, VC_Client_Type) VALUES (@c, @t)", new SqlParameter("@c", other), new SqlParameter("@t", "Opteli"));
+            Scalar("INSERT INTO tbl_Client_Type (N_Client_IDF, VC_Client_Type) VALUES (@p0, @p1)", ixtavio, "Ixtavio");
+            Scalar("INSERT INTO tbl_Client_Type (N_Client_IDF, VC_Client_Type) VALUES (@p0, @p1)", other, "Opteli");
             using (IClientType ct = new DAL.ClientType())
             {
                 Assert.True(ct.IsIxtavio(ixtavio));

@@ -1,10 +1,9 @@
 using System;
 using System.Collections.Generic;
-using System.Data.SqlClient;
 using System.Linq;
 using ERAReader.DAL;
-using ERAReader.DAL.DataAccess;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -15,45 +14,25 @@ namespace ERAReader.Tests
         static readonly Random Rnd = new Random();
         static long Unique() { lock (Rnd) return Rnd.Next(100000, 999999) * 1000L + Rnd.Next(0, 999); }
 
-        static object Sql(string text, params object[] values)
-        {
-            var rows = Rows(text, values);
-            return rows.Count == 0 ? null : rows[0][0];
-        }
-
-        static List<object[]> Rows(string text, params object[] values)
-        {
-            var rows = new List<object[]>();
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand(text, conn))
-            {
-                for (int i = 0; i < values.Length; i++) cmd.Parameters.AddWithValue("@p" + i, values[i]);
-                conn.Open();
-                using (var r = cmd.ExecuteReader())
-                    while (r.Read()) { var row = new object[r.FieldCount]; r.GetValues(row); rows.Add(row); }
-            }
-            return rows;
-        }
-
         // A client (encrypted name, tax id and NPI) with patients of the given chart numbers; returns the client id.
         static decimal Client(string taxId, string npi, params string[] charts)
         {
-            Sql("INSERT INTO tbl_In_Client (VC_Client_Name, VC_Tax_ID, VC_NPI, B_Is_Deleted) VALUES (@p0, @p1, @p2, 0)",
+            Scalar("INSERT INTO tbl_In_Client (VC_Client_Name, VC_Tax_ID, VC_NPI, B_Is_Deleted) VALUES (@p0, @p1, @p2, 0)",
                 Cryptography.Encrypt("ERA Clinic " + taxId), Cryptography.Encrypt(taxId), Cryptography.Encrypt(npi));
-            decimal client = Convert.ToDecimal(Sql("SELECT MAX(N_Client_ID) FROM tbl_In_Client WHERE VC_NPI = @p0", Cryptography.Encrypt(npi)));
+            decimal client = Convert.ToDecimal(Scalar("SELECT MAX(N_Client_ID) FROM tbl_In_Client WHERE VC_NPI = @p0", Cryptography.Encrypt(npi)));
             foreach (string chart in charts)
-                Sql("INSERT INTO tbl_Patient (VC_First_Name, VC_Last_Name, N_Client_IDF, VC_Chart_Number, B_Is_Deleted, B_Is_InActive) VALUES ('ERA', @p1, @p0, @p1, 0, 0)", client, chart);
+                Scalar("INSERT INTO tbl_Patient (VC_First_Name, VC_Last_Name, N_Client_IDF, VC_Chart_Number, B_Is_Deleted, B_Is_InActive) VALUES ('ERA', @p1, @p0, @p1, 0, 0)", client, chart);
             return client;
         }
 
         static decimal Patient(decimal client, string chart) =>
-            Convert.ToDecimal(Sql("SELECT N_Patient_ID FROM tbl_Patient WHERE N_Client_IDF = @p0 AND VC_Chart_Number = @p1", client, chart));
+            Convert.ToDecimal(Scalar("SELECT N_Patient_ID FROM tbl_Patient WHERE N_Client_IDF = @p0 AND VC_Chart_Number = @p1", client, chart));
 
         // An unread segregated 835 as the ERA segregation stores it; returns its id.
         static decimal Segregated(string era)
         {
-            Sql("INSERT INTO tbl_Emdeon_Segregated_Responses (N_837Cl_Idf, N_Response_Idf, VC_Response, VC_Response_Type, VC_Type_Name, N_837Det_Idf, B_Read_Status) VALUES (0, 0, @p0, '835', 'ERA', 0, 0)", era);
-            return Convert.ToDecimal(Sql("SELECT MAX(N_Seg_Id) FROM tbl_Emdeon_Segregated_Responses WHERE VC_Response = @p0", era));
+            Scalar("INSERT INTO tbl_Emdeon_Segregated_Responses (N_837Cl_Idf, N_Response_Idf, VC_Response, VC_Response_Type, VC_Type_Name, N_837Det_Idf, B_Read_Status) VALUES (0, 0, @p0, '835', 'ERA', 0, 0)", era);
+            return Convert.ToDecimal(Scalar("SELECT MAX(N_Seg_Id) FROM tbl_Emdeon_Segregated_Responses WHERE VC_Response = @p0", era));
         }
 
         static string Read(string era, out decimal seg)
@@ -64,7 +43,18 @@ namespace ERAReader.Tests
             return reader.Errormsg;
         }
 
-        static decimal EraId(decimal seg) => Convert.ToDecimal(Sql("SELECT N_ERA_Id FROM tbl_Emdeon_ERAs WHERE N_Seg_IdF = @p0", seg));
+        // A new client with patients a and b, and the read of an ERA paying a claim of each; returns the segregated record's id.
+        static decimal ReadTwoClaims(out string a, out string b, out string npi)
+        {
+            long u = Unique();
+            string tax = u.ToString().Substring(0, 9);
+            npi = "9" + tax; a = "ERA" + u + "A"; b = "ERA" + u + "B";
+            Client(tax, npi, a, b);
+            Read(Era835(tax, npi, "P" + u, TwoClaims(a, b, npi)), out decimal seg);
+            return seg;
+        }
+
+        static decimal EraId(decimal seg) => Convert.ToDecimal(Scalar("SELECT N_ERA_Id FROM tbl_Emdeon_ERAs WHERE N_Seg_IdF = @p0", seg));
 
         static List<object[]> Claims(decimal era) => Rows("SELECT N_ERAClaim_Id, Patient_Control_Number, Claim837_Det_Id, Status_Code, Charge_Amount, Payment_Amount, Coverage_Amount, N_Patient_Id, Patient_Last_Name, Statement_FromDate, Received_Date FROM tbl_Emdeon_ERA_Claims WHERE N_ERA_Idf = @p0 ORDER BY N_ERAClaim_Id", era);
 
@@ -102,8 +92,8 @@ namespace ERAReader.Tests
             long u = Unique();
             string tax = u.ToString().Substring(0, 9), npi = "9" + tax, a = "ERA" + u + "A", b = "ERA" + u + "B";
             decimal client = Client(tax, npi, a, b);
-            Sql("INSERT INTO tbl_Insurance (VC_Insurance_Company_Name, VC_insurance_Payer_Id, B_Insurance_Is_Deleted) VALUES ('ACME', @p0, 0)", "P" + u);
-            decimal ins = Convert.ToDecimal(Sql("SELECT N_Insurance_ID FROM tbl_Insurance WHERE VC_insurance_Payer_Id = @p0", "P" + u));
+            Scalar("INSERT INTO tbl_Insurance (VC_Insurance_Company_Name, VC_insurance_Payer_Id, B_Insurance_Is_Deleted) VALUES ('ACME', @p0, 0)", "P" + u);
+            decimal ins = Convert.ToDecimal(Scalar("SELECT N_Insurance_ID FROM tbl_Insurance WHERE VC_insurance_Payer_Id = @p0", "P" + u));
 
             Assert.Equal("", Read(Era835(tax, npi, "P" + u, TwoClaims(a, b, npi)), out decimal seg));
 
@@ -117,10 +107,7 @@ namespace ERAReader.Tests
         [Fact]
         public void ClpAndSvc_GiveOneClaimRowPerClaimAndOneServiceRowPerLine()
         {
-            long u = Unique();
-            string tax = u.ToString().Substring(0, 9), npi = "9" + tax, a = "ERA" + u + "A", b = "ERA" + u + "B";
-            Client(tax, npi, a, b);
-            Read(Era835(tax, npi, "P" + u, TwoClaims(a, b, npi)), out decimal seg);
+            decimal seg = ReadTwoClaims(out string a, out string b, out _);
 
             var claims = Claims(EraId(seg));
             Assert.Equal(new object[] { a + "Z-501", 501m, "1", 500m, 300m, 450m }, claims[0].Skip(1).Take(6));
@@ -136,10 +123,7 @@ namespace ERAReader.Tests
         [Fact]
         public void CasAndLq_GiveAPaymentThenOneAdjustmentPerReasonAndTheRemarks()
         {
-            long u = Unique();
-            string tax = u.ToString().Substring(0, 9), npi = "9" + tax, a = "ERA" + u + "A", b = "ERA" + u + "B";
-            Client(tax, npi, a, b);
-            Read(Era835(tax, npi, "P" + u, TwoClaims(a, b, npi)), out decimal seg);
+            decimal seg = ReadTwoClaims(out _, out _, out _);
 
             var claims = Claims(EraId(seg));
             var lines = Services(claims[0][0]);
@@ -155,10 +139,7 @@ namespace ERAReader.Tests
         [Fact]
         public void Plb_GivesAProviderAdjustmentAtClinicLevel()
         {
-            long u = Unique();
-            string tax = u.ToString().Substring(0, 9), npi = "9" + tax, a = "ERA" + u + "A", b = "ERA" + u + "B";
-            Client(tax, npi, a, b);
-            Read(Era835(tax, npi, "P" + u, TwoClaims(a, b, npi)), out decimal seg);
+            decimal seg = ReadTwoClaims(out _, out _, out string npi);
 
             var plb = Rows("SELECT VC_ProviderNPI, VC_ProviderID, SDT_FiscalPeriod, VC_AdjustmentReasonCode1, VC_ProviderAdjustmenIdentifier1, Monetary_Amount1, VC_AdjustmentReasonCode2, VC_ProviderAdjustmenIdentifier2, Monetary_Amount2, VC_AdjustmentReasonCode3 FROM tbl_ProviderAdjustment WHERE N_ERAIDF = @p0", EraId(seg)).Single();
             Assert.Equal(new object[] { npi, 0m, new DateTime(2024, 12, 31), "WO", "ACCT55", -25.5m, "L6", DBNull.Value, 3.1m, DBNull.Value }, plb);
@@ -187,11 +168,11 @@ namespace ERAReader.Tests
             long u = Unique();
             string tax = u.ToString().Substring(0, 9), npi = "9" + tax, a = "ERA" + u + "A";
             decimal client = Client("X" + tax, npi, a);
-            Sql("INSERT INTO tbl_In_Client_ProviderInsurance (N_Client_Idf, VC_Tax_ID) VALUES (@p0, @p1)", client, Cryptography.Encrypt(tax));
+            Scalar("INSERT INTO tbl_In_Client_ProviderInsurance (N_Client_Idf, VC_Tax_ID) VALUES (@p0, @p1)", client, Cryptography.Encrypt(tax));
 
             Read(Era835(tax, npi, "P" + u, "CLP*" + a + "Z-1*1*10*10**12*PCN1*11*1", "SVC*HC:99211*10*10"), out decimal seg);
 
-            Assert.Equal(client, Convert.ToDecimal(Sql("SELECT ClientId FROM tbl_Emdeon_ERAs WHERE N_Seg_IdF = @p0", seg)));
+            Assert.Equal(client, Convert.ToDecimal(Scalar("SELECT ClientId FROM tbl_Emdeon_ERAs WHERE N_Seg_IdF = @p0", seg)));
             Assert.Equal(Patient(client, a), Claims(EraId(seg)).Single()[7]);
         }
     }

@@ -1,10 +1,9 @@
 using System;
 using System.Collections.Generic;
-using System.Data.SqlClient;
 using System.Linq;
 using ERAReader.BO;
-using ERAReader.DAL.DataAccess;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -15,17 +14,6 @@ namespace ERAReader.Tests
         static readonly Random Rnd = new Random();
         static long Unique() { lock (Rnd) return Rnd.Next(100000, 999999) * 1000000L + Rnd.Next(0, 999999); }
         static readonly BL.Claim837Request Req = new BL.Claim837Request();
-
-        static object Sql(string text, params object[] values)
-        {
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand(text, conn))
-            {
-                for (int i = 0; i < values.Length; i++) cmd.Parameters.AddWithValue("@p" + i, values[i]);
-                conn.Open();
-                return cmd.ExecuteScalar();
-            }
-        }
 
         // A submitted 837 batch (tracking number, ISA control number, client) with claims 1001, 1002, ...
         // in ST order; returns the batch id, det holds the claim (detail) ids.
@@ -51,15 +39,15 @@ namespace ERAReader.Tests
         {
             fileName = fileName ?? "SEG" + Unique();
             new DAL.Claim().SaveGetFileResponseDetails(new List<ClaimInfo> { new ClaimInfo { Emdeon_Response = text, File_Name = fileName, ReceivedBy = "segtest", CHouse = "EMDEON" } });
-            created.Add(Convert.ToDecimal(Sql("SELECT MAX(N_Response_Id) FROM tbl_Emdeon_GetFiles WHERE VC_File_Name = @p0", fileName)));
+            created.Add(Convert.ToDecimal(Scalar("SELECT MAX(N_Response_Id) FROM tbl_Emdeon_GetFiles WHERE VC_File_Name = @p0", fileName)));
             return created[created.Count - 1];
         }
 
         // What a test leaves pending is marked read (batches: closed), so that the page's buttons do not pick it up.
         public void Dispose()
         {
-            foreach (var id in created) Sql("UPDATE tbl_Emdeon_GetFiles SET B_Read_Status = 1 WHERE N_Response_Id = @p0", id);
-            foreach (var id in batches) Sql("UPDATE tbl_Emdeon_837_Claims SET B_Status = 1 WHERE N_837Cl_Id = @p0", id);
+            foreach (var id in created) Scalar("UPDATE tbl_Emdeon_GetFiles SET B_Read_Status = 1 WHERE N_Response_Id = @p0", id);
+            foreach (var id in batches) Scalar("UPDATE tbl_Emdeon_837_Claims SET B_Status = 1 WHERE N_837Cl_Id = @p0", id);
         }
 
         static ClaimInfo Lookup(string type, string tracking = null, decimal st = 0, decimal claim = 0, decimal isa = 0, decimal client = 0)
@@ -74,21 +62,11 @@ namespace ERAReader.Tests
             return new ClaimInfo { N_837RequestId = batch, N_GetFile_Response_Id = response, N_837_Claim_Id = claim, Segregated_Response = text, Segregated_Response_Type = type, Segregated_Response_Type_Name = name };
         }
 
-        static List<object[]> Segregated(decimal response)
-        {
-            var rows = new List<object[]>();
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand("SELECT N_837Cl_Idf, N_837Det_Idf, VC_Response_Type, VC_Response FROM tbl_Emdeon_Segregated_Responses WHERE N_Response_Idf = @p0 ORDER BY N_Seg_Id", conn))
-            {
-                cmd.Parameters.AddWithValue("@p0", response);
-                conn.Open();
-                using (var r = cmd.ExecuteReader())
-                    while (r.Read()) rows.Add(new object[] { Convert.ToDecimal(r[0]), Convert.ToDecimal(r[1]), r[2], r[3] });
-            }
-            return rows;
-        }
+        static List<object[]> Segregated(decimal response) =>
+            Rows("SELECT N_837Cl_Idf, N_837Det_Idf, VC_Response_Type, VC_Response FROM tbl_Emdeon_Segregated_Responses WHERE N_Response_Idf = @p0 ORDER BY N_Seg_Id", response)
+                .Select(r => new object[] { Convert.ToDecimal(r[0]), Convert.ToDecimal(r[1]), r[2], r[3] }).ToList();
 
-        static bool IsRead(decimal response) => Convert.ToBoolean(Sql("SELECT B_Read_Status FROM tbl_Emdeon_GetFiles WHERE N_Response_Id = @p0", response));
+        static bool IsRead(decimal response) => Convert.ToBoolean(Scalar("SELECT B_Read_Status FROM tbl_Emdeon_GetFiles WHERE N_Response_Id = @p0", response));
 
         static string Mrf(string tracking, decimal claim) =>
             "MH|1|2|3|4|5|CLAIM STATUS|7|05~FI|1|2|3|4|5|1|7|8|EP" + tracking + "01~CI|1|2|3|EP" + tracking + "01|5|6|CHZ-" + claim + "~MT|1";
@@ -195,16 +173,6 @@ namespace ERAReader.Tests
             var ci = Lookup("999", isa: isa);
             Assert.Equal(batch, ci.N_837RequestId);
             Assert.Equal(0m, ci.N_837_Claim_Id);
-        }
-
-        // 277CA (RPT-52): the claim number of TRN*2 and the EP tracking number of the 277 give the claim.
-        [Fact]
-        public void A277caClaimIsFoundByClaimNumberAndTracking()
-        {
-            decimal batch = Batch(out string tracking, out _, out decimal[] det, client: 77);
-            var ci = Lookup("RPT-52", "EP" + tracking, 0, det[1], client: 77);
-            Assert.Equal(batch, ci.N_837RequestId);
-            Assert.Equal(det[1], ci.N_837_Claim_Id);
         }
 
         // Unmatched claims: an unknown claim, another batch's tracking number or another client

@@ -1,13 +1,11 @@
 using System;
 using System.Collections.Generic;
-using System.Data.SqlClient;
 using System.IO;
 using System.Linq;
 using System.Text;
 using ERAReader.BL.Common;
-using ERAReader.DAL.DataAccess;
-using Renci.SshNet;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -20,24 +18,14 @@ namespace ERAReader.Tests
 
         static string Unique() { return DateTime.Now.ToString("HHmmss") + Rnd.Next(1000, 10000); }
 
-        static List<string> Rows(string text, params object[] values)
-        {
-            var rows = new List<string>();
-            using (var conn = new SqlConnection(DBDataContext.ConnectionString))
-            using (var cmd = new SqlCommand(text, conn))
-            {
-                for (int i = 0; i < values.Length; i++) cmd.Parameters.AddWithValue("@p" + i, values[i]);
-                conn.Open();
-                using (var r = cmd.ExecuteReader())
-                    while (r.Read()) rows.Add(string.Join("|", Enumerable.Range(0, r.FieldCount).Select(k => r[k].ToString())));
-            }
-            return rows;
-        }
+        // The rows as text, their values joined by "|".
+        static List<string> Rows(string text, params object[] values) =>
+            TestDb.Rows(text, values).Select(r => string.Join("|", r.Select(v => v.ToString()))).ToList();
 
         // A client whose (encrypted) NPI the 277 files name; the page decrypts its name.
         static string NewClient(string npi)
         {
-            Rows("INSERT INTO tbl_In_Client (VC_Client_Name, VC_AX_Client_ID, VC_NPI, B_Is_Deleted) VALUES (@p0, @p1, @p2, 0)",
+            Scalar("INSERT INTO tbl_In_Client (VC_Client_Name, VC_AX_Client_ID, VC_NPI, B_Is_Deleted) VALUES (@p0, @p1, @p2, 0)",
                 "277 Clinic".Encrypt(), "AX277" + npi, global::ERAReader.DAL.Cryptography.Encrypt(npi));
             return Rows("SELECT MAX(N_Client_ID) FROM tbl_In_Client WHERE VC_AX_Client_ID = @p0", "AX277" + npi)[0];
         }
@@ -64,18 +52,6 @@ namespace ERAReader.Tests
             return "STC*" + category + ":562:85*20240501*" + action + "*150********" + reason;
         }
 
-        // Puts files on the SFTP server for the run, then removes them.
-        static void WithRemoteFiles(string folder, Dictionary<string, string> files, Action run)
-        {
-            using (var sftp = new SftpClient("127.0.0.1", 2222, "sftpuser", "sftppass"))
-            {
-                sftp.Connect();
-                foreach (var f in files) sftp.WriteAllText(folder + "/" + f.Key, f.Value);
-                try { run(); }
-                finally { foreach (var f in files.Keys) sftp.DeleteFile(folder + "/" + f); }
-            }
-        }
-
         static List<string> Downloads(string file)
         {
             return Rows("SELECT VC_ClearingHouse, VC_Downloaded_Path, B_Is_Read, VC_ReadStatus FROM tbl_CH_277_Downloaded_Files WHERE VC_T277FileName = @p0", file);
@@ -92,7 +68,7 @@ namespace ERAReader.Tests
         public void TriZettoDownloadsEachNewFileOnceAndStoresItsClaimStates()
         {
             string n = Unique(), client = NewClient(n), file = "TRZ" + n + ".277", old = "TRZ" + n + "_old.277";
-            Rows("INSERT INTO tbl_CH_277_Downloaded_Files (VC_ClearingHouse, VC_T277FileName, B_Is_Read) VALUES ('TRIZETTO', @p0, 1)", old);
+            Scalar("INSERT INTO tbl_CH_277_Downloaded_Files (VC_ClearingHouse, VC_T277FileName, B_Is_Read) VALUES ('TRIZETTO', @p0, 1)", old);
             var content = X277(n, Claim("ZCLAIM-" + n + "1", "STC*A2:20:PR*20240501*WQ*100"),
                 Claim("ZCLAIM-" + n + "2", Rejected("A7", "U", "SUBSCRIBER ID INVALID")));
             var claim = new BL.Claim { TrizettoError = "", filelocation = Local + "TRIZETTO/" };
@@ -154,7 +130,7 @@ namespace ERAReader.Tests
                 .Concat(Claim("Z-" + n + "2", Rejected("A7", "U", "PATIENT NOT FOUND")))
                 .Concat(Claim("Z-" + n + "3", Rejected("A3", "U", "RETURNED")))
                 .Concat(Claim("Z-1234567", "STC*A2:20*20240501*WQ*100")).ToArray()));
-            Rows("EXEC prc_I_Trizetto277downloadedFileInfo @p0, @p1", file, Local);
+            Scalar("EXEC prc_I_Trizetto277downloadedFileInfo @p0, @p1", file, Local);
 
             new BL.Claim { TrizettoError = "" }.Read277DownloadedFile("Trizetto");
 
@@ -172,7 +148,7 @@ namespace ERAReader.Tests
                 Claim("ZCLAIM-" + n + "1", Rejected("A7", "U", "FIRST"), Rejected("A6", "U", "SECOND")),
                 Claim("ZCLAIM-" + n + "2", Rejected("A7", "U", "FIRST"), "STC*A2:20*20240502*WQ*150"),
                 Claim("ZCLAIM-" + n + "3", "STC*A1:20*20240502*WP*150")));
-            Rows("EXEC prc_I_RPA277downloadedFileInfo @p0, @p1, ''", file, Local);
+            Scalar("EXEC prc_I_RPA277downloadedFileInfo @p0, @p1, ''", file, Local);
 
             new BL.Claim { TrizettoError = "" }.Read277DownloadedFile("RPA");
 
@@ -186,7 +162,7 @@ namespace ERAReader.Tests
         public void RpaFileThatCannotBeReadStaysUnread()
         {
             string file = "R" + Unique() + "_missing_277.INS";
-            Rows("EXEC prc_I_RPA277downloadedFileInfo @p0, @p1, ''", file, Local + "none/");
+            Scalar("EXEC prc_I_RPA277downloadedFileInfo @p0, @p1, ''", file, Local + "none/");
             try
             {
                 var claim = new BL.Claim { TrizettoError = "" };
@@ -197,7 +173,7 @@ namespace ERAReader.Tests
                 Assert.Contains(file, download[3]);
                 Assert.Contains(file, claim.TrizettoError);
             }
-            finally { Rows("DELETE FROM tbl_CH_277_Downloaded_Files WHERE VC_T277FileName = @p0", file); }
+            finally { Scalar("DELETE FROM tbl_CH_277_Downloaded_Files WHERE VC_T277FileName = @p0", file); }
         }
     }
 }

@@ -3,6 +3,7 @@ using System.Linq;
 using ERAReader.DAL;
 using ERAReader.DAL.DataAccess;
 using Xunit;
+using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
@@ -10,7 +11,6 @@ namespace ERAReader.Tests
     {
         static readonly Random Rnd = new Random();
         static string Unique() { lock (Rnd) return DateTime.Now.ToString("HHmmss") + Rnd.Next(1000, 9999); }
-        static DBDataContext Db() { return new DBDataContext(DBDataContext.ConnectionString); }
 
         static tbl_User_Master User(string code, string login)
         {

@@ -8,27 +8,6 @@ Public Class ClaimStatus276Tests
     Private ReadOnly pwd As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityPassword")
     Private Shared seq As Long = (DateTime.Now.Ticks \ 10000) Mod 100000000L * 100
 
-    Private Function Rows(ByVal text As String, ParamArray ByVal values() As Object) As DataTable
-        Dim dt As New DataTable()
-        Using cmd As New Data.SqlClient.SqlCommand(text, New Data.SqlClient.SqlConnection(cs))
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            Call New Data.SqlClient.SqlDataAdapter(cmd).Fill(dt)
-        End Using
-        Return dt
-    End Function
-
-    Private Function WaitFor(ByVal count As Integer, ByVal text As String, ParamArray ByVal values() As Object) As DataTable
-        Dim dt As DataTable = Nothing
-        For i = 1 To 60
-            dt = Rows(text, values)
-            If dt.Rows.Count >= count Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
-        Return dt
-    End Function
-
     ' A pending claim (tbl_Check276_Claims) of member id / relationship, and the 837 that carried it
     ' (PutFile), whose two lines the clearinghouse's 277 reports: 99213-25 and 85025, D8 dates.
     Private Function PendingClaim(ByVal memberId As String, ByVal last As String, ByVal first As String, ByVal rel As String) As Decimal
@@ -63,7 +42,7 @@ Public Class ClaimStatus276Tests
         Dim active = PendingClaim("MBR100001", "DOE", "JOHN", "S"), inactive = PendingClaim("MBR100003", "POE", "MARY", "C")
         Call New EligibilityCheckHelper.EDI276Request(cs, user, pwd, "X12").Get276RequestData()
         For Each c In {(No:=active, Policy:="MBR100001", Category:="A2", Status:="20"), (No:=inactive, Policy:="MBR100003", Category:="F2", Status:="109")}
-            Dim dt = WaitFor(2, Stored, c.No)
+            Dim dt = WaitFor(60, 2, Stored, c.No)
             Assert.Equal(2, dt.Rows.Count)
             Dim r = dt.Rows(0)
             Assert.Contains("ST*276*", r("VC_276Request").ToString())

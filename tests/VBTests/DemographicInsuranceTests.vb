@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports ERAReader
 
 ''' <summary>
@@ -116,16 +115,10 @@ Public Class DemographicInsuranceTests
         Dim client = Key()
         Dim pid = NewPatient(client, "Heal")
         Dim day = New DateTime(2030, 3, 14)
-        Using con As New SqlConnection(cs), cmd As New SqlCommand("INSERT INTO tbl_Patient_Appointment (N_Patient_IDF, SDT_Patient_App_Date, " &
-                "VC_Patient_App_S_Time, VC_Patient_App_E_Time, VC_Provider_Name) VALUES (@p, @d, @s, '10:00 AM', 'Dr. Grace')", con)
-            con.Open()
-            cmd.Parameters.AddWithValue("@p", pid)
-            cmd.Parameters.AddWithValue("@d", day)
-            cmd.Parameters.AddWithValue("@s", "09:30 AM")
-            cmd.ExecuteNonQuery()
-            cmd.Parameters("@d").Value = day.AddDays(-7)
-            cmd.ExecuteNonQuery()
-        End Using
+        For Each at In {day, day.AddDays(-7)}
+            Rows("INSERT INTO tbl_Patient_Appointment (N_Patient_IDF, SDT_Patient_App_Date, VC_Patient_App_S_Time, VC_Patient_App_E_Time, " &
+                 "VC_Provider_Name) VALUES (@p0, @p1, @p2, '10:00 AM', 'Dr. Grace')", pid, at, "09:30 AM")
+        Next
         Dim d As New Demographic(cs)
         Dim hh = Row(d.GetHealingHourInfo("H", client, day))
         Assert.Equal(day.AddHours(9.5), hh("STIME"))

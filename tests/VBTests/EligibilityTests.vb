@@ -7,17 +7,6 @@ Public Class EligibilityTests
     Private ReadOnly cs As String = Configuration.ConfigurationManager.AppSettings("constring")
     Private Shared seq As Long = (DateTime.Now.Ticks \ 10000) Mod 100000000L * 100 + 700000000000L
 
-    Private Function Rows(ByVal text As String, ParamArray ByVal values() As Object) As DataTable
-        Dim dt As New DataTable()
-        Using cmd As New Data.SqlClient.SqlCommand(text, New Data.SqlClient.SqlConnection(cs))
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
-            Next
-            Call New Data.SqlClient.SqlDataAdapter(cmd).Fill(dt)
-        End Using
-        Return dt
-    End Function
-
     ' A claim created yesterday for a new patient of a new client, sent by receiver (EMC_Receiver_1).
     Private Function Claim(ByVal last As String, ByVal first As String, ByVal memberId As String, ByVal receiver As String) As Decimal
         Dim no = Threading.Interlocked.Increment(seq)
@@ -34,16 +23,6 @@ Public Class EligibilityTests
 
     Private Const Stored As String = "SELECT r.VC_Status, r.VC_Source, r.B_Is_Error, r.VC_271_Description, t.VC_270, t.VC_Name FROM tbl_271_Response r " &
         "JOIN tbl_Claims c ON c.Claim_Number = r.N_ClaimNumber JOIN tbl_271 t ON t.N_Patient_IDF = c.PatientID WHERE r.N_ClaimNumber = @p0"
-
-    Private Function WaitForStored(ByVal no As Decimal) As DataTable
-        Dim dt As DataTable = Nothing
-        For i = 1 To 120
-            dt = Rows(Stored, no)
-            If dt.Rows.Count > 0 Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
-        Return dt
-    End Function
 
     <Fact>
     Public Sub LastCheckIsTheNewestRecordedChecker()
@@ -63,7 +42,7 @@ Public Class EligibilityTests
         Call New EligibilityCheckHelper.EligiblityClaimBucket(cs, "itsuser", "itspass", "itspass", "TESTER").SetEligibilityClaimsBucket("RPA")
         For Each c In {(No:=active, Status:="ACTIVE", Source:="RPA", Desc:=""), (No:=inactive, Status:="INACTIVE", Source:="EMDEON", Desc:=""),
                        (No:=unknown, Status:="ERROR", Source:="", Desc:="Subscriber/Insured Not Found<font color=red> (75)</font>")}
-            Dim dt = WaitForStored(c.No)
+            Dim dt = WaitFor(120, 1, Stored, c.No)
             Assert.Equal(1, dt.Rows.Count)
             Dim r = dt.Rows(0)
             Assert.Equal({c.Status, c.Source, c.Desc}, {r("VC_Status"), r("VC_Source"), If(IsDBNull(r("VC_271_Description")), "", r("VC_271_Description"))})
