@@ -21,9 +21,8 @@ STANDIN=$ROOT/stubs/SqlServer
 DLL=$STANDIN/bin/Release/SqlServerStandIn.dll
 
 sql() { mariadb --no-defaults --socket="$SOCK" --user="$ME" --default-character-set=utf8mb4 "$@"; }
-alive() { [ -f "$1" ] && kill -0 "$(cat "$1")" 2>/dev/null; }
+. "$ROOT/scripts/lib.sh"
 up() { sql -e 'SELECT 1' >/dev/null 2>&1; }
-listening() { (exec 3<>/dev/tcp/127.0.0.1/"$SQL_PORT") 2>/dev/null; }
 wait_for() { for _ in $(seq 1 120); do "$@" && return 0; sleep 0.5; done; return 1; }
 gone() { ! alive "$1"; }
 
@@ -57,12 +56,12 @@ start() {
       || { tail -30 "$RUN/sqlserver-build.log" >&2; exit 1; }
   fi
   if ! alive "$RUN/sqlserver.pid"; then
-    listening && { echo "db.sh: 127.0.0.1:$SQL_PORT is held by another process" >&2; exit 1; }
+    listening "$SQL_PORT" && { echo "db.sh: 127.0.0.1:$SQL_PORT is held by another process" >&2; exit 1; }
     nohup dotnet "$DLL" "$SQL_PORT" "Server=$SOCK;Protocol=Unix;User ID=sa;Password=sa" \
       </dev/null >>"$RUN/sqlserver.log" 2>&1 &
     echo $! >"$RUN/sqlserver.pid"
   fi
-  wait_for listening || { echo "db.sh: the stand-in did not start" >&2; tail -20 "$RUN/sqlserver.log" >&2; exit 1; }
+  wait_port "$SQL_PORT" 120 || { echo "db.sh: the stand-in did not start" >&2; tail -20 "$RUN/sqlserver.log" >&2; exit 1; }
   echo "SQL Server stand-in on 127.0.0.1:$SQL_PORT (MariaDB on 127.0.0.1:$PORT, $SOCK)"
 }
 

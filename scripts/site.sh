@@ -12,16 +12,7 @@ SRC=$ROOT/003_ERAReader/src
 CONF=$ROOT/003_ERAReader/host/nginx.conf
 export MONO_IOMAP=all
 
-alive() { [ -f "$1" ] && kill -0 "$(cat "$1")" 2>/dev/null; }
-
-wait_port() {
-  for _ in $(seq 1 120); do
-    (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null && return 0
-    sleep 0.5
-  done
-  echo "nothing answers on 127.0.0.1:$1" >&2
-  return 1
-}
+. scripts/lib.sh
 
 start() {
   # the log folder the claim page (ClaimUtil.WriteToFile) appends each submitted 837 and reply to
@@ -31,11 +22,11 @@ start() {
     (cd "$RUN" && exec setsid nohup fastcgi-mono-server4 /applications=/:"$SRC/" /socket=tcp:127.0.0.1:9081 \
       /logfile="$RUN/fastcgi.log" /loglevels=Standard >"$RUN/fastcgi.out" 2>&1 </dev/null) &
     echo $! >"$RUN/fastcgi.pid"
-    wait_port 9081
+    wait_port 9081 120
   fi
   if ! alive "$RUN/nginx.pid"; then
     nginx -p "$ROOT/" -c "$CONF" -e "$RUN/nginx-error.log"
-    wait_port 8080
+    wait_port 8080 120
   fi
   echo "site: http://127.0.0.1:8080/frmClaimRequest.aspx?uname=<user>, /frmDeleteMigration.aspx, /frmEligibilityCheck.aspx"
 }

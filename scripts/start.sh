@@ -6,7 +6,6 @@
 #   scripts/start.sh stop       stop all
 set -uo pipefail
 cd "$(dirname "$0")/.."
-export MONO_IOMAP=all
 case "${1:-}" in
   stop)
     bash scripts/site.sh stop; bash scripts/stubs.sh stop; bash scripts/db.sh stop; exit 0 ;;

@@ -21,16 +21,7 @@ SFTP_PASSWORD=${SFTP_PASSWORD:-sftppass}
 SFTP_HOME=${SFTP_HOME:-/home/$SFTP_USER}
 SSHD_DIR=$RUN/sftp
 
-alive() { [ -f "$1" ] && kill -0 "$(cat "$1")" 2>/dev/null; }
-
-wait_port() {
-  for _ in $(seq 1 60); do
-    (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null && return 0
-    sleep 0.5
-  done
-  echo "nothing answers on 127.0.0.1:$1" >&2
-  return 1
-}
+. scripts/lib.sh
 
 start() {
   mkdir -p "$RUN" "$CH_DIR" "$SSHD_DIR"
@@ -41,7 +32,7 @@ start() {
     setsid nohup dotnet "$CH_DLL" --port "$CH_PORT" --dir "$CH_DIR" --data "$CH_DATA" \
       >"$RUN/clearinghouse.log" 2>&1 </dev/null &
     echo $! >"$RUN/clearinghouse.pid"
-    wait_port "$CH_PORT"
+    wait_port "$CH_PORT" 60
   fi
   echo "clearinghouse: http://127.0.0.1:$CH_PORT/ITSWS.asmx and http://127.0.0.1:$CH_PORT/core"
 
@@ -70,7 +61,7 @@ ForceCommand internal-sftp
 EOF
     mkdir -p /run/sshd
     /usr/sbin/sshd -f "$SSHD_DIR/sshd_config" -E "$SSHD_DIR/sshd.log"
-    wait_port "$SFTP_PORT"
+    wait_port "$SFTP_PORT" 60
   fi
   echo "sftp: 127.0.0.1:$SFTP_PORT, $SFTP_USER / $SFTP_PASSWORD, files in $SFTP_HOME"
 }

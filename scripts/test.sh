@@ -7,7 +7,6 @@ export MONO_IOMAP=all
 dotnet build ERAReader.slnx -nologo -v q || { echo "build failed"; echo "0 passed, 1 failed"; exit 1; }
 bash scripts/start.sh services || { echo "services failed to start"; echo "0 passed, 1 failed"; exit 1; }
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-mkdir -p run
 passed=0; failed=0
 for dll in tests/CSharpTests/bin/Debug/CSharpTests.dll tests/VBTests/bin/Debug/VBTests.dll; do
   [ -f "$dll" ] || { echo "missing $dll"; failed=$((failed+1)); continue; }

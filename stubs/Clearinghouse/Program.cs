@@ -40,8 +40,7 @@ static class Program
         DataDir = Environment.GetEnvironmentVariable("CLEARINGHOUSE_DATA") ?? "stubs/Clearinghouse/data";
         for (int i = 0; i < args.Length; i++)
         {
-            if (int.TryParse(args[i], out int p)) port = p;
-            else if (args[i] == "--port") port = int.Parse(args[++i]);
+            if (args[i] == "--port") port = int.Parse(args[++i]);
             else if (args[i] == "--dir") RunDir = args[++i];
             else if (args[i] == "--data") DataDir = args[++i];
         }
@@ -180,7 +179,7 @@ static class Program
     static (int, string) PutFile(string type, string encoded)
     {
         byte[] data = Convert.FromBase64String(encoded ?? "");
-        bool isZip = data.Length > 4 && data[0] == 'P' && data[1] == 'K';
+        bool isZip = IsZip(data);
         string text = Text(data);
         if (!text.Contains("ISA")) throw new InvalidDataException("the batch holds no X12 interchange");
         lock (Gate)
@@ -193,10 +192,12 @@ static class Program
         }
     }
 
+    static bool IsZip(byte[] data) => data.Length > 4 && data[0] == 'P' && data[1] == 'K';
+
     // A batch as sent: plain text, or a zip whose entries are joined.
     static string Text(byte[] data)
     {
-        if (!(data.Length > 4 && data[0] == 'P' && data[1] == 'K')) return Encoding.UTF8.GetString(data);
+        if (!IsZip(data)) return Encoding.UTF8.GetString(data);
         using (var zip = new ZipArchive(new MemoryStream(data)))
             return string.Concat(zip.Entries.Select(e => new StreamReader(e.Open()).ReadToEnd()));
     }
@@ -289,6 +290,14 @@ static class Program
                 && (id != "" ? eq(m.Id, id) : eq(m.Last, El(nm1, 3)) && eq(m.First, El(nm1, 4))));
     }
 
+    // An HL block of a 270 or 276: the payer's id (NM1*PR, level 20) is kept for the subscriber (NM1*IL,
+    // level 22) looked up after it.
+    static void Look(string level, List<string[]> segs, ref string payer, ref Member m)
+    {
+        if (level == "20") payer = El(segs.FirstOrDefault(s => s[0] == "NM1" && El(s, 1) == "PR"), 9);
+        if (level == "22") m = Find(payer, segs.FirstOrDefault(s => s[0] == "NM1" && El(s, 1) == "IL"));
+    }
+
     // 271: the 270's HL tree answered. A known member gets EB*1 (active) or EB*6 (inactive) for each
     // EQ of the patient's level; an unknown subscriber gets AAA*N**75 and no dependent level.
     static string Reply271(X12 rq)
@@ -304,8 +313,7 @@ static class Program
             var (hl, segs) = blocks[b];
             string level = El(hl, 3);
             bool patient = level == "23" || (level == "22" && !(b + 1 < blocks.Count && El(blocks[b + 1].Hl, 3) == "23"));
-            if (level == "20") payer = El(segs.FirstOrDefault(s => s[0] == "NM1" && El(s, 1) == "PR"), 9);
-            if (level == "22") m = Find(payer, segs.FirstOrDefault(s => s[0] == "NM1" && El(s, 1) == "IL"));
+            Look(level, segs, ref payer, ref m);
             if (level == "23" && m == null) continue;
             body.Add(level == "22" && m == null ? rq.Seg("HL", El(hl, 1), El(hl, 2), "22", "0") : rq.Seg(hl));
             bool aaa = level == "22" && m == null, named = false;
@@ -344,8 +352,7 @@ static class Program
         foreach (var (hl, segs) in rq.Blocks())
         {
             body.Add(rq.Seg(hl));
-            if (El(hl, 3) == "20") payer = El(segs.FirstOrDefault(s => s[0] == "NM1" && El(s, 1) == "PR"), 9);
-            if (El(hl, 3) == "22") m = Find(payer, segs.FirstOrDefault(s => s[0] == "NM1" && El(s, 1) == "IL"));
+            Look(El(hl, 3), segs, ref payer, ref m);
             string status = m == null ? "A4" + c + "35" : m.Active ? "A2" + c + "20" : "F2" + c + "109" + c + "IL";
             for (int i = 0; i < segs.Count; i++)
             {

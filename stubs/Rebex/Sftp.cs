@@ -12,7 +12,7 @@ namespace Rebex.Net
     public class Sftp : IDisposable
     {
         private string host;
-        private int port = 22;
+        private int port;
         private SftpClient client;
 
         public void Connect(string serverName)
