@@ -1,7 +1,9 @@
 -- Tables the jobs use, as the LINQ entities in 006_ERAReaderDAL map them (columns and types from
 -- their attributes). IDENTITY columns: MariaDB allows AUTO_INCREMENT on integers only, and these are DECIMAL(18,0),
--- so a BEFORE INSERT trigger numbers them and leaves the new id in @scope_identity, which the
--- SQL Server stand-in reads for SCOPE_IDENTITY().
+-- so a BEFORE INSERT trigger numbers them from the table's row in mssql_identity (at the end) and
+-- leaves the new id in @scope_identity, which the SQL Server stand-in reads for SCOPE_IDENTITY().
+-- As in SQL Server, no value is given twice (the counter is not transactional and never goes
+-- back) and an id inserted explicitly moves the numbering past it.
 
 CREATE TABLE IF NOT EXISTS `tbl_Hospital_Master` (
   `N_HS_ID` DECIMAL(18,0) NOT NULL,
@@ -274,22 +276,22 @@ CREATE TABLE IF NOT EXISTS `tbl_ProviderAdjustment` (
   `SDT_FiscalPeriod` DATETIME(3) NULL,
   `VC_AdjustmentReasonCode1` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier1` VARCHAR(50) NULL,
-  `Monetary_Amount1` DECIMAL(18,2) NULL,
+  `Monetary_Amount1` DECIMAL(18,0) NULL,
   `VC_AdjustmentReasonCode2` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier2` VARCHAR(50) NULL,
-  `Monetary_Amount2` DECIMAL(18,2) NULL,
+  `Monetary_Amount2` DECIMAL(18,0) NULL,
   `VC_AdjustmentReasonCode3` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier3` VARCHAR(50) NULL,
-  `Monetary_Amount3` DECIMAL(18,2) NULL,
+  `Monetary_Amount3` DECIMAL(18,0) NULL,
   `VC_AdjustmentReasonCode4` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier4` VARCHAR(50) NULL,
-  `Monetary_Amount4` DECIMAL(18,2) NULL,
+  `Monetary_Amount4` DECIMAL(18,0) NULL,
   `VC_AdjustmentReasonCode5` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier5` VARCHAR(50) NULL,
-  `Monetary_Amount5` DECIMAL(18,2) NULL,
+  `Monetary_Amount5` DECIMAL(18,0) NULL,
   `VC_AdjustmentReasonCode6` VARCHAR(10) NULL,
   `VC_ProviderAdjustmenIdentifier6` VARCHAR(50) NULL,
-  `Monetary_Amount6` DECIMAL(18,2) NULL,
+  `Monetary_Amount6` DECIMAL(18,0) NULL,
   PRIMARY KEY (`N_PID`)
 );
 
@@ -1674,233 +1676,225 @@ CREATE TABLE IF NOT EXISTS `tbl_migration_primary_type` (
   `sub_char` VARCHAR(50) NULL
 );
 
+-- The last identity value given per table, and the next one: a new row's (id NULL or 0), or an
+-- explicit id, which moves the numbering past it.
+CREATE TABLE IF NOT EXISTS mssql_identity (t VARCHAR(64) PRIMARY KEY, n DECIMAL(18,0) NOT NULL) ENGINE=Aria;
 DELIMITER //
-CREATE TRIGGER IF NOT EXISTS `tbl_Hospital_Master_identity` BEFORE INSERT ON `tbl_Hospital_Master` FOR EACH ROW BEGIN
-  IF NEW.`N_HS_ID` IS NULL OR NEW.`N_HS_ID` = 0 THEN SET NEW.`N_HS_ID` = (SELECT IFNULL(MAX(`N_HS_ID`), 0) + 1 FROM `tbl_Hospital_Master`); END IF;
-  SET @scope_identity = NEW.`N_HS_ID`;
+CREATE OR REPLACE FUNCTION mssql_next_identity(tbl VARCHAR(64), id DECIMAL(18,0)) RETURNS DECIMAL(18,0)
+BEGIN
+  INSERT INTO mssql_identity VALUES (tbl, LAST_INSERT_ID(IFNULL(NULLIF(id, 0), 1)))
+    ON DUPLICATE KEY UPDATE n = LAST_INSERT_ID(IF(IFNULL(id, 0) = 0, n + 1, GREATEST(n, id)));
+  RETURN IF(IFNULL(id, 0) = 0, LAST_INSERT_ID(), id);
 END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Subscriber_Info_identity` BEFORE INSERT ON `tbl_Patient_Subscriber_Info` FOR EACH ROW BEGIN
-  IF NEW.`N_SUB_ID` IS NULL OR NEW.`N_SUB_ID` = 0 THEN SET NEW.`N_SUB_ID` = (SELECT IFNULL(MAX(`N_SUB_ID`), 0) + 1 FROM `tbl_Patient_Subscriber_Info`); END IF;
-  SET @scope_identity = NEW.`N_SUB_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ClaimDetail_ErrorLog_identity` BEFORE INSERT ON `tbl_Emdeon_ClaimDetail_ErrorLog` FOR EACH ROW BEGIN
-  IF NEW.`N_Id` IS NULL OR NEW.`N_Id` = 0 THEN SET NEW.`N_Id` = (SELECT IFNULL(MAX(`N_Id`), 0) + 1 FROM `tbl_Emdeon_ClaimDetail_ErrorLog`); END IF;
-  SET @scope_identity = NEW.`N_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimService_Transactions_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimService_Transactions` FOR EACH ROW BEGIN
-  IF NEW.`N_Trn_Id` IS NULL OR NEW.`N_Trn_Id` = 0 THEN SET NEW.`N_Trn_Id` = (SELECT IFNULL(MAX(`N_Trn_Id`), 0) + 1 FROM `tbl_Emdeon_ERA_ClaimService_Transactions`); END IF;
-  SET @scope_identity = NEW.`N_Trn_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimServices_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimServices` FOR EACH ROW BEGIN
-  IF NEW.`N_Service_Id` IS NULL OR NEW.`N_Service_Id` = 0 THEN SET NEW.`N_Service_Id` = (SELECT IFNULL(MAX(`N_Service_Id`), 0) + 1 FROM `tbl_Emdeon_ERA_ClaimServices`); END IF;
-  SET @scope_identity = NEW.`N_Service_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimService_HC_Remarks_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimService_HC_Remarks` FOR EACH ROW BEGIN
-  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_Emdeon_ERA_ClaimService_HC_Remarks`); END IF;
-  SET @scope_identity = NEW.`N_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_271_EB_identity` BEFORE INSERT ON `tbl_271_EB` FOR EACH ROW BEGIN
-  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_271_EB`); END IF;
-  SET @scope_identity = NEW.`N_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_837_Claims_identity` BEFORE INSERT ON `tbl_Emdeon_837_Claims` FOR EACH ROW BEGIN
-  IF NEW.`N_837Cl_Id` IS NULL OR NEW.`N_837Cl_Id` = 0 THEN SET NEW.`N_837Cl_Id` = (SELECT IFNULL(MAX(`N_837Cl_Id`), 0) + 1 FROM `tbl_Emdeon_837_Claims`); END IF;
-  SET @scope_identity = NEW.`N_837Cl_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_GetFiles_identity` BEFORE INSERT ON `tbl_Emdeon_GetFiles` FOR EACH ROW BEGIN
-  IF NEW.`N_Response_Id` IS NULL OR NEW.`N_Response_Id` = 0 THEN SET NEW.`N_Response_Id` = (SELECT IFNULL(MAX(`N_Response_Id`), 0) + 1 FROM `tbl_Emdeon_GetFiles`); END IF;
-  SET @scope_identity = NEW.`N_Response_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_Segregated_Responses_identity` BEFORE INSERT ON `tbl_Emdeon_Segregated_Responses` FOR EACH ROW BEGIN
-  IF NEW.`N_Seg_Id` IS NULL OR NEW.`N_Seg_Id` = 0 THEN SET NEW.`N_Seg_Id` = (SELECT IFNULL(MAX(`N_Seg_Id`), 0) + 1 FROM `tbl_Emdeon_Segregated_Responses`); END IF;
-  SET @scope_identity = NEW.`N_Seg_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_User_Master_identity` BEFORE INSERT ON `tbl_User_Master` FOR EACH ROW BEGIN
-  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_User_Master`); END IF;
-  SET @scope_identity = NEW.`N_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Appointments_Patient_Insurance_Info_identity` BEFORE INSERT ON `tbl_Appointments_Patient_Insurance_Info` FOR EACH ROW BEGIN
-  IF NEW.`N_API_ID` IS NULL OR NEW.`N_API_ID` = 0 THEN SET NEW.`N_API_ID` = (SELECT IFNULL(MAX(`N_API_ID`), 0) + 1 FROM `tbl_Appointments_Patient_Insurance_Info`); END IF;
-  SET @scope_identity = NEW.`N_API_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Session_Master_identity` BEFORE INSERT ON `tbl_Session_Master` FOR EACH ROW BEGIN
-  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_Session_Master`); END IF;
-  SET @scope_identity = NEW.`N_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Specialty_Type_identity` BEFORE INSERT ON `tbl_Specialty_Type` FOR EACH ROW BEGIN
-  IF NEW.`N_Sp_ID` IS NULL OR NEW.`N_Sp_ID` = 0 THEN SET NEW.`N_Sp_ID` = (SELECT IFNULL(MAX(`N_Sp_ID`), 0) + 1 FROM `tbl_Specialty_Type`); END IF;
-  SET @scope_identity = NEW.`N_Sp_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_ProviderAdjustment_identity` BEFORE INSERT ON `tbl_ProviderAdjustment` FOR EACH ROW BEGIN
-  IF NEW.`N_PID` IS NULL OR NEW.`N_PID` = 0 THEN SET NEW.`N_PID` = (SELECT IFNULL(MAX(`N_PID`), 0) + 1 FROM `tbl_ProviderAdjustment`); END IF;
-  SET @scope_identity = NEW.`N_PID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Alternate_Location_identity` BEFORE INSERT ON `tbl_In_Client_Alternate_Location` FOR EACH ROW BEGIN
-  IF NEW.`N_ALOC_ID` IS NULL OR NEW.`N_ALOC_ID` = 0 THEN SET NEW.`N_ALOC_ID` = (SELECT IFNULL(MAX(`N_ALOC_ID`), 0) + 1 FROM `tbl_In_Client_Alternate_Location`); END IF;
-  SET @scope_identity = NEW.`N_ALOC_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Alternate_Location_identity` BEFORE INSERT ON `tbl_Patient_Alternate_Location` FOR EACH ROW BEGIN
-  IF NEW.`N_ALOC_ID` IS NULL OR NEW.`N_ALOC_ID` = 0 THEN SET NEW.`N_ALOC_ID` = (SELECT IFNULL(MAX(`N_ALOC_ID`), 0) + 1 FROM `tbl_Patient_Alternate_Location`); END IF;
-  SET @scope_identity = NEW.`N_ALOC_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Appointment_identity` BEFORE INSERT ON `tbl_Patient_Appointment` FOR EACH ROW BEGIN
-  IF NEW.`N_Patient_App_ID` IS NULL OR NEW.`N_Patient_App_ID` = 0 THEN SET NEW.`N_Patient_App_ID` = (SELECT IFNULL(MAX(`N_Patient_App_ID`), 0) + 1 FROM `tbl_Patient_Appointment`); END IF;
-  SET @scope_identity = NEW.`N_Patient_App_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Guarantor_Details_identity` BEFORE INSERT ON `tbl_Patient_Guarantor_Details` FOR EACH ROW BEGIN
-  IF NEW.`N_GU_ID` IS NULL OR NEW.`N_GU_ID` = 0 THEN SET NEW.`N_GU_ID` = (SELECT IFNULL(MAX(`N_GU_ID`), 0) + 1 FROM `tbl_Patient_Guarantor_Details`); END IF;
-  SET @scope_identity = NEW.`N_GU_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Image_Attachments_identity` BEFORE INSERT ON `tbl_Patient_Image_Attachments` FOR EACH ROW BEGIN
-  IF NEW.`N_Img_ID` IS NULL OR NEW.`N_Img_ID` = 0 THEN SET NEW.`N_Img_ID` = (SELECT IFNULL(MAX(`N_Img_ID`), 0) + 1 FROM `tbl_Patient_Image_Attachments`); END IF;
-  SET @scope_identity = NEW.`N_Img_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Contacts_identity` BEFORE INSERT ON `tbl_Insurance_Contacts` FOR EACH ROW BEGIN
-  IF NEW.`N_Insurance_Contact_ID` IS NULL OR NEW.`N_Insurance_Contact_ID` = 0 THEN SET NEW.`N_Insurance_Contact_ID` = (SELECT IFNULL(MAX(`N_Insurance_Contact_ID`), 0) + 1 FROM `tbl_Insurance_Contacts`); END IF;
-  SET @scope_identity = NEW.`N_Insurance_Contact_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_EDI_identity` BEFORE INSERT ON `tbl_Insurance_EDI` FOR EACH ROW BEGIN
-  IF NEW.`N_Insurance_EDI_ID` IS NULL OR NEW.`N_Insurance_EDI_ID` = 0 THEN SET NEW.`N_Insurance_EDI_ID` = (SELECT IFNULL(MAX(`N_Insurance_EDI_ID`), 0) + 1 FROM `tbl_Insurance_EDI`); END IF;
-  SET @scope_identity = NEW.`N_Insurance_EDI_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Locations_identity` BEFORE INSERT ON `tbl_Insurance_Locations` FOR EACH ROW BEGIN
-  IF NEW.`N_Insurance_Location_ID` IS NULL OR NEW.`N_Insurance_Location_ID` = 0 THEN SET NEW.`N_Insurance_Location_ID` = (SELECT IFNULL(MAX(`N_Insurance_Location_ID`), 0) + 1 FROM `tbl_Insurance_Locations`); END IF;
-  SET @scope_identity = NEW.`N_Insurance_Location_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Realtime_Options_identity` BEFORE INSERT ON `tbl_Insurance_Realtime_Options` FOR EACH ROW BEGIN
-  IF NEW.`N_insurance_Realtime_ID` IS NULL OR NEW.`N_insurance_Realtime_ID` = 0 THEN SET NEW.`N_insurance_Realtime_ID` = (SELECT IFNULL(MAX(`N_insurance_Realtime_ID`), 0) + 1 FROM `tbl_Insurance_Realtime_Options`); END IF;
-  SET @scope_identity = NEW.`N_insurance_Realtime_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Type_Code_identity` BEFORE INSERT ON `tbl_Insurance_Type_Code` FOR EACH ROW BEGIN
-  IF NEW.`N_Ins_Type_ID` IS NULL OR NEW.`N_Ins_Type_ID` = 0 THEN SET NEW.`N_Ins_Type_ID` = (SELECT IFNULL(MAX(`N_Ins_Type_ID`), 0) + 1 FROM `tbl_Insurance_Type_Code`); END IF;
-  SET @scope_identity = NEW.`N_Ins_Type_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_271_identity` BEFORE INSERT ON `tbl_271` FOR EACH ROW BEGIN
-  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_271`); END IF;
-  SET @scope_identity = NEW.`N_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_migration_identity` BEFORE INSERT ON `tbl_migration` FOR EACH ROW BEGIN
-  IF NEW.`id` IS NULL OR NEW.`id` = 0 THEN SET NEW.`id` = (SELECT IFNULL(MAX(`id`), 0) + 1 FROM `tbl_migration`); END IF;
-  SET @scope_identity = NEW.`id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_identity` BEFORE INSERT ON `tbl_Migration_Copy` FOR EACH ROW BEGIN
-  IF NEW.`id` IS NULL OR NEW.`id` = 0 THEN SET NEW.`id` = (SELECT IFNULL(MAX(`id`), 0) + 1 FROM `tbl_Migration_Copy`); END IF;
-  SET @scope_identity = NEW.`id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_P_identity` BEFORE INSERT ON `tbl_Migration_Copy_P` FOR EACH ROW BEGIN
-  IF NEW.`id` IS NULL OR NEW.`id` = 0 THEN SET NEW.`id` = (SELECT IFNULL(MAX(`id`), 0) + 1 FROM `tbl_Migration_Copy_P`); END IF;
-  SET @scope_identity = NEW.`id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_EB_Master_identity` BEFORE INSERT ON `tbl_EB_Master` FOR EACH ROW BEGIN
-  IF NEW.`N_EB_ID` IS NULL OR NEW.`N_EB_ID` = 0 THEN SET NEW.`N_EB_ID` = (SELECT IFNULL(MAX(`N_EB_ID`), 0) + 1 FROM `tbl_EB_Master`); END IF;
-  SET @scope_identity = NEW.`N_EB_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_271_Temp_identity` BEFORE INSERT ON `tbl_271_Temp` FOR EACH ROW BEGIN
-  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_271_Temp`); END IF;
-  SET @scope_identity = NEW.`N_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_837_Response_Mapping_identity` BEFORE INSERT ON `tbl_837_Response_Mapping` FOR EACH ROW BEGIN
-  IF NEW.`N_Id` IS NULL OR NEW.`N_Id` = 0 THEN SET NEW.`N_Id` = (SELECT IFNULL(MAX(`N_Id`), 0) + 1 FROM `tbl_837_Response_Mapping`); END IF;
-  SET @scope_identity = NEW.`N_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_AAA_Code_identity` BEFORE INSERT ON `tbl_AAA_Code` FOR EACH ROW BEGIN
-  IF NEW.`N_AAA_ID` IS NULL OR NEW.`N_AAA_ID` = 0 THEN SET NEW.`N_AAA_ID` = (SELECT IFNULL(MAX(`N_AAA_ID`), 0) + 1 FROM `tbl_AAA_Code`); END IF;
-  SET @scope_identity = NEW.`N_AAA_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Audit_Trail_identity` BEFORE INSERT ON `tbl_Audit_Trail` FOR EACH ROW BEGIN
-  IF NEW.`N_Audit_ID` IS NULL OR NEW.`N_Audit_ID` = 0 THEN SET NEW.`N_Audit_ID` = (SELECT IFNULL(MAX(`N_Audit_ID`), 0) + 1 FROM `tbl_Audit_Trail`); END IF;
-  SET @scope_identity = NEW.`N_Audit_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Claims_identity` BEFORE INSERT ON `tbl_Claims` FOR EACH ROW BEGIN
-  IF NEW.`ClaimID` IS NULL OR NEW.`ClaimID` = 0 THEN SET NEW.`ClaimID` = (SELECT IFNULL(MAX(`ClaimID`), 0) + 1 FROM `tbl_Claims`); END IF;
-  SET @scope_identity = NEW.`ClaimID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERAs_identity` BEFORE INSERT ON `tbl_Emdeon_ERAs` FOR EACH ROW BEGIN
-  IF NEW.`N_ERA_Id` IS NULL OR NEW.`N_ERA_Id` = 0 THEN SET NEW.`N_ERA_Id` = (SELECT IFNULL(MAX(`N_ERA_Id`), 0) + 1 FROM `tbl_Emdeon_ERAs`); END IF;
-  SET @scope_identity = NEW.`N_ERA_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_Claims_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_Claims` FOR EACH ROW BEGIN
-  IF NEW.`N_ERAClaim_Id` IS NULL OR NEW.`N_ERAClaim_Id` = 0 THEN SET NEW.`N_ERAClaim_Id` = (SELECT IFNULL(MAX(`N_ERAClaim_Id`), 0) + 1 FROM `tbl_Emdeon_ERA_Claims`); END IF;
-  SET @scope_identity = NEW.`N_ERAClaim_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_identity` BEFORE INSERT ON `tbl_In_Client` FOR EACH ROW BEGIN
-  IF NEW.`N_Client_ID` IS NULL OR NEW.`N_Client_ID` = 0 THEN SET NEW.`N_Client_ID` = (SELECT IFNULL(MAX(`N_Client_ID`), 0) + 1 FROM `tbl_In_Client`); END IF;
-  SET @scope_identity = NEW.`N_Client_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Insurance_Matrix_identity` BEFORE INSERT ON `tbl_In_Client_Insurance_Matrix` FOR EACH ROW BEGIN
-  IF NEW.`N_IM_ID` IS NULL OR NEW.`N_IM_ID` = 0 THEN SET NEW.`N_IM_ID` = (SELECT IFNULL(MAX(`N_IM_ID`), 0) + 1 FROM `tbl_In_Client_Insurance_Matrix`); END IF;
-  SET @scope_identity = NEW.`N_IM_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Provider_identity` BEFORE INSERT ON `tbl_In_Client_Provider` FOR EACH ROW BEGIN
-  IF NEW.`N_PRO_ID` IS NULL OR NEW.`N_PRO_ID` = 0 THEN SET NEW.`N_PRO_ID` = (SELECT IFNULL(MAX(`N_PRO_ID`), 0) + 1 FROM `tbl_In_Client_Provider`); END IF;
-  SET @scope_identity = NEW.`N_PRO_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_ProviderInsurance_identity` BEFORE INSERT ON `tbl_In_Client_ProviderInsurance` FOR EACH ROW BEGIN
-  IF NEW.`N_Id` IS NULL OR NEW.`N_Id` = 0 THEN SET NEW.`N_Id` = (SELECT IFNULL(MAX(`N_Id`), 0) + 1 FROM `tbl_In_Client_ProviderInsurance`); END IF;
-  SET @scope_identity = NEW.`N_Id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Industry_Codes_identity` BEFORE INSERT ON `tbl_Industry_Codes` FOR EACH ROW BEGIN
-  IF NEW.`N_Ind_ID` IS NULL OR NEW.`N_Ind_ID` = 0 THEN SET NEW.`N_Ind_ID` = (SELECT IFNULL(MAX(`N_Ind_ID`), 0) + 1 FROM `tbl_Industry_Codes`); END IF;
-  SET @scope_identity = NEW.`N_Ind_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_identity` BEFORE INSERT ON `tbl_Insurance` FOR EACH ROW BEGIN
-  IF NEW.`N_Insurance_ID` IS NULL OR NEW.`N_Insurance_ID` = 0 THEN SET NEW.`N_Insurance_ID` = (SELECT IFNULL(MAX(`N_Insurance_ID`), 0) + 1 FROM `tbl_Insurance`); END IF;
-  SET @scope_identity = NEW.`N_Insurance_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Location_identity` BEFORE INSERT ON `tbl_Location` FOR EACH ROW BEGIN
-  IF NEW.`N_ID` IS NULL OR NEW.`N_ID` = 0 THEN SET NEW.`N_ID` = (SELECT IFNULL(MAX(`N_ID`), 0) + 1 FROM `tbl_Location`); END IF;
-  SET @scope_identity = NEW.`N_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Medi_Phy_identity` BEFORE INSERT ON `tbl_Medi_Phy` FOR EACH ROW BEGIN
-  IF NEW.`MedisoftPhyID` IS NULL OR NEW.`MedisoftPhyID` = 0 THEN SET NEW.`MedisoftPhyID` = (SELECT IFNULL(MAX(`MedisoftPhyID`), 0) + 1 FROM `tbl_Medi_Phy`); END IF;
-  SET @scope_identity = NEW.`MedisoftPhyID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_P_Relation_Case_Num_identity` BEFORE INSERT ON `tbl_Migration_Copy_P_Relation_Case_Num` FOR EACH ROW BEGIN
-  IF NEW.`id` IS NULL OR NEW.`id` = 0 THEN SET NEW.`id` = (SELECT IFNULL(MAX(`id`), 0) + 1 FROM `tbl_Migration_Copy_P_Relation_Case_Num`); END IF;
-  SET @scope_identity = NEW.`id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_T_identity` BEFORE INSERT ON `tbl_Migration_Copy_T` FOR EACH ROW BEGIN
-  IF NEW.`id` IS NULL OR NEW.`id` = 0 THEN SET NEW.`id` = (SELECT IFNULL(MAX(`id`), 0) + 1 FROM `tbl_Migration_Copy_T`); END IF;
-  SET @scope_identity = NEW.`id`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Summary_identity` BEFORE INSERT ON `tbl_Migration_Summary` FOR EACH ROW BEGIN
-  IF NEW.`ID` IS NULL OR NEW.`ID` = 0 THEN SET NEW.`ID` = (SELECT IFNULL(MAX(`ID`), 0) + 1 FROM `tbl_Migration_Summary`); END IF;
-  SET @scope_identity = NEW.`ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_identity` BEFORE INSERT ON `tbl_Patient` FOR EACH ROW BEGIN
-  IF NEW.`N_Patient_ID` IS NULL OR NEW.`N_Patient_ID` = 0 THEN SET NEW.`N_Patient_ID` = (SELECT IFNULL(MAX(`N_Patient_ID`), 0) + 1 FROM `tbl_Patient`); END IF;
-  SET @scope_identity = NEW.`N_Patient_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Doc_Attachments_identity` BEFORE INSERT ON `tbl_Patient_Doc_Attachments` FOR EACH ROW BEGIN
-  IF NEW.`N_Doc_ID` IS NULL OR NEW.`N_Doc_ID` = 0 THEN SET NEW.`N_Doc_ID` = (SELECT IFNULL(MAX(`N_Doc_ID`), 0) + 1 FROM `tbl_Patient_Doc_Attachments`); END IF;
-  SET @scope_identity = NEW.`N_Doc_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Emergency_Contact_Person_identity` BEFORE INSERT ON `tbl_Patient_Emergency_Contact_Person` FOR EACH ROW BEGIN
-  IF NEW.`N_EMG_ID` IS NULL OR NEW.`N_EMG_ID` = 0 THEN SET NEW.`N_EMG_ID` = (SELECT IFNULL(MAX(`N_EMG_ID`), 0) + 1 FROM `tbl_Patient_Emergency_Contact_Person`); END IF;
-  SET @scope_identity = NEW.`N_EMG_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Employer_Details_identity` BEFORE INSERT ON `tbl_Patient_Employer_Details` FOR EACH ROW BEGIN
-  IF NEW.`N_EMP_ID` IS NULL OR NEW.`N_EMP_ID` = 0 THEN SET NEW.`N_EMP_ID` = (SELECT IFNULL(MAX(`N_EMP_ID`), 0) + 1 FROM `tbl_Patient_Employer_Details`); END IF;
-  SET @scope_identity = NEW.`N_EMP_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Insurance_Info_identity` BEFORE INSERT ON `tbl_Patient_Insurance_Info` FOR EACH ROW BEGIN
-  IF NEW.`N_INS_ID` IS NULL OR NEW.`N_INS_ID` = 0 THEN SET NEW.`N_INS_ID` = (SELECT IFNULL(MAX(`N_INS_ID`), 0) + 1 FROM `tbl_Patient_Insurance_Info`); END IF;
-  SET @scope_identity = NEW.`N_INS_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Other_Provider_Info_identity` BEFORE INSERT ON `tbl_Patient_Other_Provider_Info` FOR EACH ROW BEGIN
-  IF NEW.`N_PRO_ID` IS NULL OR NEW.`N_PRO_ID` = 0 THEN SET NEW.`N_PRO_ID` = (SELECT IFNULL(MAX(`N_PRO_ID`), 0) + 1 FROM `tbl_Patient_Other_Provider_Info`); END IF;
-  SET @scope_identity = NEW.`N_PRO_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_PCP_Info_identity` BEFORE INSERT ON `tbl_Patient_PCP_Info` FOR EACH ROW BEGIN
-  IF NEW.`N_PCP_ID` IS NULL OR NEW.`N_PCP_ID` = 0 THEN SET NEW.`N_PCP_ID` = (SELECT IFNULL(MAX(`N_PCP_ID`), 0) + 1 FROM `tbl_Patient_PCP_Info`); END IF;
-  SET @scope_identity = NEW.`N_PCP_ID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Transactions_identity` BEFORE INSERT ON `tbl_Transactions` FOR EACH ROW BEGIN
-  IF NEW.`TransactionID` IS NULL OR NEW.`TransactionID` = 0 THEN SET NEW.`TransactionID` = (SELECT IFNULL(MAX(`TransactionID`), 0) + 1 FROM `tbl_Transactions`); END IF;
-  SET @scope_identity = NEW.`TransactionID`;
-END//
-CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Account_identity` BEFORE INSERT ON `tbl_Patient_Account` FOR EACH ROW BEGIN
-  IF NEW.`N_PatientAccount_ID` IS NULL OR NEW.`N_PatientAccount_ID` = 0 THEN SET NEW.`N_PatientAccount_ID` = (SELECT IFNULL(MAX(`N_PatientAccount_ID`), 0) + 1 FROM `tbl_Patient_Account`); END IF;
-  SET @scope_identity = NEW.`N_PatientAccount_ID`;
-END//
+CREATE TRIGGER IF NOT EXISTS `tbl_Hospital_Master_identity` BEFORE INSERT ON `tbl_Hospital_Master` FOR EACH ROW
+  SET NEW.`N_HS_ID` = mssql_next_identity('tbl_Hospital_Master', NEW.`N_HS_ID`), @scope_identity = NEW.`N_HS_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Subscriber_Info_identity` BEFORE INSERT ON `tbl_Patient_Subscriber_Info` FOR EACH ROW
+  SET NEW.`N_SUB_ID` = mssql_next_identity('tbl_Patient_Subscriber_Info', NEW.`N_SUB_ID`), @scope_identity = NEW.`N_SUB_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ClaimDetail_ErrorLog_identity` BEFORE INSERT ON `tbl_Emdeon_ClaimDetail_ErrorLog` FOR EACH ROW
+  SET NEW.`N_Id` = mssql_next_identity('tbl_Emdeon_ClaimDetail_ErrorLog', NEW.`N_Id`), @scope_identity = NEW.`N_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimService_Transactions_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimService_Transactions` FOR EACH ROW
+  SET NEW.`N_Trn_Id` = mssql_next_identity('tbl_Emdeon_ERA_ClaimService_Transactions', NEW.`N_Trn_Id`), @scope_identity = NEW.`N_Trn_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimServices_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimServices` FOR EACH ROW
+  SET NEW.`N_Service_Id` = mssql_next_identity('tbl_Emdeon_ERA_ClaimServices', NEW.`N_Service_Id`), @scope_identity = NEW.`N_Service_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_ClaimService_HC_Remarks_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_ClaimService_HC_Remarks` FOR EACH ROW
+  SET NEW.`N_ID` = mssql_next_identity('tbl_Emdeon_ERA_ClaimService_HC_Remarks', NEW.`N_ID`), @scope_identity = NEW.`N_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_271_EB_identity` BEFORE INSERT ON `tbl_271_EB` FOR EACH ROW
+  SET NEW.`N_ID` = mssql_next_identity('tbl_271_EB', NEW.`N_ID`), @scope_identity = NEW.`N_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_837_Claims_identity` BEFORE INSERT ON `tbl_Emdeon_837_Claims` FOR EACH ROW
+  SET NEW.`N_837Cl_Id` = mssql_next_identity('tbl_Emdeon_837_Claims', NEW.`N_837Cl_Id`), @scope_identity = NEW.`N_837Cl_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_GetFiles_identity` BEFORE INSERT ON `tbl_Emdeon_GetFiles` FOR EACH ROW
+  SET NEW.`N_Response_Id` = mssql_next_identity('tbl_Emdeon_GetFiles', NEW.`N_Response_Id`), @scope_identity = NEW.`N_Response_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_Segregated_Responses_identity` BEFORE INSERT ON `tbl_Emdeon_Segregated_Responses` FOR EACH ROW
+  SET NEW.`N_Seg_Id` = mssql_next_identity('tbl_Emdeon_Segregated_Responses', NEW.`N_Seg_Id`), @scope_identity = NEW.`N_Seg_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_User_Master_identity` BEFORE INSERT ON `tbl_User_Master` FOR EACH ROW
+  SET NEW.`N_ID` = mssql_next_identity('tbl_User_Master', NEW.`N_ID`), @scope_identity = NEW.`N_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Appointments_Patient_Insurance_Info_identity` BEFORE INSERT ON `tbl_Appointments_Patient_Insurance_Info` FOR EACH ROW
+  SET NEW.`N_API_ID` = mssql_next_identity('tbl_Appointments_Patient_Insurance_Info', NEW.`N_API_ID`), @scope_identity = NEW.`N_API_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Session_Master_identity` BEFORE INSERT ON `tbl_Session_Master` FOR EACH ROW
+  SET NEW.`N_ID` = mssql_next_identity('tbl_Session_Master', NEW.`N_ID`), @scope_identity = NEW.`N_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Specialty_Type_identity` BEFORE INSERT ON `tbl_Specialty_Type` FOR EACH ROW
+  SET NEW.`N_Sp_ID` = mssql_next_identity('tbl_Specialty_Type', NEW.`N_Sp_ID`), @scope_identity = NEW.`N_Sp_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_ProviderAdjustment_identity` BEFORE INSERT ON `tbl_ProviderAdjustment` FOR EACH ROW
+  SET NEW.`N_PID` = mssql_next_identity('tbl_ProviderAdjustment', NEW.`N_PID`), @scope_identity = NEW.`N_PID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Alternate_Location_identity` BEFORE INSERT ON `tbl_In_Client_Alternate_Location` FOR EACH ROW
+  SET NEW.`N_ALOC_ID` = mssql_next_identity('tbl_In_Client_Alternate_Location', NEW.`N_ALOC_ID`), @scope_identity = NEW.`N_ALOC_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Alternate_Location_identity` BEFORE INSERT ON `tbl_Patient_Alternate_Location` FOR EACH ROW
+  SET NEW.`N_ALOC_ID` = mssql_next_identity('tbl_Patient_Alternate_Location', NEW.`N_ALOC_ID`), @scope_identity = NEW.`N_ALOC_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Appointment_identity` BEFORE INSERT ON `tbl_Patient_Appointment` FOR EACH ROW
+  SET NEW.`N_Patient_App_ID` = mssql_next_identity('tbl_Patient_Appointment', NEW.`N_Patient_App_ID`), @scope_identity = NEW.`N_Patient_App_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Guarantor_Details_identity` BEFORE INSERT ON `tbl_Patient_Guarantor_Details` FOR EACH ROW
+  SET NEW.`N_GU_ID` = mssql_next_identity('tbl_Patient_Guarantor_Details', NEW.`N_GU_ID`), @scope_identity = NEW.`N_GU_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Image_Attachments_identity` BEFORE INSERT ON `tbl_Patient_Image_Attachments` FOR EACH ROW
+  SET NEW.`N_Img_ID` = mssql_next_identity('tbl_Patient_Image_Attachments', NEW.`N_Img_ID`), @scope_identity = NEW.`N_Img_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Contacts_identity` BEFORE INSERT ON `tbl_Insurance_Contacts` FOR EACH ROW
+  SET NEW.`N_Insurance_Contact_ID` = mssql_next_identity('tbl_Insurance_Contacts', NEW.`N_Insurance_Contact_ID`), @scope_identity = NEW.`N_Insurance_Contact_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_EDI_identity` BEFORE INSERT ON `tbl_Insurance_EDI` FOR EACH ROW
+  SET NEW.`N_Insurance_EDI_ID` = mssql_next_identity('tbl_Insurance_EDI', NEW.`N_Insurance_EDI_ID`), @scope_identity = NEW.`N_Insurance_EDI_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Locations_identity` BEFORE INSERT ON `tbl_Insurance_Locations` FOR EACH ROW
+  SET NEW.`N_Insurance_Location_ID` = mssql_next_identity('tbl_Insurance_Locations', NEW.`N_Insurance_Location_ID`), @scope_identity = NEW.`N_Insurance_Location_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Realtime_Options_identity` BEFORE INSERT ON `tbl_Insurance_Realtime_Options` FOR EACH ROW
+  SET NEW.`N_insurance_Realtime_ID` = mssql_next_identity('tbl_Insurance_Realtime_Options', NEW.`N_insurance_Realtime_ID`), @scope_identity = NEW.`N_insurance_Realtime_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_Type_Code_identity` BEFORE INSERT ON `tbl_Insurance_Type_Code` FOR EACH ROW
+  SET NEW.`N_Ins_Type_ID` = mssql_next_identity('tbl_Insurance_Type_Code', NEW.`N_Ins_Type_ID`), @scope_identity = NEW.`N_Ins_Type_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_271_identity` BEFORE INSERT ON `tbl_271` FOR EACH ROW
+  SET NEW.`N_ID` = mssql_next_identity('tbl_271', NEW.`N_ID`), @scope_identity = NEW.`N_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_migration_identity` BEFORE INSERT ON `tbl_migration` FOR EACH ROW
+  SET NEW.`id` = mssql_next_identity('tbl_migration', NEW.`id`), @scope_identity = NEW.`id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_identity` BEFORE INSERT ON `tbl_Migration_Copy` FOR EACH ROW
+  SET NEW.`id` = mssql_next_identity('tbl_Migration_Copy', NEW.`id`), @scope_identity = NEW.`id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_P_identity` BEFORE INSERT ON `tbl_Migration_Copy_P` FOR EACH ROW
+  SET NEW.`id` = mssql_next_identity('tbl_Migration_Copy_P', NEW.`id`), @scope_identity = NEW.`id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_EB_Master_identity` BEFORE INSERT ON `tbl_EB_Master` FOR EACH ROW
+  SET NEW.`N_EB_ID` = mssql_next_identity('tbl_EB_Master', NEW.`N_EB_ID`), @scope_identity = NEW.`N_EB_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_271_Temp_identity` BEFORE INSERT ON `tbl_271_Temp` FOR EACH ROW
+  SET NEW.`N_ID` = mssql_next_identity('tbl_271_Temp', NEW.`N_ID`), @scope_identity = NEW.`N_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_837_Response_Mapping_identity` BEFORE INSERT ON `tbl_837_Response_Mapping` FOR EACH ROW
+  SET NEW.`N_Id` = mssql_next_identity('tbl_837_Response_Mapping', NEW.`N_Id`), @scope_identity = NEW.`N_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_AAA_Code_identity` BEFORE INSERT ON `tbl_AAA_Code` FOR EACH ROW
+  SET NEW.`N_AAA_ID` = mssql_next_identity('tbl_AAA_Code', NEW.`N_AAA_ID`), @scope_identity = NEW.`N_AAA_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Audit_Trail_identity` BEFORE INSERT ON `tbl_Audit_Trail` FOR EACH ROW
+  SET NEW.`N_Audit_ID` = mssql_next_identity('tbl_Audit_Trail', NEW.`N_Audit_ID`), @scope_identity = NEW.`N_Audit_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Claims_identity` BEFORE INSERT ON `tbl_Claims` FOR EACH ROW
+  SET NEW.`ClaimID` = mssql_next_identity('tbl_Claims', NEW.`ClaimID`), @scope_identity = NEW.`ClaimID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERAs_identity` BEFORE INSERT ON `tbl_Emdeon_ERAs` FOR EACH ROW
+  SET NEW.`N_ERA_Id` = mssql_next_identity('tbl_Emdeon_ERAs', NEW.`N_ERA_Id`), @scope_identity = NEW.`N_ERA_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_Claims_identity` BEFORE INSERT ON `tbl_Emdeon_ERA_Claims` FOR EACH ROW
+  SET NEW.`N_ERAClaim_Id` = mssql_next_identity('tbl_Emdeon_ERA_Claims', NEW.`N_ERAClaim_Id`), @scope_identity = NEW.`N_ERAClaim_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_identity` BEFORE INSERT ON `tbl_In_Client` FOR EACH ROW
+  SET NEW.`N_Client_ID` = mssql_next_identity('tbl_In_Client', NEW.`N_Client_ID`), @scope_identity = NEW.`N_Client_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Insurance_Matrix_identity` BEFORE INSERT ON `tbl_In_Client_Insurance_Matrix` FOR EACH ROW
+  SET NEW.`N_IM_ID` = mssql_next_identity('tbl_In_Client_Insurance_Matrix', NEW.`N_IM_ID`), @scope_identity = NEW.`N_IM_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Provider_identity` BEFORE INSERT ON `tbl_In_Client_Provider` FOR EACH ROW
+  SET NEW.`N_PRO_ID` = mssql_next_identity('tbl_In_Client_Provider', NEW.`N_PRO_ID`), @scope_identity = NEW.`N_PRO_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_ProviderInsurance_identity` BEFORE INSERT ON `tbl_In_Client_ProviderInsurance` FOR EACH ROW
+  SET NEW.`N_Id` = mssql_next_identity('tbl_In_Client_ProviderInsurance', NEW.`N_Id`), @scope_identity = NEW.`N_Id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Industry_Codes_identity` BEFORE INSERT ON `tbl_Industry_Codes` FOR EACH ROW
+  SET NEW.`N_Ind_ID` = mssql_next_identity('tbl_Industry_Codes', NEW.`N_Ind_ID`), @scope_identity = NEW.`N_Ind_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_identity` BEFORE INSERT ON `tbl_Insurance` FOR EACH ROW
+  SET NEW.`N_Insurance_ID` = mssql_next_identity('tbl_Insurance', NEW.`N_Insurance_ID`), @scope_identity = NEW.`N_Insurance_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Location_identity` BEFORE INSERT ON `tbl_Location` FOR EACH ROW
+  SET NEW.`N_ID` = mssql_next_identity('tbl_Location', NEW.`N_ID`), @scope_identity = NEW.`N_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Medi_Phy_identity` BEFORE INSERT ON `tbl_Medi_Phy` FOR EACH ROW
+  SET NEW.`MedisoftPhyID` = mssql_next_identity('tbl_Medi_Phy', NEW.`MedisoftPhyID`), @scope_identity = NEW.`MedisoftPhyID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_P_Relation_Case_Num_identity` BEFORE INSERT ON `tbl_Migration_Copy_P_Relation_Case_Num` FOR EACH ROW
+  SET NEW.`id` = mssql_next_identity('tbl_Migration_Copy_P_Relation_Case_Num', NEW.`id`), @scope_identity = NEW.`id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Copy_T_identity` BEFORE INSERT ON `tbl_Migration_Copy_T` FOR EACH ROW
+  SET NEW.`id` = mssql_next_identity('tbl_Migration_Copy_T', NEW.`id`), @scope_identity = NEW.`id`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Migration_Summary_identity` BEFORE INSERT ON `tbl_Migration_Summary` FOR EACH ROW
+  SET NEW.`ID` = mssql_next_identity('tbl_Migration_Summary', NEW.`ID`), @scope_identity = NEW.`ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_identity` BEFORE INSERT ON `tbl_Patient` FOR EACH ROW
+  SET NEW.`N_Patient_ID` = mssql_next_identity('tbl_Patient', NEW.`N_Patient_ID`), @scope_identity = NEW.`N_Patient_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Doc_Attachments_identity` BEFORE INSERT ON `tbl_Patient_Doc_Attachments` FOR EACH ROW
+  SET NEW.`N_Doc_ID` = mssql_next_identity('tbl_Patient_Doc_Attachments', NEW.`N_Doc_ID`), @scope_identity = NEW.`N_Doc_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Emergency_Contact_Person_identity` BEFORE INSERT ON `tbl_Patient_Emergency_Contact_Person` FOR EACH ROW
+  SET NEW.`N_EMG_ID` = mssql_next_identity('tbl_Patient_Emergency_Contact_Person', NEW.`N_EMG_ID`), @scope_identity = NEW.`N_EMG_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Employer_Details_identity` BEFORE INSERT ON `tbl_Patient_Employer_Details` FOR EACH ROW
+  SET NEW.`N_EMP_ID` = mssql_next_identity('tbl_Patient_Employer_Details', NEW.`N_EMP_ID`), @scope_identity = NEW.`N_EMP_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Insurance_Info_identity` BEFORE INSERT ON `tbl_Patient_Insurance_Info` FOR EACH ROW
+  SET NEW.`N_INS_ID` = mssql_next_identity('tbl_Patient_Insurance_Info', NEW.`N_INS_ID`), @scope_identity = NEW.`N_INS_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Other_Provider_Info_identity` BEFORE INSERT ON `tbl_Patient_Other_Provider_Info` FOR EACH ROW
+  SET NEW.`N_PRO_ID` = mssql_next_identity('tbl_Patient_Other_Provider_Info', NEW.`N_PRO_ID`), @scope_identity = NEW.`N_PRO_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_PCP_Info_identity` BEFORE INSERT ON `tbl_Patient_PCP_Info` FOR EACH ROW
+  SET NEW.`N_PCP_ID` = mssql_next_identity('tbl_Patient_PCP_Info', NEW.`N_PCP_ID`), @scope_identity = NEW.`N_PCP_ID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Transactions_identity` BEFORE INSERT ON `tbl_Transactions` FOR EACH ROW
+  SET NEW.`TransactionID` = mssql_next_identity('tbl_Transactions', NEW.`TransactionID`), @scope_identity = NEW.`TransactionID`//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Account_identity` BEFORE INSERT ON `tbl_Patient_Account` FOR EACH ROW
+  SET NEW.`N_PatientAccount_ID` = mssql_next_identity('tbl_Patient_Account', NEW.`N_PatientAccount_ID`), @scope_identity = NEW.`N_PatientAccount_ID`//
+-- Columns the code maps as smalldatetime hold what SQL Server keeps: the minute, rounded.
+CREATE TRIGGER IF NOT EXISTS `tbl_271_smalldatetime` BEFORE INSERT ON `tbl_271` FOR EACH ROW
+  SET NEW.`SDT_CreatedBy_Date` = dbo.mssql_smalldatetime(NEW.`SDT_CreatedBy_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_271_smalldatetime_update` BEFORE UPDATE ON `tbl_271` FOR EACH ROW
+  SET NEW.`SDT_CreatedBy_Date` = dbo.mssql_smalldatetime(NEW.`SDT_CreatedBy_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Audit_Trail_smalldatetime` BEFORE INSERT ON `tbl_Audit_Trail` FOR EACH ROW
+  SET NEW.`SDT_Audit_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Audit_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Audit_Trail_smalldatetime_update` BEFORE UPDATE ON `tbl_Audit_Trail` FOR EACH ROW
+  SET NEW.`SDT_Audit_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Audit_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Claims_smalldatetime` BEFORE INSERT ON `tbl_Claims` FOR EACH ROW
+  SET NEW.`Hospitalization_Date_From` = dbo.mssql_smalldatetime(NEW.`Hospitalization_Date_From`), NEW.`Hospitalization_Date_To` = dbo.mssql_smalldatetime(NEW.`Hospitalization_Date_To`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Claims_smalldatetime_update` BEFORE UPDATE ON `tbl_Claims` FOR EACH ROW
+  SET NEW.`Hospitalization_Date_From` = dbo.mssql_smalldatetime(NEW.`Hospitalization_Date_From`), NEW.`Hospitalization_Date_To` = dbo.mssql_smalldatetime(NEW.`Hospitalization_Date_To`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_837_Claims_smalldatetime` BEFORE INSERT ON `tbl_Emdeon_837_Claims` FOR EACH ROW
+  SET NEW.`SDT_Submission_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Submission_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_837_Claims_smalldatetime_update` BEFORE UPDATE ON `tbl_Emdeon_837_Claims` FOR EACH ROW
+  SET NEW.`SDT_Submission_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Submission_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_837_Claims_details_smalldatetime` BEFORE INSERT ON `tbl_Emdeon_837_Claims_details` FOR EACH ROW
+  SET NEW.`DateOfService` = dbo.mssql_smalldatetime(NEW.`DateOfService`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_837_Claims_details_smalldatetime_update` BEFORE UPDATE ON `tbl_Emdeon_837_Claims_details` FOR EACH ROW
+  SET NEW.`DateOfService` = dbo.mssql_smalldatetime(NEW.`DateOfService`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_Claims_smalldatetime` BEFORE INSERT ON `tbl_Emdeon_ERA_Claims` FOR EACH ROW
+  SET NEW.`Received_Date` = dbo.mssql_smalldatetime(NEW.`Received_Date`), NEW.`Statement_FromDate` = dbo.mssql_smalldatetime(NEW.`Statement_FromDate`), NEW.`Statement_ToDate` = dbo.mssql_smalldatetime(NEW.`Statement_ToDate`), NEW.`SDT_Posted_On` = dbo.mssql_smalldatetime(NEW.`SDT_Posted_On`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERA_Claims_smalldatetime_update` BEFORE UPDATE ON `tbl_Emdeon_ERA_Claims` FOR EACH ROW
+  SET NEW.`Received_Date` = dbo.mssql_smalldatetime(NEW.`Received_Date`), NEW.`Statement_FromDate` = dbo.mssql_smalldatetime(NEW.`Statement_FromDate`), NEW.`Statement_ToDate` = dbo.mssql_smalldatetime(NEW.`Statement_ToDate`), NEW.`SDT_Posted_On` = dbo.mssql_smalldatetime(NEW.`SDT_Posted_On`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERAs_smalldatetime` BEFORE INSERT ON `tbl_Emdeon_ERAs` FOR EACH ROW
+  SET NEW.`Payment_Effective_Date` = dbo.mssql_smalldatetime(NEW.`Payment_Effective_Date`), NEW.`Production_Date` = dbo.mssql_smalldatetime(NEW.`Production_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_ERAs_smalldatetime_update` BEFORE UPDATE ON `tbl_Emdeon_ERAs` FOR EACH ROW
+  SET NEW.`Payment_Effective_Date` = dbo.mssql_smalldatetime(NEW.`Payment_Effective_Date`), NEW.`Production_Date` = dbo.mssql_smalldatetime(NEW.`Production_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_GetFiles_smalldatetime` BEFORE INSERT ON `tbl_Emdeon_GetFiles` FOR EACH ROW
+  SET NEW.`SDT_Received_On` = dbo.mssql_smalldatetime(NEW.`SDT_Received_On`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Emdeon_GetFiles_smalldatetime_update` BEFORE UPDATE ON `tbl_Emdeon_GetFiles` FOR EACH ROW
+  SET NEW.`SDT_Received_On` = dbo.mssql_smalldatetime(NEW.`SDT_Received_On`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_HH_Appointments_smalldatetime` BEFORE INSERT ON `tbl_HH_Appointments` FOR EACH ROW
+  SET NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_HH_Appointments_smalldatetime_update` BEFORE UPDATE ON `tbl_HH_Appointments` FOR EACH ROW
+  SET NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_smalldatetime` BEFORE INSERT ON `tbl_In_Client` FOR EACH ROW
+  SET NEW.`SD_Created_ON` = dbo.mssql_smalldatetime(NEW.`SD_Created_ON`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`), NEW.`SDT_Register_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Register_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_smalldatetime_update` BEFORE UPDATE ON `tbl_In_Client` FOR EACH ROW
+  SET NEW.`SD_Created_ON` = dbo.mssql_smalldatetime(NEW.`SD_Created_ON`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`), NEW.`SDT_Register_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Register_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Insurance_Matrix_smalldatetime` BEFORE INSERT ON `tbl_In_Client_Insurance_Matrix` FOR EACH ROW
+  SET NEW.`SDT_Participation_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Participation_Date`), NEW.`SDT_Termination_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Termination_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Insurance_Matrix_smalldatetime_update` BEFORE UPDATE ON `tbl_In_Client_Insurance_Matrix` FOR EACH ROW
+  SET NEW.`SDT_Participation_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Participation_Date`), NEW.`SDT_Termination_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Termination_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Provider_smalldatetime` BEFORE INSERT ON `tbl_In_Client_Provider` FOR EACH ROW
+  SET NEW.`SDT_Effective_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Effective_Date`), NEW.`SDT_Termination_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Termination_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_In_Client_Provider_smalldatetime_update` BEFORE UPDATE ON `tbl_In_Client_Provider` FOR EACH ROW
+  SET NEW.`SDT_Effective_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Effective_Date`), NEW.`SDT_Termination_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Termination_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_smalldatetime` BEFORE INSERT ON `tbl_Insurance` FOR EACH ROW
+  SET NEW.`SDT_Insurance_Created_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Insurance_Created_ON`), NEW.`SDT_Insurance_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Insurance_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Insurance_smalldatetime_update` BEFORE UPDATE ON `tbl_Insurance` FOR EACH ROW
+  SET NEW.`SDT_Insurance_Created_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Insurance_Created_ON`), NEW.`SDT_Insurance_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Insurance_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_smalldatetime` BEFORE INSERT ON `tbl_Patient` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`), NEW.`SD_Created_ON` = dbo.mssql_smalldatetime(NEW.`SD_Created_ON`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`), NEW.`SDT_Signature_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Signature_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`), NEW.`SD_Created_ON` = dbo.mssql_smalldatetime(NEW.`SD_Created_ON`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`), NEW.`SDT_Signature_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Signature_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Account_smalldatetime` BEFORE INSERT ON `tbl_Patient_Account` FOR EACH ROW
+  SET NEW.`SDT_TransDate` = dbo.mssql_smalldatetime(NEW.`SDT_TransDate`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Account_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Account` FOR EACH ROW
+  SET NEW.`SDT_TransDate` = dbo.mssql_smalldatetime(NEW.`SDT_TransDate`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Appointment_smalldatetime` BEFORE INSERT ON `tbl_Patient_Appointment` FOR EACH ROW
+  SET NEW.`SDT_Patient_App_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Patient_App_Date`), NEW.`SDT_Patient_App_Created_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Patient_App_Created_Date`), NEW.`SDT_Initial_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Initial_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Appointment_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Appointment` FOR EACH ROW
+  SET NEW.`SDT_Patient_App_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Patient_App_Date`), NEW.`SDT_Patient_App_Created_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Patient_App_Created_Date`), NEW.`SDT_Initial_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Initial_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Doc_Attachments_smalldatetime` BEFORE INSERT ON `tbl_Patient_Doc_Attachments` FOR EACH ROW
+  SET NEW.`SDT_Attachment_Creation_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Attachment_Creation_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Doc_Attachments_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Doc_Attachments` FOR EACH ROW
+  SET NEW.`SDT_Attachment_Creation_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Attachment_Creation_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Employer_Details_smalldatetime` BEFORE INSERT ON `tbl_Patient_Employer_Details` FOR EACH ROW
+  SET NEW.`SDT_Retirement_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Retirement_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Employer_Details_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Employer_Details` FOR EACH ROW
+  SET NEW.`SDT_Retirement_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Retirement_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Guarantor_Details_smalldatetime` BEFORE INSERT ON `tbl_Patient_Guarantor_Details` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Guarantor_Details_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Guarantor_Details` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Image_Attachments_smalldatetime` BEFORE INSERT ON `tbl_Patient_Image_Attachments` FOR EACH ROW
+  SET NEW.`SDT_Attachment_Creation_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Attachment_Creation_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Image_Attachments_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Image_Attachments` FOR EACH ROW
+  SET NEW.`SDT_Attachment_Creation_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Attachment_Creation_Date`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Insurance_Info_smalldatetime` BEFORE INSERT ON `tbl_Patient_Insurance_Info` FOR EACH ROW
+  SET NEW.`SDT_Effective_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Effective_Date`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Insurance_Info_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Insurance_Info` FOR EACH ROW
+  SET NEW.`SDT_Effective_Date` = dbo.mssql_smalldatetime(NEW.`SDT_Effective_Date`), NEW.`SDT_Modified_ON` = dbo.mssql_smalldatetime(NEW.`SDT_Modified_ON`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_PCP_Info_smalldatetime` BEFORE INSERT ON `tbl_Patient_PCP_Info` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_PCP_Info_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_PCP_Info` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Subscriber_Info_smalldatetime` BEFORE INSERT ON `tbl_Patient_Subscriber_Info` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_Patient_Subscriber_Info_smalldatetime_update` BEFORE UPDATE ON `tbl_Patient_Subscriber_Info` FOR EACH ROW
+  SET NEW.`SDT_DOB` = dbo.mssql_smalldatetime(NEW.`SDT_DOB`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_User_Master_smalldatetime` BEFORE INSERT ON `tbl_User_Master` FOR EACH ROW
+  SET NEW.`SDT_Login` = dbo.mssql_smalldatetime(NEW.`SDT_Login`)//
+CREATE TRIGGER IF NOT EXISTS `tbl_User_Master_smalldatetime_update` BEFORE UPDATE ON `tbl_User_Master` FOR EACH ROW
+  SET NEW.`SDT_Login` = dbo.mssql_smalldatetime(NEW.`SDT_Login`)//
 DELIMITER ;

@@ -4,11 +4,6 @@
 -- (tbl_Emdeon_837_Claims_details) they answer. Tables are in 01_tables.sql.
 
 DELIMITER //
--- SDT_Received_On is a smalldatetime in the code's mapping (LINQ to SQL sends it back, to the
--- minute, in the WHERE of UpdateResponseAsRead): stored to the minute, as SQL Server does.
-CREATE OR REPLACE TRIGGER tbl_Emdeon_GetFiles_smalldatetime BEFORE INSERT ON tbl_Emdeon_GetFiles FOR EACH ROW
-  SET NEW.SDT_Received_On = CAST(DATE_FORMAT(NEW.SDT_Received_On + INTERVAL 30 SECOND, '%Y-%m-%d %H:%i:00') AS DATETIME(3))//
-
 -- Unread responses, oldest first. Type 'ERA': the 835s (and the MCDPRD.ACKN.SN# files the ERA
 -- buttons mark read); 'NONERA': all others (MRF reports, 999, 277CA, RPT-00); '': all.
 CREATE OR REPLACE PROCEDURE prc_GetPendingEmdeonResponseFiles(IN Type VARCHAR(10))

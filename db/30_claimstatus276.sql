@@ -1,39 +1,6 @@
 -- J20 (001 EDI276Request.Get276RequestData, Check276, DBHelper): the claims the claim status
--- service asks about, the 276/277 it stores and the parsed 277 (header, claims, service lines).
-
--- The claims to ask about, one row each, with what prc_GetCheck276Data_ForService returns (ClientName,
--- ProviderLastName, ProviderFirstName and ProviderNPI stored encrypted, as the caller decrypts them).
-CREATE TABLE IF NOT EXISTS tbl_Check276_Claims (
-  ClientID DECIMAL(18,0) NOT NULL,
-  ClaimNumber DECIMAL(18,0) NOT NULL,
-  PatientID DECIMAL(18,0) NULL,
-  InsuranceName VARCHAR(200) NULL,
-  PayerID VARCHAR(50) NULL,
-  DOS DATE NULL,
-  ClientName LONGTEXT NULL,
-  ClientTaxId VARCHAR(50) NULL,
-  ProviderLastName LONGTEXT NULL,
-  ProviderFirstName LONGTEXT NULL,
-  ProviderCredentilas VARCHAR(50) NULL,
-  ProviderNPI LONGTEXT NULL,
-  DOB DATE NULL,
-  Gender VARCHAR(1) NULL,
-  RelationShip VARCHAR(10) NULL,
-  SubScriberLastName VARCHAR(60) NULL,
-  SubScriberFirstName VARCHAR(35) NULL,
-  SubscriberPolicyNumber VARCHAR(80) NULL,
-  DependentFirstName VARCHAR(35) NULL,
-  DependentLastName VARCHAR(60) NULL,
-  DependentPolicyNumber VARCHAR(80) NULL,
-  ClaimStatusTrackingNumber VARCHAR(50) NULL,
-  PatientControlNumber VARCHAR(38) NULL,
-  ChargeAmount DECIMAL(18,2) NULL,
-  MinDos DATE NULL,
-  MaxDos DATE NULL,
-  ClearingHouseTraceNo VARCHAR(50) NULL,
-  GroupNumber VARCHAR(50) NULL,
-  PRIMARY KEY (ClientID, ClaimNumber)
-);
+-- service asks about (the submitted 837 claims), the 276/277 it stores and the parsed 277 (header,
+-- claims, service lines).
 
 -- One row per answered 276 (prc_Insert276).
 CREATE TABLE IF NOT EXISTS tbl_276_Request (
@@ -124,22 +91,44 @@ CREATE TABLE IF NOT EXISTS prc_Insert277Response_Claim_CPT_Details_dtCptDetails 
 );
 
 DELIMITER //
--- A claim is pending until a 277 reports it finalized (category F*); it is asked at most once a day.
--- The dates come as MM/dd/yyyy, the form Check276 slices into CCYYMMDD.
+-- One row per claim of a submitted 837 batch (tbl_Emdeon_837_Claims_details, J17), with what the
+-- 837 was built from: the patient, the coverage billed and its subscriber and payer, the client,
+-- and the rendering provider of the visit's first line (ClientName, ProviderLastName,
+-- ProviderFirstName and ProviderNPI as stored, encrypted, as the caller decrypts them).
+-- PatientControlNumber is CLM01 as sent; the dates come as MM/dd/yyyy, the form Check276 slices
+-- into CCYYMMDD. A claim is pending until a 277 reports it finalized (category F*); it is asked at
+-- most once a day.
 CREATE OR REPLACE PROCEDURE prc_GetCheck276Data_ForService()
 BEGIN
-  SELECT c.ClientID, c.ClaimNumber, c.InsuranceName, c.PayerID, DATE_FORMAT(c.DOS, '%m/%d/%Y') AS DOS,
-    c.ClientName, c.ProviderLastName, c.ProviderFirstName, c.ProviderCredentilas, c.ClientTaxId, c.ProviderNPI,
-    DATE_FORMAT(c.DOB, '%m/%d/%Y') AS DOB, c.Gender, c.RelationShip, c.SubScriberLastName, c.SubScriberFirstName,
-    c.SubscriberPolicyNumber, c.DependentFirstName, c.DependentLastName, c.DependentPolicyNumber,
-    c.ClaimStatusTrackingNumber, c.PatientControlNumber, c.ChargeAmount, DATE_FORMAT(c.MaxDos, '%m/%d/%Y') AS MaxDos,
-    DATE_FORMAT(c.MinDos, '%m/%d/%Y') AS MinDos, c.ClearingHouseTraceNo, c.GroupNumber, c.PatientID
-  FROM tbl_Check276_Claims c
-  WHERE NOT EXISTS (SELECT 1 FROM tbl_276_Request r WHERE r.N_ClientID = c.ClientID AND r.N_ClaimNumber = c.ClaimNumber
-    AND (DATE(r.SDT_CreatedDateTime) = CURDATE() OR EXISTS (SELECT 1 FROM tbl_277Response_Header h
-      JOIN tbl_277Response_Claim s ON s.N_277HeaderIDF = h.N_277HeaderID
-      WHERE h.N_276RequestID = r.N_276RequestID AND s.VC_ClaimStatusCategoryCode LIKE 'F%')))
-  ORDER BY c.ClientID, c.ClaimNumber;
+  SELECT h.ClientId AS ClientID, d.N_837Det_Id AS ClaimNumber, IFNULL(d.Vc_Payer_Name, i.VC_Insurance_Company_Name) AS InsuranceName,
+    IFNULL(d.VC_PayerId, i.Emdeon837ID) AS PayerID, DATE_FORMAT(d.DateOfService, '%m/%d/%Y') AS DOS, c.VC_Client_Name AS ClientName,
+    pr.VC_Last_Name AS ProviderLastName, pr.VC_First_Name AS ProviderFirstName, pr.VC_Credentials AS ProviderCredentilas,
+    c.VC_Tax_ID AS ClientTaxId, pr.VC_NPI AS ProviderNPI, DATE_FORMAT(p.SDT_DOB, '%m/%d/%Y') AS DOB,
+    CASE UPPER(TRIM(p.VC_Gender)) WHEN 'MALE' THEN 'M' WHEN 'FEMALE' THEN 'F' ELSE 'U' END AS Gender,
+    IF(ii.N_Patient_IDF = d.PatientId, 'S', ii.VC_DependantRelationship) AS RelationShip, s.VC_Last_Name AS SubScriberLastName,
+    s.VC_First_Name AS SubScriberFirstName, ii.VC_Policy_Num AS SubscriberPolicyNumber, p.VC_First_Name AS DependentFirstName,
+    p.VC_Last_Name AS DependentLastName, ii.VC_Policy_Num AS DependentPolicyNumber, h.VC_Emdeon_Tracking_Num AS ClaimStatusTrackingNumber,
+    REGEXP_SUBSTR(h.VC_837, CONCAT('(?<=CLM[*])[^*~]*Z-', d.N_837Det_Id, '(?=[*])')) AS PatientControlNumber, d.N_Total_Amount AS ChargeAmount,
+    DATE_FORMAT(IFNULL(v.MaxDos, d.DateOfService), '%m/%d/%Y') AS MaxDos, DATE_FORMAT(IFNULL(v.MinDos, d.DateOfService), '%m/%d/%Y') AS MinDos,
+    d.VC_Emdeon_Trace_No AS ClearingHouseTraceNo, ii.VC_Group_Num AS GroupNumber, d.PatientId AS PatientID
+  FROM tbl_Emdeon_837_Claims_details d
+  JOIN tbl_Emdeon_837_Claims h ON h.N_837Cl_Id = d.N_837_Idf AND IFNULL(h.b_Is_Error, 0) = 0
+  JOIN tbl_Patient p ON p.N_Patient_ID = d.PatientId
+  LEFT JOIN tbl_Patient_Insurance_Info ii ON ii.N_INS_ID = (SELECT MIN(x.N_INS_ID) FROM tbl_Patient_Insurance_Info x
+    WHERE x.N_Dependant_IDF = d.PatientId AND x.VC_Insurance_Type = IFNULL(d.VC_Submitted_InsuranceType, 'Primary')
+      AND x.B_Is_Deleted = 0 AND x.B_InActive = 0)
+  LEFT JOIN tbl_Insurance i ON i.N_Insurance_ID = ii.N_Insurance_IDF
+  LEFT JOIN tbl_Patient s ON s.N_Patient_ID = ii.N_Patient_IDF
+  LEFT JOIN tbl_In_Client c ON c.N_Client_ID = h.ClientId
+  LEFT JOIN tbl_Transactions t ON t.TransactionID = d.VC_Claim_Ixtavio_Id
+  LEFT JOIN tbl_In_Client_Provider pr ON pr.N_PRO_ID = (SELECT MIN(x.N_PRO_ID) FROM tbl_In_Client_Provider x WHERE x.Medisoft_Code = t.Attending_Provider)
+  LEFT JOIN (SELECT PatientID, DATE(Date_From) AS Day, MIN(Date_From) AS MinDos, MAX(IFNULL(Date_To, Date_From)) AS MaxDos
+    FROM tbl_Transactions GROUP BY PatientID, DATE(Date_From)) v ON v.PatientID = d.PatientId AND v.Day = DATE(d.DateOfService)
+  WHERE NOT EXISTS (SELECT 1 FROM tbl_276_Request r WHERE r.N_ClientID = h.ClientId AND r.N_ClaimNumber = d.N_837Det_Id
+    AND (DATE(r.SDT_CreatedDateTime) = CURDATE() OR EXISTS (SELECT 1 FROM tbl_277Response_Header rh
+      JOIN tbl_277Response_Claim rc ON rc.N_277HeaderIDF = rh.N_277HeaderID
+      WHERE rh.N_276RequestID = r.N_276RequestID AND rc.VC_ClaimStatusCategoryCode LIKE 'F%')))
+  ORDER BY h.ClientId, d.N_837Det_Id;
 END//
 
 CREATE OR REPLACE PROCEDURE prc_Insert276(OUT prmRequestID DECIMAL(18,0), IN prmclientID INT,

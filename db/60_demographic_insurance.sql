@@ -680,13 +680,15 @@ CREATE OR REPLACE PROCEDURE prc_S_tbl_Insurance_List(IN N_Client_ID DECIMAL(18,0
   IN N_RecCount INT, IN N_PageNo INT, IN `Where` VARCHAR(1000), IN Orderby VARCHAR(200))
 BEGIN
   SET @l_client = IF(`type` = 'C' AND IFNULL(N_Client_ID, 0) > 0, N_Client_ID, NULL);
+  SET @l_count = IF(IFNULL(N_RecCount, 0) > 0, N_RecCount, 2147483647);
+  SET @l_skip = IF(IFNULL(N_RecCount, 0) > 0, (GREATEST(IFNULL(N_PageNo, 1), 1) - 1) * N_RecCount, 0);
   SET @l_sql = CONCAT(IF(need = 'C', 'SELECT CAST(COUNT(*) AS SIGNED) AS TOTAL_REC', 'SELECT i.*'),
     ' FROM tbl_Insurance i WHERE IFNULL(i.B_Insurance_Is_Deleted, 0) = 0 AND (? IS NULL OR i.N_Insurance_ID IN ',
     '(SELECT m.N_Insurance_IDF FROM tbl_In_Client_Insurance_Matrix m WHERE m.N_Client_IDF = ?)) ', IFNULL(`Where`, ''),
     IF(need = 'C', '', CONCAT(' ORDER BY ', IF(IFNULL(Orderby, '') = '', 'i.VC_Insurance_Company_Name, i.N_Insurance_ID', Orderby),
-      IF(IFNULL(N_RecCount, 0) > 0, CONCAT(' LIMIT ', N_RecCount, ' OFFSET ', (GREATEST(IFNULL(N_PageNo, 1), 1) - 1) * N_RecCount), ''))));
+      ' LIMIT ? OFFSET ?')));
   PREPARE s FROM @l_sql;
-  EXECUTE s USING @l_client, @l_client;
+  IF need = 'C' THEN EXECUTE s USING @l_client, @l_client; ELSE EXECUTE s USING @l_client, @l_client, @l_count, @l_skip; END IF;
   DEALLOCATE PREPARE s;
 END//
 

@@ -81,7 +81,6 @@ Public Class EDI276Request
                         ' example, "Doe", "" and "MD" give "Doe  MD".
                         Response276._ProviderName = (Response276._ProviderLastName + " " + Response276._ProviderFirstName + " " + Response276._ProviderCredentilas)
                         Response276._PatientID = If(drClaims("PatientID") IsNot DBNull.Value, Convert.ToDecimal(drClaims("PatientID")), Decimal.Zero)
-                        Response276._LoginID = EmdeonClaimStatusUserID
                         lst276Response.Add(Response276)
                     Next
 

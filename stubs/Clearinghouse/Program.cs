@@ -65,7 +65,6 @@ static class Program
     {
         string soap = Soap11;
         XElement reply;
-        var headers = new List<XElement>();
         int status = 200;
         try
         {
@@ -87,15 +86,6 @@ static class Program
             XElement op = env.Element((XNamespace)soap + "Body")?.Elements().FirstOrDefault();
             if (op == null) throw new Fault("empty SOAP body");
             reply = its ? Its(op) : Core(env, op);
-            // A WS-Addressing client (WCF) gets its reply action and RelatesTo back.
-            XElement action = env.Element((XNamespace)soap + "Header")?.Elements().FirstOrDefault(e => e.Name.LocalName == "Action");
-            if (action != null)
-            {
-                XNamespace wsa = action.Name.Namespace;
-                headers.Add(new XElement(wsa + "Action", new XAttribute((XNamespace)soap + "mustUnderstand", "1"), action.Value + "Response"));
-                XElement id = env.Element((XNamespace)soap + "Header").Element(wsa + "MessageID");
-                if (id != null) headers.Add(new XElement(wsa + "RelatesTo", id.Value));
-            }
             Console.WriteLine(DateTime.Now.ToString("s") + " " + path + " " + op.Name.LocalName);
         }
         catch (Exception e)
@@ -110,7 +100,7 @@ static class Program
         }
         XNamespace ns = soap;
         var doc = new XElement(ns + "Envelope", new XAttribute(XNamespace.Xmlns + "soap", soap),
-            headers.Count > 0 ? new XElement(ns + "Header", headers) : null, new XElement(ns + "Body", reply));
+            new XElement(ns + "Body", reply));
         var ms = new MemoryStream();
         using (XmlWriter w = XmlWriter.Create(ms, new XmlWriterSettings { Encoding = new UTF8Encoding(false) }))
             doc.Save(w);
@@ -217,21 +207,17 @@ static class Program
             try { payload = Reply271(new X12(Field(op, "Payload"))); }
             catch (X12Exception e) { (code, message) = ("PayloadIncorrect", e.Message); }
         }
-        // The fields come back unqualified as CORE has them, or qualified where the request's were
-        // (as WCF on Mono sends and expects them).
-        XNamespace f = op.Elements().FirstOrDefault()?.Name.Namespace ?? XNamespace.None;
-        return new XElement((XNamespace)CoreNs + "COREEnvelopeRealTimeResponse",
-            f == XNamespace.None ? new XAttribute(XNamespace.Xmlns + "ns1", CoreNs) : null,
-            new XElement(f + "PayloadType", code == "Success" ? "X12_271_Response_005010X279A1" : "CoreEnvelopeError"),
-            new XElement(f + "ProcessingMode", "RealTime"),
-            new XElement(f + "PayloadID", Guid.NewGuid().ToString()),
-            new XElement(f + "TimeStamp", DateTime.UtcNow.ToString("yyyy-MM-ddTHH:mm:ssZ")),
-            new XElement(f + "SenderID", Field(op, "ReceiverID")),
-            new XElement(f + "ReceiverID", Field(op, "SenderID")),
-            new XElement(f + "CORERuleVersion", Field(op, "CORERuleVersion") ?? "2.2.0"),
-            new XElement(f + "Payload", payload),
-            new XElement(f + "ErrorCode", code),
-            new XElement(f + "ErrorMessage", message));
+        return new XElement((XNamespace)CoreNs + "COREEnvelopeRealTimeResponse", new XAttribute(XNamespace.Xmlns + "ns1", CoreNs),
+            new XElement("PayloadType", code == "Success" ? "X12_271_Response_005010X279A1" : "CoreEnvelopeError"),
+            new XElement("ProcessingMode", "RealTime"),
+            new XElement("PayloadID", Guid.NewGuid().ToString()),
+            new XElement("TimeStamp", DateTime.UtcNow.ToString("yyyy-MM-ddTHH:mm:ssZ")),
+            new XElement("SenderID", Field(op, "ReceiverID")),
+            new XElement("ReceiverID", Field(op, "SenderID")),
+            new XElement("CORERuleVersion", Field(op, "CORERuleVersion") ?? "2.2.0"),
+            new XElement("Payload", payload),
+            new XElement("ErrorCode", code),
+            new XElement("ErrorMessage", message));
     }
 
     class X12Exception : Exception { public X12Exception(string m) : base(m) { } }

@@ -400,15 +400,16 @@ namespace SqlServerStandIn
 
         // CALL with every parameter of the procedure in order: what the caller did not send is
         // NULL; OUT parameters go through user variables read back after the call; an OUT
-        // parameter RETURN_VALUE gives the return status (else 0).
+        // parameter RETURN_VALUE gives the return status (else 0). A string argument is cut to its
+        // parameter's declared length, as SQL Server does.
         int CallProc(string name, List<Arg> args, Dictionary<string, object> vals, Wr w)
         {
             string routine = Last(name);
-            var pars = new List<(string name, string mode)>();
-            using (var cmd = Cmd("SELECT PARAMETER_NAME, PARAMETER_MODE FROM information_schema.parameters WHERE SPECIFIC_SCHEMA = DATABASE() "
-                + "AND SPECIFIC_NAME = @n AND ROUTINE_TYPE = 'PROCEDURE' AND ORDINAL_POSITION > 0 ORDER BY ORDINAL_POSITION", new Dictionary<string, object> { ["@n"] = routine }))
+            var pars = new List<(string name, string mode, long? len)>();
+            using (var cmd = Cmd("SELECT PARAMETER_NAME, PARAMETER_MODE, IF(DATA_TYPE IN ('varchar', 'char'), CHARACTER_MAXIMUM_LENGTH, NULL) FROM information_schema.parameters "
+                + "WHERE SPECIFIC_SCHEMA = DATABASE() AND SPECIFIC_NAME = @n AND ROUTINE_TYPE = 'PROCEDURE' AND ORDINAL_POSITION > 0 ORDER BY ORDINAL_POSITION", new Dictionary<string, object> { ["@n"] = routine }))
             using (var r = cmd.ExecuteReader())
-                while (r.Read()) pars.Add((r.GetString(0), r.GetString(1)));
+                while (r.Read()) pars.Add((r.GetString(0), r.GetString(1), r.IsDBNull(2) ? (long?)null : Convert.ToInt64(r.GetValue(2))));
             var positional = args.Where(a => a.Name == null).ToList();
             var tvps = args.Where(a => a.Tvp != null).ToList();
             try
@@ -419,9 +420,9 @@ namespace SqlServerStandIn
                 var outs = new List<(string v, Arg a, bool ret)>();
                 for (int i = 0; i < pars.Count; i++)
                 {
-                    var (pn, mode) = pars[i];
+                    var (pn, mode, len) = pars[i];
                     var a = args.FirstOrDefault(x => x.Tvp == null && x.Name != null && Ci.Equals(x.Name, pn)) ?? (i < positional.Count ? positional[i] : null);
-                    string expr = a?.Expr ?? "NULL";
+                    string expr = a?.Expr == null ? "NULL" : len == null ? a.Expr : $"LEFT({a.Expr}, {len})";
                     if (mode == "IN") { callArgs.Add(expr); continue; }
                     string v = "@__o" + i;
                     sets.Add($"{v} = {expr}");

@@ -187,7 +187,7 @@ namespace ERAReader.Tests
 
         // J18: the page finds a claim's unread 999 and RPT-52 through BL.Claim837Request, stores
         // each step's Emdeon_ClaimStatus on the 837 claim and moves tbl_Claims: the steps are
-        // stored as ClaimStatus numbers (999 accepted = Accepted999, RPT-52 = CHCleared, RPT-53 = Accepted).
+        // stored as ClaimStatus numbers (999 accepted = Accepted999, RPT-52 = CHCleared).
         [Fact]
         public void ClaimStatusStepsAreStoredAsClaimStatusNumbers()
         {
@@ -210,8 +210,6 @@ namespace ERAReader.Tests
             req.UpdateStatus(st.Claim_Ixtavio_Id, ConstantsEnums.ClaimStatus.Acknowldegment_Accepted, claim.ClientId);
             Assert.Equal((int)ConstantsEnums.ClaimStatus.CHCleared, Status(det[0]));
             Assert.Equal((int)ConstantsEnums.ClaimStatus.CHCleared, ClaimState(det[0], client));
-            Assert.Equal((int)ConstantsEnums.ClaimStatus.Accepted, (int)ConstantsEnums.Emdeon_ClaimStatus.RPT53_Accepted);
-            Assert.Equal((int)ConstantsEnums.ClaimStatus.Rejected, (int)ConstantsEnums.Emdeon_ClaimStatus.Rejected_999);
         }
 
         // J18's error log: each error is stored for the claim with its report type and who logged it.

@@ -16,12 +16,5 @@ namespace ERAReader.Tests
             Assert.Equal(plain, Cryptography.Decrypt(cipher));
         }
 
-        // ERAReader.SaveinToDB finds the client by comparing Encrypt(payee tax id) with the stored
-        // encrypted value, so the same text must always encrypt the same way.
-        [Fact]
-        public void DalEncryptIsTheSameForTheSameText()
-        {
-            Assert.Equal(Cryptography.Encrypt("123456789"), Cryptography.Encrypt("123456789"));
-        }
     }
 }

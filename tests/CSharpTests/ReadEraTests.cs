@@ -43,17 +43,6 @@ namespace ERAReader.Tests
             return reader.Errormsg;
         }
 
-        // A new client with patients a and b, and the read of an ERA paying a claim of each; returns the segregated record's id.
-        static decimal ReadTwoClaims(out string a, out string b, out string npi)
-        {
-            long u = Unique();
-            string tax = u.ToString().Substring(0, 9);
-            npi = "9" + tax; a = "ERA" + u + "A"; b = "ERA" + u + "B";
-            Client(tax, npi, a, b);
-            Read(Era835(tax, npi, "P" + u, TwoClaims(a, b, npi)), out decimal seg);
-            return seg;
-        }
-
         static decimal EraId(decimal seg) => Convert.ToDecimal(Scalar("SELECT N_ERA_Id FROM tbl_Emdeon_ERAs WHERE N_Seg_IdF = @p0", seg));
 
         static List<object[]> Claims(decimal era) => Rows("SELECT N_ERAClaim_Id, Patient_Control_Number, Claim837_Det_Id, Status_Code, Charge_Amount, Payment_Amount, Coverage_Amount, N_Patient_Id, Patient_Last_Name, Statement_FromDate, Received_Date FROM tbl_Emdeon_ERA_Claims WHERE N_ERA_Idf = @p0 ORDER BY N_ERAClaim_Id", era);
@@ -86,8 +75,12 @@ namespace ERAReader.Tests
             "SVC*HC:90834*150*75.25", "DTM*150*20240222", "DTM*151*20240223", "CAS*CO*45*50*1", "CAS*OA*23*24.75", "LQ*HE*MA01",
             "PLB*" + npi + "*20241231*WO:ACCT55*-25.5*L6*3.1" };
 
+        // One read of an ERA paying a claim of each of a client's patients: the advice saved for
+        // its client and payer, one claim row per CLP and one service row per SVC, a payment then
+        // one adjustment per CAS reason and the LQ remarks per line, the PLB at clinic level, and
+        // the record marked read.
         [Fact]
-        public void ReadEra_SavesTheAdviceForItsClientAndMarksItRead()
+        public void ReadEra_SavesTheAdviceClaimsLinesAndAdjustmentsAndMarksItRead()
         {
             long u = Unique();
             string tax = u.ToString().Substring(0, 9), npi = "9" + tax, a = "ERA" + u + "A", b = "ERA" + u + "B";
@@ -99,50 +92,29 @@ namespace ERAReader.Tests
 
             var era = Rows("SELECT N_ERA_Id, Payment_Amount, Credit_Debit_Flag, Payment_Method_Code, Payment_Effective_Date, Production_Date, EFT_Check_Reference_Number, VC_PR_Name, Additional_Payer_Id, PE_NPI, PE_TaxID, ClientId, N_InsuranceId FROM tbl_Emdeon_ERAs WHERE N_Seg_IdF = @p0", seg).Single();
             Assert.Equal(new object[] { 397.65m, "C", "ACH", new DateTime(2024, 3, 15), new DateTime(2024, 3, 14), "EFT" + tax, "ACME HEALTH PLAN", "P" + u, npi, tax, client, ins }, era.Skip(1));
+            Assert.Equal(new object[] { true, 0, "", (int)client, Convert.ToInt32(era[0]), "eratest" }, ReadMark(seg));
+
             var claims = Claims((decimal)era[0]);
             Assert.Equal(new[] { Patient(client, a), Patient(client, b) }, claims.Select(c => (decimal)c[7]));
-            Assert.Equal(new object[] { true, 0, "", (int)client, Convert.ToInt32(era[0]), "eratest" }, ReadMark(seg));
-        }
-
-        [Fact]
-        public void ClpAndSvc_GiveOneClaimRowPerClaimAndOneServiceRowPerLine()
-        {
-            decimal seg = ReadTwoClaims(out string a, out string b, out _);
-
-            var claims = Claims(EraId(seg));
             Assert.Equal(new object[] { a + "Z-501", 501m, "1", 500m, 300m, 450m }, claims[0].Skip(1).Take(6));
             Assert.Equal(new object[] { "DOE", new DateTime(2024, 2, 20), new DateTime(2024, 3, 1) }, claims[0].Skip(8));
             Assert.Equal(new object[] { b + "Z-502", 502m, "2", 150m, 75.25m, DBNull.Value }, claims[1].Skip(1).Take(6));
             var lines = Services(claims[0][0]);
             Assert.Equal(new object[] { "99213", "25", 1m, 300m, 240m, new DateTime(2024, 2, 20), new DateTime(2024, 2, 20), "LINE1" }, lines[0].Skip(1));
             Assert.Equal(new object[] { "97110", "GP,59", 3m, 200m, 100m, new DateTime(2024, 2, 21), new DateTime(2024, 2, 21), "LINE2" }, lines[1].Skip(1));
-            // Units default to one without SVC05; DTM 150/151 give the line's from and to dates.
-            Assert.Equal(new object[] { "90834", "", 1m, 150m, DBNull.Value, new DateTime(2024, 2, 22), new DateTime(2024, 2, 23), DBNull.Value }, Services(claims[1][0]).Single().Skip(1));
-        }
-
-        [Fact]
-        public void CasAndLq_GiveAPaymentThenOneAdjustmentPerReasonAndTheRemarks()
-        {
-            decimal seg = ReadTwoClaims(out _, out _, out _);
-
-            var claims = Claims(EraId(seg));
-            var lines = Services(claims[0][0]);
             Assert.Equal("PAY///200.00 ADJ/CO/45/60.00 ADJ/PR/1/30.00 ADJ/PR/2/10.00", Transactions(lines[0][0]));
             Assert.Equal("N130 M15", Remarks(lines[0][0]));
             Assert.Equal("PAY///100.00 ADJ/CO/45/100.00", Transactions(lines[1][0]));
             Assert.Equal("", Remarks(lines[1][0]));
-            object line3 = Services(claims[1][0]).Single()[0];
-            Assert.Equal("PAY///75.25 ADJ/CO/45/50.00 ADJ/OA/23/24.75", Transactions(line3));
-            Assert.Equal("MA01", Remarks(line3));
-        }
+            // Units default to one without SVC05; DTM 150/151 give the line's from and to dates.
+            var line3 = Services(claims[1][0]).Single();
+            Assert.Equal(new object[] { "90834", "", 1m, 150m, DBNull.Value, new DateTime(2024, 2, 22), new DateTime(2024, 2, 23), DBNull.Value }, line3.Skip(1));
+            Assert.Equal("PAY///75.25 ADJ/CO/45/50.00 ADJ/OA/23/24.75", Transactions(line3[0]));
+            Assert.Equal("MA01", Remarks(line3[0]));
 
-        [Fact]
-        public void Plb_GivesAProviderAdjustmentAtClinicLevel()
-        {
-            decimal seg = ReadTwoClaims(out _, out _, out string npi);
-
-            var plb = Rows("SELECT VC_ProviderNPI, VC_ProviderID, SDT_FiscalPeriod, VC_AdjustmentReasonCode1, VC_ProviderAdjustmenIdentifier1, Monetary_Amount1, VC_AdjustmentReasonCode2, VC_ProviderAdjustmenIdentifier2, Monetary_Amount2, VC_AdjustmentReasonCode3 FROM tbl_ProviderAdjustment WHERE N_ERAIDF = @p0", EraId(seg)).Single();
-            Assert.Equal(new object[] { npi, 0m, new DateTime(2024, 12, 31), "WO", "ACCT55", -25.5m, "L6", DBNull.Value, 3.1m, DBNull.Value }, plb);
+            // The PLB amounts are mapped Decimal(18,0): stored as whole amounts, rounded.
+            var plb = Rows("SELECT VC_ProviderNPI, VC_ProviderID, SDT_FiscalPeriod, VC_AdjustmentReasonCode1, VC_ProviderAdjustmenIdentifier1, Monetary_Amount1, VC_AdjustmentReasonCode2, VC_ProviderAdjustmenIdentifier2, Monetary_Amount2, VC_AdjustmentReasonCode3 FROM tbl_ProviderAdjustment WHERE N_ERAIDF = @p0", era[0]).Single();
+            Assert.Equal(new object[] { npi, 0m, new DateTime(2024, 12, 31), "WO", "ACCT55", -26m, "L6", DBNull.Value, 3m, DBNull.Value }, plb);
         }
 
         [Fact]

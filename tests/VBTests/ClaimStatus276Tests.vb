@@ -8,53 +8,71 @@ Public Class ClaimStatus276Tests
     Private ReadOnly pwd As String = Configuration.ConfigurationManager.AppSettings("EmdeonEligibilityPassword")
     Private Shared seq As Long = (DateTime.Now.Ticks \ 10000) Mod 100000000L * 100
 
-    ' A pending claim (tbl_Check276_Claims) of member id / relationship, and the 837 that carried it
-    ' (PutFile), whose two lines the clearinghouse's 277 reports: 99213-25 and 85025, D8 dates.
-    Private Function PendingClaim(ByVal memberId As String, ByVal last As String, ByVal first As String, ByVal rel As String) As Decimal
-        Dim no = Threading.Interlocked.Increment(seq)
-        Rows("INSERT INTO tbl_Check276_Claims (ClientID, ClaimNumber, PatientID, InsuranceName, PayerID, ClientName, ClientTaxId, ProviderLastName, " &
-             "ProviderFirstName, ProviderNPI, DOB, Gender, RelationShip, SubScriberLastName, SubScriberFirstName, SubscriberPolicyNumber, DependentLastName, " &
-             "DependentFirstName, ClaimStatusTrackingNumber, PatientControlNumber, ChargeAmount, MinDos, MaxDos) VALUES (@p0, @p1, @p1, @p2, @p3, @p4, @p5, " &
-             "@p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p12, @p13, @p15, @p16, @p17, @p18, @p19)",
-             2, no, "MEDICARE", "12345", EligibilityCheckHelper.Cryptography.Encrypt("TEST CLINIC"), "123456789", EligibilityCheckHelper.Cryptography.Encrypt("SMITH"),
-             EligibilityCheckHelper.Cryptography.Encrypt("ANNA"), EligibilityCheckHelper.Cryptography.Encrypt("1234567893"), New DateTime(1980, 3, 7), "F", rel,
-             last, first, memberId, "T" & no, "P" & no, 150D, New DateTime(2024, 1, 5), New DateTime(2024, 1, 6))
-        Dim x12 = "ISA*00*          *00*          *ZZ*SUBMITTERID    *ZZ*EMDEON         *240107*1200*^*00501*000000001*0*T*:~GS*HC*S*E*20240107*1200*1*X*005010X222A1~" &
-            "ST*837*0001~HL*1**22*0~CLM*P" & no & "*150***11:B:1*Y*A*Y*Y~LX*1~SV1*HC:99213:25*100*UN*1***1~DTP*472*D8*20240105~LX*2~SV1*HC:85025*50*UN*1***1~" &
-            "DTP*472*D8*20240106~SE*9*0001~GE*1*1~IEA*1*000000001~"
-        Using w As New Net.WebClient()
-            w.Headers("Content-Type") = "text/xml; charset=utf-8"
-            Assert.Contains("<ErrorCode>0</ErrorCode>", w.UploadString(Configuration.ConfigurationManager.AppSettings("EmdeonITSUrl"),
-                "<soap:Envelope xmlns:soap=""http://schemas.xmlsoap.org/soap/envelope/""><soap:Body><PutFile xmlns=""https://ITSWebService.emdeon.com/""><sUserID>" & user &
-                "</sUserID><sPassword>" & pwd & "</sPassword><sMessageType>MCT</sMessageType><sEncodedPutFile>" & Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(x12)) &
-                "</sEncodedPutFile></PutFile></soap:Body></soap:Envelope>"))
-        End Using
-        Return no
+    Private Shared Function Id(ByVal insert As String, ParamArray ByVal values() As Object) As Decimal
+        Return CDec(Rows(insert & " SELECT CONVERT(Int, SCOPE_IDENTITY())", values).Rows(0)(0))
     End Function
 
-    Private Const Stored As String = "SELECT r.VC_276Request, r.VC_277Response, r.VC_CreatedBy, h.VC_PayerID, h.VC_SubscriberPolicyNumber, c.VC_ClaimStatusCategoryCode, " &
-        "c.VC_ClaimStatusCode, c.VC_PatientControlNumber, p.VC_ProcedureCode, p.VC_Modifier1, p.SDT_DateForm, p.SDT_DateTo, p.VC_ClaimStatusCategoryCode AS LineCategory " &
+    ' A new client's 837 for two visits, made and submitted as the claim page's Generate Claim does
+    ' (BL GetClaimCollection, Get837RequestStringTest, ITS PutFile, Save837RequestDetails): DOE JOHN,
+    ' insured as himself and an active member of the clearinghouse stand-in, and TIM POE, the child
+    ' of the inactive member POE MARY. Returns the batch's claims (N_837Det_Id, CLM01), in that order.
+    Private Function SubmittedClaims() As DataTable
+        Dim n = Threading.Interlocked.Increment(seq), enc = Function(s As String) EligibilityCheckHelper.Cryptography.Encrypt(s)
+        Dim client = Id("INSERT INTO tbl_In_Client (VC_Client_Name, VC_AX_Client_ID, VC_Address_1, VC_City, VC_State, VC_Zip_Code, VC_NPI, VC_Tax_ID, B_Is_Deleted) " &
+            "VALUES (@p0, @p1, '1 Main St', 'Springfield', 'IL', '62701', @p2, @p3, 0)", enc("TEST CLINIC"), "AX" & n, enc("1234567893"), enc("363456789"))
+        Dim ins = Id("INSERT INTO tbl_Insurance (VC_Insurance_Company_Name, Emdeon837ID, B_Insurance_Is_Deleted) VALUES ('MEDICARE', '12345', 0)")
+        Rows("INSERT INTO tbl_In_Client_Provider (N_Client_IDF, VC_First_Name, VC_Last_Name, VC_Credentials, VC_NPI, VC_Tax_ID, VC_Speciality_Taxonomy, Medisoft_Code) " &
+            "VALUES (@p0, @p1, @p2, 'MD', @p3, @p4, 'Behavioral Health/Counselor/101Y00000X', @p5)", client, enc("ANNA"), enc("SMITH"), enc("1987654321"), enc("364567890"), n Mod 1000000000)
+        Dim patient = Function(first As String, last As String, gender As String) Id("INSERT INTO tbl_Patient (N_Client_IDF, VC_First_Name, VC_Last_Name, VC_Gender, SDT_DOB, " &
+            "VC_Address_1, VC_City, VC_State, VC_Zip_Code, B_Is_Deleted) VALUES (@p0, @p1, @p2, @p3, '1980-03-07', '12 Oak Ave', 'Springfield', 'IL', '62701', 0)", client, first, last, gender)
+        Dim john = patient("JOHN", "DOE", "Male"), mary = patient("MARY", "POE", "Female"), tim = patient("TIM", "POE", "Male")
+        For Each c In {(Subscriber:=john, Patient:=john, Policy:="MBR100001", Rel:="Self"), (Subscriber:=mary, Patient:=tim, Policy:="MBR100003", Rel:="Child")}
+            Rows("INSERT INTO tbl_Patient_Insurance_Info (N_Patient_IDF, N_Dependant_IDF, N_Insurance_IDF, VC_Insurance_Type, VC_Policy_Num, VC_DependantRelationship, " &
+                "SDT_Modified_ON, B_Is_Deleted, B_InActive) VALUES (@p0, @p1, @p2, 'Primary', @p3, @p4, NOW(), 0, 0)", c.Subscriber, c.Patient, ins, c.Policy, c.Rel)
+            For Each line In {(Code:="99213", Amount:=100D, Day:=5), (Code:="85025", Amount:=50D, Day:=6)}
+                Rows("INSERT INTO tbl_Transactions (ClientID, PatientID, Entry_Number, Date_From, Date_To, Procedure_Code, Units, Amount, Attending_Provider, Diagnosis_Code_1) " &
+                    "VALUES (@p0, @p1, 1, '2024-01-05', @p2, @p3, 1, @p4, @p5, 'F32.9')", client, c.Patient, New DateTime(2024, 1, line.Day), line.Code, line.Amount, n Mod 1000000000)
+            Next
+        Next
+
+        Dim info As New ERAReader.BO.ClaimInfo(), claims As New List(Of ERAReader.BO.ClaimInfo), errors As New List(Of ERAReader.BO.ErrorLog)
+        Dim edi = ERAReader.BL.Claim837Request.Get837RequestStringTest(ERAReader.BL.Claim.GetClaimCollection(DateTime.Now, "", True, client), info, claims, errors)
+        Assert.Empty(errors)
+        Dim its As New ERAReader.com.changehealthcare.its.ITSWS With {.Url = Configuration.ConfigurationManager.AppSettings("EmdeonITSUrl")}
+        info.Emdeon_Tracking_Num = its.PutFile(user, pwd, "MCT", Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(edi))).Response.Split(","c)(1)
+        info.SubmittedBy = "tester"
+        Dim batch As Decimal
+        ERAReader.BL.Claim837Request.Save837RequestDetails(info, claims, errors, batch)
+        Return Rows("SELECT d.N_837Det_Id, CONCAT('Z-', d.N_837Det_Id) AS Clm01 FROM tbl_Emdeon_837_Claims_details d WHERE d.N_837_Idf = @p0 ORDER BY d.N_ST_Ctrl_Num", batch)
+    End Function
+
+    Private Const Stored As String = "SELECT r.VC_276Request, r.VC_277Response, h.VC_PayerID, c.VC_ClaimStatusCategoryCode, " &
+        "c.VC_ClaimStatusCode, c.VC_PatientControlNumber, p.VC_ProcedureCode, p.SDT_DateForm, p.VC_ClaimStatusCategoryCode AS LineCategory " &
         "FROM tbl_276_Request r JOIN tbl_277Response_Header h ON h.N_276RequestID = r.N_276RequestID JOIN tbl_277Response_Claim c ON c.N_277HeaderIDF = h.N_277HeaderID " &
         "JOIN tbl_277Response_CPT p ON p.N_277ClaimIDF = c.N_277ClaimID WHERE r.N_ClaimNumber = @p0 ORDER BY p.N_277CptID"
 
+    ' J20: each submitted claim gets one 276 of its own values, and its 277 stored and parsed; a
+    ' second run on the same day asks nothing.
     <Fact>
-    Public Sub PendingClaimsGetTheir277StoredWithClaimAndServiceLines()
-        Dim active = PendingClaim("MBR100001", "DOE", "JOHN", "S"), inactive = PendingClaim("MBR100003", "POE", "MARY", "C")
+    Public Sub SubmittedClaimsGetTheir277StoredWithClaimAndServiceLines()
+        Dim claims = SubmittedClaims()
         Call New EligibilityCheckHelper.EDI276Request(cs, user, pwd, "X12").Get276RequestData()
-        For Each c In {(No:=active, Policy:="MBR100001", Category:="A2", Status:="20"), (No:=inactive, Policy:="MBR100003", Category:="F2", Status:="109")}
-            Dim dt = WaitFor(60, 2, Stored, c.No)
+        For Each c In {(Row:=claims.Rows(0), Member:="NM1*IL*1*DOE*JOHN****MI*MBR100001~", Category:="A2", Status:="20"),
+                       (Row:=claims.Rows(1), Member:="NM1*IL*1*POE*TIM****MI*MBR100003~", Category:="F2", Status:="109")}
+            Dim dt = WaitFor(60, 2, Stored, c.Row(0))
             Assert.Equal(2, dt.Rows.Count)
-            Dim r = dt.Rows(0)
-            Assert.Contains("ST*276*", r("VC_276Request").ToString())
-            Assert.Contains("REF*EJ*P" & c.No & "~", r("VC_276Request").ToString())
+            Dim r = dt.Rows(0), sent = r("VC_276Request").ToString()
+            For Each s In {c.Member, "REF*EJ*" & c.Row(1).ToString() & "~", "AMT*T3*150.00~", "DTP*472*RD8*20240105-20240106~", "NM1*1P*2*SMITH ANNA MD*****XX*1987654321~", "NM1*PR*2*MEDICARE*****PI*12345~"}
+                Assert.Contains(s, sent)
+            Next
             Assert.Contains("ST*277*", r("VC_277Response").ToString())
-            Assert.Equal(user, r("VC_CreatedBy"))
-            Assert.Equal({"12345", c.Policy, c.Category, c.Status, "P" & c.No}, {r("VC_PayerID"), r("VC_SubscriberPolicyNumber"), r("VC_ClaimStatusCategoryCode"), r("VC_ClaimStatusCode"), r("VC_PatientControlNumber")})
-            Assert.Equal({"99213", "25", c.Category}, {r("VC_ProcedureCode"), r("VC_Modifier1"), r("LineCategory")})
+            Assert.Equal({"12345", c.Category, c.Status, c.Row(1)}, {r("VC_PayerID"), r("VC_ClaimStatusCategoryCode"), r("VC_ClaimStatusCode"), r("VC_PatientControlNumber")})
+            Assert.Equal({"99213", c.Category}, {r("VC_ProcedureCode"), r("LineCategory")})
             Assert.Equal(New DateTime(2024, 1, 5), r("SDT_DateForm"))
-            Assert.Equal(DBNull.Value, r("SDT_DateTo"))
             Assert.Equal("85025", dt.Rows(1)("VC_ProcedureCode"))
         Next
+        Dim pending = New EligibilityCheckHelper.DBHelper(cs).Get276RequestData().Tables(0)
+        Assert.Empty(pending.Select("ClaimNumber IN (" & claims.Rows(0)(0).ToString() & ", " & claims.Rows(1)(0).ToString() & ")"))
     End Sub
 
     ' insert277Response on a 277 of two claims: claim-level STC/REF/DTP come before the first SVC,

@@ -51,11 +51,35 @@ Public Class DemographicInsuranceTests
         Assert.Null(d.GetException())
     End Sub
 
+    ' J22 with J26 on the rules of SQL Server's identity and smalldatetime columns: a patient deleted
+    ' by the patient services leaves its id unused, so the next patient owns no policy of the old one;
+    ' a patient registered by Demographic (created at the minute) is updated by the LINQ services.
+    <Fact>
+    Public Sub DeletedPatientsIdIsNotReusedAndANewPatientIsUpdatedThroughPatientServices()
+        Dim client = Key()
+        Dim d As New Demographic(cs)
+        d.p_N_Client_IDF = client : d.p_VC_Last_Name = "Old" : d.p_XMLSchemaForInsurance = "/Ins/Row" : d.p_XMLMappingForInsurance = 1
+        d.p_XMLDocumentForInsurance = "<Ins><Row VC_Insurance_Type=""Primary"" VC_Policy_Num=""P1""/></Ins>"
+        d.InsertPatient()
+        Dim old = d.PAID
+        Using pat As ERAReader.DAL.Interfaces.IPatient = New ERAReader.DAL.Patient()
+            Assert.True(pat.Delete(old))
+        End Using
+        Dim pid = NewPatient(client, "New")
+        Assert.True(pid > old)
+        Assert.Equal(0, d.GetPatientChild("I", "IN", pid).Tables(0).Rows.Count)
+        Using pat As ERAReader.DAL.Interfaces.IPatient = New ERAReader.DAL.Patient()
+            pat.UpdateCopayBalance(pid, 15, 0, DateTime.Today)
+            Assert.Equal(15D, pat.GetCopayBalance(pid).CoPayBalance)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FailedInsertIsRolledBackAndReported()
         Dim client = Key()
         Dim d As New Demographic(cs)
-        d.p_N_Client_IDF = client : d.p_VC_Last_Name = "Long" : d.p_VC_Middle_Name = "MuchTooLongForTenChars"
+        d.p_N_Client_IDF = client : d.p_VC_Last_Name = "Bad" : d.p_XMLSchemaForInsurance = "/Insurance/Row" : d.p_XMLMappingForInsurance = 1
+        d.p_XMLDocumentForInsurance = "<Insurance><Row N_Insurance_IDF=""not a number""/></Insurance>"
         d.InsertPatient()
         Assert.Equal(0, d.PAID)
         Assert.StartsWith("Error: ", d.GetException())

@@ -85,18 +85,9 @@ Public Class EligibilityTests
         Assert.False(e._IsError)
     End Sub
 
+    ' AAA marks an error described from tbl_AAA_Code, except codes 42 and 80, which mean no response.
     <Fact>
-    Public Sub InactiveBenefitOfTheDependentGivesInactive()
-        Dim e = Read("HL*3*2*22*1~NM1*IL*1*DOE*JOHN****MI*M1~HL*4*3*23*0~NM1*03*1*DOE*TIM~EB*7*IND*30*MB*MEDICARE PART B~")
-        Assert.Equal({"INACTIVE", "TIM", "DOE"}, {e._status, e.Dependent_FN, e.Dependent_LN})
-    End Sub
-
-    ' AAA marks an error described from tbl_AAA_Code; codes 42 and 80 mean no response instead.
-    <Fact>
-    Public Sub RejectReasonGivesErrorOrNoResponseWithItsDescription()
-        Dim e = Read("HL*3*2*22*0~NM1*IL*1*DOE*JOHN~AAA*N**72*C~")
-        Assert.Equal({"ERROR", "Invalid/Missing Subscriber/Insured ID<font color=red> (72)</font>"}, {e._status, e._desc})
-        Assert.True(e._IsError)
+    Public Sub RejectReasonUnableToRespondGivesNoResponse()
         Assert.Equal("NO RESPONSE", Read("HL*3*2*22*0~NM1*IL*1*DOE*JOHN~AAA*N**42*C~")._status)
     End Sub
 

@@ -191,7 +191,7 @@ namespace ERAReader.DAL.DataAccess
 			}
 		}
 		
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount1", DbType="Decimal(18,2)")]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount1", DbType="Decimal(18,0)")]
 		public System.Nullable<decimal> Monetary_Amount1
 		{
 			get
@@ -245,7 +245,7 @@ namespace ERAReader.DAL.DataAccess
 			}
 		}
 		
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount2", DbType="Decimal(18,2)")]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount2", DbType="Decimal(18,0)")]
 		public System.Nullable<decimal> Monetary_Amount2
 		{
 			get
@@ -299,7 +299,7 @@ namespace ERAReader.DAL.DataAccess
 			}
 		}
 		
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount3", DbType="Decimal(18,2)")]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount3", DbType="Decimal(18,0)")]
 		public System.Nullable<decimal> Monetary_Amount3
 		{
 			get
@@ -353,7 +353,7 @@ namespace ERAReader.DAL.DataAccess
 			}
 		}
 		
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount4", DbType="Decimal(18,2)")]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount4", DbType="Decimal(18,0)")]
 		public System.Nullable<decimal> Monetary_Amount4
 		{
 			get
@@ -407,7 +407,7 @@ namespace ERAReader.DAL.DataAccess
 			}
 		}
 		
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount5", DbType="Decimal(18,2)")]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount5", DbType="Decimal(18,0)")]
 		public System.Nullable<decimal> Monetary_Amount5
 		{
 			get
@@ -461,7 +461,7 @@ namespace ERAReader.DAL.DataAccess
 			}
 		}
 		
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount6", DbType="Decimal(18,2)")]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_Monetary_Amount6", DbType="Decimal(18,0)")]
 		public System.Nullable<decimal> Monetary_Amount6
 		{
 			get
