@@ -59,11 +59,11 @@ Module Program
         Dim stored = "SELECT r.N_ClaimNumber, r.VC_276Request, c.VC_PatientControlNumber, c.VC_ClaimStatusCategoryCode, c.VC_ClaimStatusCode, " &
             "(SELECT COUNT(*) FROM tbl_277Response_CPT p WHERE p.N_277ClaimIDF = c.N_277ClaimID) AS LineCount FROM tbl_276_Request r JOIN tbl_277Response_Header h ON h.N_276RequestID = r.N_276RequestID JOIN tbl_277Response_Claim c ON c.N_277HeaderIDF = h.N_277HeaderID " &
             "WHERE r.SDT_CreatedDateTime >= @p0 ORDER BY r.N_ClaimNumber"
-        Dim answered = Rows(cs, stored, since)
+        Dim answered As DataTable = Nothing
         For i = 1 To 60
+            answered = Rows(cs, stored, since)
             If answered.Rows.Count >= pending Then Exit For
             Threading.Thread.Sleep(500)
-            answered = Rows(cs, stored, since)
         Next
         For Each r As DataRow In answered.Rows
             Console.WriteLine("claim {0}: 276 {1}{5}  277: {2} {3}:{4}, {6} service line(s)", r(0), r(1), r(2), r(3), r(4), Environment.NewLine, r(5))
