@@ -272,7 +272,7 @@ namespace ERAReader.BO
                 {
                     // Same "M" format as Duration, so an arrival at 9:05 and departure at 9:50
                     // gives "45 M".
-                    return (CheckOutDateTime - CheckInDateTime).TotalMinutes + " M";
+                    return (int)(CheckOutDateTime - CheckInDateTime).TotalMinutes + " M";
                 }
             }
         }
