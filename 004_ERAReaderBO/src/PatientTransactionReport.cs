@@ -154,7 +154,7 @@ namespace ERAReader.BO
 
         /// <summary>
         /// Builds "Name(Code)" entries, one for each diagnosis slot whose name and code are both
-        /// unequal to "". After the first entry, later ones are joined with ";&lt;/br&gt; ", which
+        /// non-empty. After the first entry, later ones are joined with ";&lt;/br&gt; ", which
         /// puts an HTML line break between them. The output is meant for HTML display.
         /// </summary>
         public string Diagnosis
@@ -164,19 +164,19 @@ namespace ERAReader.BO
                 string diagcode = "";
                 // Only the first slot uses "; " as its prefix. Later slots use ";" instead when
                 // nothing came before them.
-                if (Diagnosis1 != "" && DiagnosisCode1!="" )
+                if (!string.IsNullOrEmpty(Diagnosis1) && !string.IsNullOrEmpty(DiagnosisCode1))
                 {
                     diagcode = diagcode + "; " + Diagnosis1 + "(" + DiagnosisCode1 + ")";
                 }
-                if (Diagnosis2 != "" && DiagnosisCode2 !="")
+                if (!string.IsNullOrEmpty(Diagnosis2) && !string.IsNullOrEmpty(DiagnosisCode2))
                 {
                     diagcode = diagcode + (diagcode.Length > 0 ? ";</br> " : ";") + Diagnosis2 + "(" + DiagnosisCode2 + ")";
                 }
-                if (Diagnosis3 != ""&& DiagnosisCode3 !="")
+                if (!string.IsNullOrEmpty(Diagnosis3) && !string.IsNullOrEmpty(DiagnosisCode3))
                 {
                     diagcode = diagcode + (diagcode.Length > 0 ? ";</br> " : ";") + Diagnosis3 + "(" + DiagnosisCode3 + ")";
                 }
-                if (Diagnosis4 != ""&& DiagnosisCode4 !="")
+                if (!string.IsNullOrEmpty(Diagnosis4) && !string.IsNullOrEmpty(DiagnosisCode4))
                 {
                     diagcode = diagcode + (diagcode.Length > 0 ? ";</br> " : ";") + Diagnosis4 + "(" + DiagnosisCode4 + ")";
                 }
