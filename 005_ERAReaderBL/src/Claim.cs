@@ -2051,9 +2051,10 @@ namespace ERAReader.BL
                                     {
                                         // This looks ahead from the segment after the current one
                                         // to the first STC with WQ or U, records one row, and
-                                        // stops. Only the first decisive STC per claim is kept.
+                                        // stops. Only the first decisive STC per claim is kept, and
+                                        // the scan ends at the next HL.
                                         int k = j + 1;
-                                        for (; k <= arr.Length - 1; k++)
+                                        for (; k <= arr.Length - 1 && CHECKNULL(arr[k], '*', 0) != "HL"; k++)
                                         {
 
                                             if (CHECKNULL(arr[k], '*', 0) == "STC" && CHECKNULL(arr[k], '*', 3) == "WQ")
@@ -2090,11 +2091,12 @@ namespace ERAReader.BL
                                             }
                                         }
 
-                                        // The REF*1K search starts one past the STC that matched.
-                                        // If no STC matched, k is already past the end and no REF
-                                        // is searched.
-                                        k++;
-                                        for (; k <= arr.Length - 1; k++)
+                                        // The REF*1K search starts one past the STC that matched
+                                        // and stops at the next HL. If no STC matched before the
+                                        // next HL or the end, no REF is searched.
+                                        if (k <= arr.Length - 1 && CHECKNULL(arr[k], '*', 0) != "HL")
+                                            k++;
+                                        for (; k <= arr.Length - 1 && CHECKNULL(arr[k], '*', 0) != "HL"; k++)
                                         {
                                             if (CHECKNULL(arr[k], '*', 0) == "REF" && CHECKNULL(arr[k], '*', 1) == "1K")
                                             {
@@ -2114,10 +2116,10 @@ namespace ERAReader.BL
                                         HLloop3 = false;
                                         Req837ID = 0;
                                         Claim837ID = 0;
-                                        // The outer loop continues after the segment where the
-                                        // lookahead stopped. Segments scanned by the lookahead are
-                                        // not examined again, including any HL found inside them.
-                                        j = k;
+                                        // The outer loop resumes at the segment where the
+                                        // lookahead stopped, so an HL that ended it is examined
+                                        // again.
+                                        j = k - 1;
                                     }
                                 }
                             }

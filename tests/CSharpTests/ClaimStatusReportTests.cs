@@ -80,9 +80,13 @@ namespace ERAReader.Tests
         [Fact]
         public void UpdateClaimsRecordsRpt52AcceptanceAndRejection()
         {
-            decimal batch = Batch(2, out string tracking, out decimal client, out decimal[] det);
+            decimal batch = Batch(4, out string tracking, out decimal client, out decimal[] det);
             decimal s0 = Seg(batch, det[0], "RPT-52", "277CA", X277("AY", tracking, det[0], "A1:20:PR*20261215*WQ", "T" + det[0]));
             decimal s1 = Seg(batch, det[1], "RPT-52", "277CA", X277("AY", tracking, det[1], "A7:21:PR*20261210*U", "T" + det[1]));
+            // One report of two claims, the first without its REF*1K: each claim keeps its own status and trace.
+            string first = X277("AY", tracking, det[2], "A1:20:PR*20261215*WQ", "");
+            Seg(batch, det[2], "RPT-52", "277CA", first.Substring(0, first.IndexOf("~REF*1K"))
+                + "~HL*5*3*PT~NM1*QC*1*ROE*RICHARD~TRN*2*CH1Z-" + det[3] + "~STC*A7:21:PR*20261210*U*10~REF*1K*T" + det[3] + "~SE*24*0001");
 
             var bl = new BL.Claim { EmdeonError = "" };
             bl.Read_RPT52_X12();
@@ -96,6 +100,10 @@ namespace ERAReader.Tests
             Assert.Equal(new DateTime(2026, 12, 10), Convert.ToDateTime(Det(det[1], "SDT_TransactionRejectionDate")));
             Assert.Equal((int)ConstantsEnums.ClaimStatus.Rejected, ClaimState(det[1], client));
             Assert.True(Read(s0) && Read(s1));
+            Assert.Equal("WQ", Det(det[2], "VC_277CA_RPT52_Claim_Status"));
+            Assert.Equal("", Convert.ToString(Det(det[2], "VC_Emdeon_Trace_No")));
+            Assert.Equal("U", Det(det[3], "VC_277CA_RPT52_Claim_Status"));
+            Assert.Equal("T" + det[3], Det(det[3], "VC_Emdeon_Trace_No"));
         }
 
         // RPT-53 (payer): WQ accepts (Accepted, payer trace), U rejects.
