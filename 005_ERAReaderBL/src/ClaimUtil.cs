@@ -331,7 +331,7 @@ namespace ERAReader.BL
                                     }
                                     else if (fileSplit.Length > 1)
                                     {
-                                        claimInfoData.File_Name = fileSplit[2];
+                                        claimInfoData.File_Name = fileSplit[fileSplit.Length - 1];
                                     }
 
                                     claimInfoData.Emdeon_Response = fileValue;
@@ -483,7 +483,7 @@ namespace ERAReader.BL
                                     }
                                     else if (fileSplit.Length > 1)
                                     {
-                                        claimInfoData.File_Name = fileSplit[2];
+                                        claimInfoData.File_Name = fileSplit[fileSplit.Length - 1];
                                     }
 
                                     claimInfoData.Emdeon_Response = fileValue;
