@@ -511,9 +511,9 @@ namespace ERAReader.DAL
                         cmd.Dispose();
                     }
                 }
-                catch (Exception)
+                catch (Exception ex)
                 {
-
+                    HandleException("SaveGetFileResponseDetails", ex, "Error", "Claim", "", true);
                 }
                 finally
                 {
