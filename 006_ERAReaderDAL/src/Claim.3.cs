@@ -181,7 +181,7 @@ namespace ERAReader.DAL
             {
                 // Any failure, such as a null control number or a null submission date, returns an
                 // empty list.
-                return a.OrderBy(p => p.N_837_Claim_Id).ToList();
+                return a.ToList();
             }
             catch (Exception e)
             {
