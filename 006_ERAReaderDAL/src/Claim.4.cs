@@ -62,13 +62,13 @@ namespace ERAReader.DAL
                 SqlDataAdapter sda = new SqlDataAdapter(sqlCmd);
                 sda.Fill(dtResponse);
                 // Direct casts throw on DBNull. One row with a null column drops the whole result
-                // and an empty list is returned.
+                // and the error reaches the caller.
                 lstResponses = (from r in dtResponse.AsEnumerable()
                                 select new ClaimInfo()
                                                {
                                                    // Column names must match what the procedure
-                                                   // returns. A renamed column throws here and looks
-                                                   // like "no pending files".
+                                                   // returns. A renamed column throws here and the
+                                                   // error reaches the caller.
                                                    N_GetFile_Response_Id = (decimal)r["N_Response_Id"],
                                                    Emdeon_Response = (string)r["VC_Emdeon_Response"],
                                                    File_Name = (string)r["VC_File_Name"],
@@ -81,7 +81,7 @@ namespace ERAReader.DAL
            }
             catch
             {
-                return lstResponses;
+                throw;
             }
            
         }
@@ -115,7 +115,7 @@ namespace ERAReader.DAL
             }
             catch
             {
-                return lstResponses;
+                throw;
             }
 
         }
@@ -148,7 +148,7 @@ namespace ERAReader.DAL
             }
             catch(Exception ex)
             {
-                return lstERAResponses;
+                throw;
             }
             
         }
@@ -177,8 +177,8 @@ namespace ERAReader.DAL
         /// <summary>
         /// Inserts one row per item, each flagged unread, sharing one open connection. The
         /// connection opens before the try, so an open failure reaches the caller. Any later
-        /// failure is swallowed, so items before it stay stored and the rest are skipped with no
-        /// sign to the caller. An empty list inserts nothing.
+        /// failure also reaches the caller, though items before it stay stored and the rest are
+        /// skipped. An empty list inserts nothing.
         /// </summary>
         public void SaveSegregatedResponseDetails(List<ClaimInfo> oGetFile)
         {
@@ -247,6 +247,7 @@ namespace ERAReader.DAL
             }
             catch (Exception ex)
             {
+                throw;
             }
             finally
             {
@@ -323,8 +324,8 @@ namespace ERAReader.DAL
 
                         // This goes through _dataContext, not sqlCon, so the read flag is
                         // committed apart from the insert. A failure on a later item leaves
-                        // earlier replies marked read with their rows stored, and the empty catch
-                        // hides it. A list with several claims from one reply marks that reply
+                        // earlier replies marked read with their rows stored, and the error goes
+                        // on to the caller. A list with several claims from one reply marks that reply
                         // again for each.
                         UpdateResponseAsRead(ct.N_GetFile_Response_Id);
                     
@@ -332,6 +333,7 @@ namespace ERAReader.DAL
             }
             catch (Exception ex)
             {
+                throw;
             }
             finally
             {
