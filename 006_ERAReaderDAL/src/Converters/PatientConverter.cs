@@ -50,18 +50,19 @@ namespace ERAReader.DAL.Converters
             var query = from p in pPatientInsuranceInfo
                         join c in pPatient on p.N_Patient_IDF equals c.N_Patient_ID
                         where p.N_Dependant_IDF.Equals(pPatientID) && p.N_Dependant_IDF != p.N_Patient_IDF && p.B_Is_Deleted == false && p.B_InActive == false && c.B_Is_Deleted == false && c.B_Is_InActive == false
-                        orderby p.SDT_Modified_ON descending
+                        group p by new { p.N_Patient_IDF, p.VC_PatientName, p.VC_DependantRelationship } into g
+                        orderby g.Max(x => x.SDT_Modified_ON) descending
                         select new Patient
                         {
-                            SubscriberID = p.N_Patient_IDF,
-                            DependantName = p.VC_PatientName,
-                            DependantRelationship = p.VC_DependantRelationship
+                            SubscriberID = g.Key.N_Patient_IDF,
+                            DependantName = g.Key.VC_PatientName,
+                            DependantRelationship = g.Key.VC_DependantRelationship
                         };
 
-            // Distinct runs before Take, so the same subscriber, name and relationship appearing
+            // Grouping runs before Take, so the same subscriber, name and relationship appearing
             // on several rows counts once; at most two people are returned, most recently modified
             // first.
-            return query.Distinct().Take(2).ToList();
+            return query.Take(2).ToList();
         }
 
         internal static bool ToModel(DBDataContext _dataContext, decimal pPatientID, decimal pInsuranceID, string pPolicy, decimal pClientID, decimal pDependantID)
