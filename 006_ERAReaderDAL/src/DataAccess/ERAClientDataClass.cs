@@ -75,7 +75,7 @@ namespace ERAReader.DAL.DataAccess
 		/// property holds the real key once SubmitChanges returns. Before that it stays at its
 		/// default of 0, which must not be taken as a row key.
 		/// </summary>
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_PLI_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsDbGenerated=true)]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_PLI_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsPrimaryKey=true, IsDbGenerated=true)]
 		public decimal N_PLI_ID
 		{
 			get
@@ -549,7 +549,7 @@ namespace ERAReader.DAL.DataAccess
 		/// This identity is filled in by SQL Server and read back after each insert or update
 		/// because of AutoSync.Always. Until then it reads 0.
 		/// </summary>
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_PRO_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsDbGenerated=true)]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_PRO_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsPrimaryKey=true, IsDbGenerated=true)]
 		public decimal N_PRO_ID
 		{
 			get
@@ -1050,7 +1050,7 @@ namespace ERAReader.DAL.DataAccess
 		/// SQL Server generates this identity, and it is read back after each insert or update. Any
 		/// value assigned before insert is ignored.
 		/// </summary>
-		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_RA_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsDbGenerated=true)]
+		[global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_RA_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsPrimaryKey=true, IsDbGenerated=true)]
 		public decimal N_RA_ID
 		{
 			get
