@@ -30,7 +30,7 @@ namespace ERAReader.DAL.DataAccess
         /// The key comes from a database identity, so it reads 0 until the row is inserted and
         /// AutoSync loads the assigned number.
         /// </summary>
-        [global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_OP_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsDbGenerated=true)]
+        [global::System.Data.Linq.Mapping.ColumnAttribute(Storage="_N_OP_ID", AutoSync=AutoSync.Always, DbType="Decimal(18,0) NOT NULL IDENTITY", IsPrimaryKey=true, IsDbGenerated=true)]
         public decimal N_OP_ID
         {
             get
