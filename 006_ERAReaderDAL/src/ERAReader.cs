@@ -175,7 +175,7 @@ namespace ERAReader.DAL
 
                             // Enhanced MAO Response :: 
                             objClaim.Corrected_Patient_Insured_First_Name = claimPayment.Changed_First_Name;
-                            objClaim.Corrected_Patient_Insured_First_Name = claimPayment.Changed_Last_Name;
+                            objClaim.Corrected_Patient_Insured_Last_Name = claimPayment.Changed_Last_Name;
                             // A changed id of "0" is treated as no correction, and the corrected
                             // field is left unset.
                             if (claimPayment.Changed_Id != "0")
@@ -310,10 +310,10 @@ namespace ERAReader.DAL
                             {
                                 // A failure while saving service lines stops the remaining lines
                                 // of this claim only, and the loop moves on to the next claim. It
-                                // is logged but not added to errorOnSave, so on its own it does
-                                // not set the error status.
+                                // is logged and added to errorOnSave, so it sets the error status.
                                 String sDesc = ex.Message + ex.StackTrace;
                                 LogErrorsInDB("ERROR SAVING ERA(1) : " + sDesc, SourceType.Other, "ERA Reader");
+                                errorOnSave = errorOnSave + " | On Insert ERA Claim Service Details " + sDesc;
                             }
                         }
                     }
@@ -418,8 +418,8 @@ namespace ERAReader.DAL
                 // update segregated table
                 int ERA_ERROR_STATUS = 0;
                 
-                // Any text in errorOnSave, from the header insert, claims or provider adjustments,
-                // gives status 1. Service-line errors alone leave it at 0.
+                // Any text in errorOnSave, from the header insert, claims, service lines or provider
+                // adjustments, gives status 1.
                 if (errorOnSave.ToString().Length > 0)
                 {
                     ERA_ERROR_STATUS = 1;

@@ -71,7 +71,7 @@ namespace ERAReader.Tests
             "REF*1L*GRP77", "DTM*050*20240301", "DTM*232*20240220", "DTM*233*20240221", "AMT*AU*450",
             "SVC*HC:99213:25*300*200**1", "DTM*472*20240220", "CAS*CO*45*60", "CAS*PR*1*30**2*10", "REF*6R*LINE1", "AMT*B6*240", "LQ*HE*N130", "LQ*HE*M15",
             "SVC*HC:97110:GP:59*200*100**3", "DTM*472*20240221", "CAS*CO*45*100", "REF*6R*LINE2", "AMT*B6*100",
-            "CLP*" + chartB + "Z-502*2*150*75.25*0*12*PCN0002*11*1", "NM1*QC*1*ROE*RICHARD****MI*MEM002", "DTM*232*20240222", "DTM*233*20240223",
+            "CLP*" + chartB + "Z-502*2*150*75.25*0*12*PCN0002*11*1", "NM1*QC*1*ROE*RICHARD****MI*MEM002", "NM1*74*1*ROWE*RICK", "DTM*232*20240222", "DTM*233*20240223",
             "SVC*HC:90834*150*75.25", "DTM*150*20240222", "DTM*151*20240223", "CAS*CO*45*50*1", "CAS*OA*23*24.75", "LQ*HE*MA01",
             "PLB*" + npi + "*20241231*WO:ACCT55*-25.5*L6*3.1" };
 
@@ -99,6 +99,7 @@ namespace ERAReader.Tests
             Assert.Equal(new object[] { a + "Z-501", 501m, "1", 500m, 300m, 450m }, claims[0].Skip(1).Take(6));
             Assert.Equal(new object[] { "DOE", new DateTime(2024, 2, 20), new DateTime(2024, 3, 1) }, claims[0].Skip(8));
             Assert.Equal(new object[] { b + "Z-502", 502m, "2", 150m, 75.25m, DBNull.Value }, claims[1].Skip(1).Take(6));
+            Assert.Equal(new object[] { "RICK", "ROWE" }, Rows("SELECT Corrected_Patient_Insured_First_Name, Corrected_Patient_Insured_Last_Name FROM tbl_Emdeon_ERA_Claims WHERE N_ERAClaim_Id = @p0", claims[1][0]).Single());
             var lines = Services(claims[0][0]);
             Assert.Equal(new object[] { "99213", "25", 1m, 300m, 240m, new DateTime(2024, 2, 20), new DateTime(2024, 2, 20), "LINE1" }, lines[0].Skip(1));
             Assert.Equal(new object[] { "97110", "GP,59", 3m, 200m, 100m, new DateTime(2024, 2, 21), new DateTime(2024, 2, 21), "LINE2" }, lines[1].Skip(1));
