@@ -27,8 +27,11 @@ namespace ERAReader.DAL
             // because the children need the id.
             if (pTerm == "SUB")
             {
+                System.Data.Common.DbTransaction PatientTransaction = null;
+                bool OpenedConnection = false;
                 try
                 {
+                    PatientTransaction = BeginPatientSave(out OpenedConnection);
                     tbl_Patient ObjPatient = new tbl_Patient();
                     ObjPatient.N_Client_IDF = pPatient.ClientID;
                     ObjPatient.VC_Chart_Number = pPatient.ChartNumber;
@@ -60,9 +63,9 @@ namespace ERAReader.DAL
 
                     _dataContext.tbl_Patients.InsertOnSubmit(ObjPatient);
                     // This first submit is what fills in N_Patient_ID. Without it, PatientID would
-                    // be read before the database has assigned a value. The patient row is already
-                    // stored once this returns, even if a later step throws and the method returns
-                    // 0.
+                    // be read before the database has assigned a value. The patient row stays
+                    // inside the save transaction, so it is rolled back if a later step throws and
+                    // the method returns 0.
                     _dataContext.SubmitChanges();
 
                     PatientID = ObjPatient.N_Patient_ID;
@@ -103,18 +106,23 @@ namespace ERAReader.DAL
                     // Writes the queued coverage row, plus anything the emergency-contact call
                     // queued on this context, in one submit.
                     _dataContext.SubmitChanges();
+                    EndPatientSave(PatientTransaction, OpenedConnection, true);
 
                     return PatientID;
                 }
                 catch (Exception)
                 {
+                    EndPatientSave(PatientTransaction, OpenedConnection, false);
                     return 0;
                 }
             }
             else if (pTerm == "PAT")
             {
+                System.Data.Common.DbTransaction PatientTransaction = null;
+                bool OpenedConnection = false;
                 try
                 {
+                    PatientTransaction = BeginPatientSave(out OpenedConnection);
                     tbl_Patient ObjPatient = new tbl_Patient();
                     ObjPatient.N_Client_IDF = pPatient.ClientID;
                     ObjPatient.VC_Chart_Number = pPatient.ChartNumber;
@@ -295,13 +303,15 @@ namespace ERAReader.DAL
                         SavePatientEmergencyContact(PatientID, objPatientEmerg);
                     }
                     // Submits the employer, coverage and emergency-contact rows together. A
-                    // failure here leaves the patient row from the first submit in place.
+                    // failure here rolls back the patient row from the first submit.
                     _dataContext.SubmitChanges();
+                    EndPatientSave(PatientTransaction, OpenedConnection, true);
 
                     return PatientID;
                 }
                 catch (Exception)
                 {
+                    EndPatientSave(PatientTransaction, OpenedConnection, false);
                     return 0;
                 }
             }
@@ -309,8 +319,11 @@ namespace ERAReader.DAL
             {
                 // Same flow as PAT, but every coverage row also carries the copays, deductibles,
                 // coinsurance, PCP name and check date from an eligibility check.
+                System.Data.Common.DbTransaction PatientTransaction = null;
+                bool OpenedConnection = false;
                 try
                 {
+                    PatientTransaction = BeginPatientSave(out OpenedConnection);
                     tbl_Patient ObjPatient = new tbl_Patient();
                     ObjPatient.N_Client_IDF = pPatient.ClientID;
                     ObjPatient.VC_Chart_Number = pPatient.ChartNumber;
@@ -521,14 +534,16 @@ namespace ERAReader.DAL
                         objPatientEmerg.Phone = pPatient.EmergencyContact;
                         SavePatientEmergencyContact(PatientID, objPatientEmerg);
                     }
-                    // One submit for all child rows. An exception returns 0, even though the
-                    // patient row is already saved.
+                    // One submit for all child rows. An exception returns 0 and rolls back the
+                    // patient row.
                     _dataContext.SubmitChanges();
+                    EndPatientSave(PatientTransaction, OpenedConnection, true);
 
                     return PatientID;
                 }
                 catch (Exception)
                 {
+                    EndPatientSave(PatientTransaction, OpenedConnection, false);
                     return 0;
                 }
             }
@@ -536,8 +551,11 @@ namespace ERAReader.DAL
             {
                 // Subscriber with insurance: the same as SUB, except the coverage status is forced
                 // and the insurance type comes from the caller.
+                System.Data.Common.DbTransaction PatientTransaction = null;
+                bool OpenedConnection = false;
                 try
                 {
+                    PatientTransaction = BeginPatientSave(out OpenedConnection);
                     tbl_Patient ObjPatient = new tbl_Patient();
                     ObjPatient.N_Client_IDF = pPatient.ClientID;
                     ObjPatient.VC_Chart_Number = pPatient.ChartNumber;
@@ -603,10 +621,12 @@ namespace ERAReader.DAL
                     }
 
                     _dataContext.SubmitChanges();
+                    EndPatientSave(PatientTransaction, OpenedConnection, true);
                     return PatientID;
                 }
                 catch (Exception)
                 {
+                    EndPatientSave(PatientTransaction, OpenedConnection, false);
                     return 0;
                 }
             }
@@ -650,6 +670,43 @@ namespace ERAReader.DAL
             // Reached after SUBINSUP and for any pTerm that matches no branch. The creating
             // branches all return earlier from inside their try blocks.
             return PatientID;
+        }
+
+        // Starts one transaction for a patient and its child rows. A transaction already set on
+        // the context is used as is, and null is returned.
+        private System.Data.Common.DbTransaction BeginPatientSave(out bool pOpened)
+        {
+            pOpened = false;
+            if (_dataContext.Transaction != null)
+                return null;
+            if (_dataContext.Connection.State != System.Data.ConnectionState.Open)
+            {
+                _dataContext.Connection.Open();
+                pOpened = true;
+            }
+            _dataContext.Transaction = _dataContext.Connection.BeginTransaction();
+            return _dataContext.Transaction;
+        }
+
+        // Commits or rolls back the transaction from BeginPatientSave and closes the connection
+        // if it was opened there.
+        private void EndPatientSave(System.Data.Common.DbTransaction pTransaction, bool pOpened, bool pCommit)
+        {
+            if (pTransaction != null && _dataContext.Transaction == pTransaction)
+            {
+                _dataContext.Transaction = null;
+                try
+                {
+                    if (pCommit)
+                        pTransaction.Commit();
+                }
+                finally
+                {
+                    pTransaction.Dispose();
+                }
+            }
+            if (pOpened)
+                _dataContext.Connection.Close();
         }
     }
 }

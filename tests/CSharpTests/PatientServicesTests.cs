@@ -58,6 +58,10 @@ namespace ERAReader.Tests
             decimal client = NewClient(ax);
             var p = NewPatient(client, last);
             Assert.True(p.ID > 0);
+            // A subscriber whose coverage row cannot be stored (modifier id longer than its column) is not kept.
+            var unsaved = new BO.Patient { ClientID = client, FirstName = "Ann", LastName = "No" + last, InsuranceID = 1, PolicyNum = "P1", InsuranceModifiedById = new string('m', 21) };
+            using (var pat = Patients()) Assert.Equal(0m, pat.SavePatient(unsaved, "SUB"));
+            Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM tbl_Patient WHERE VC_Last_Name = @p0", "No" + last)));
 
             using (var pat = Patients())
             {
