@@ -142,11 +142,16 @@ namespace ERAReader.DAL
             }
             else
             {
-                // This branch has no catch, so an 8-character code with no matching client throws
-                // a NullReferenceException on the next line instead of falling back to type 1.
+                // This branch has no catch; an 8-character code with no matching client falls
+                // back to type 1 through the null check below.
                 tbl_In_Client _tblInClient = _dataContext.tbl_In_Clients.SingleOrDefault<tbl_In_Client>(p => p.VC_AX_Client_ID.Equals(pClientCode));
-                decimal iClientId = _tblInClient.N_Client_ID;
-                iChartNumberType = _tblInClient.N_ChartNumber_Type;
+                if (_tblInClient != null)
+                {
+                    decimal iClientId = _tblInClient.N_Client_ID;
+                    iChartNumberType = _tblInClient.N_ChartNumber_Type;
+                }
+                else
+                    iChartNumberType = 1; //Month and date will be consider for Chart Number
             }
             return iChartNumberType;
         }
@@ -187,11 +192,14 @@ namespace ERAReader.DAL
             else
             {
                 tbl_In_Client _tblInClient = _dataContext.tbl_In_Clients.SingleOrDefault<tbl_In_Client>(p => p.VC_AX_Client_ID.Equals(pClientCode));
-                iClientId = _tblInClient.N_Client_ID;
-                iChartNumberType = _tblInClient.N_ChartNumber_Type;
-                if (_tblInClient.N_Starting_ChartNumber != null)
+                if (_tblInClient != null)
                 {
-                    sDefaultChartNumber = _tblInClient.N_Starting_ChartNumber;
+                    iClientId = _tblInClient.N_Client_ID;
+                    iChartNumberType = _tblInClient.N_ChartNumber_Type;
+                    if (_tblInClient.N_Starting_ChartNumber != null)
+                    {
+                        sDefaultChartNumber = _tblInClient.N_Starting_ChartNumber;
+                    }
                 }
             }
             // Type 2 is incremental, type 3 is the next numeric chart number, and any other value,
