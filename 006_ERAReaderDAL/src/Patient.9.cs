@@ -132,9 +132,9 @@ namespace ERAReader.DAL
             }
             catch (Exception)
             {
-                // Every exception, including a failed SubmitChanges, is swallowed and reported as
-                // 0, the same value as "no insurance ID supplied".
-                return 0;
+                // Every exception, including a failed SubmitChanges, is passed on to the caller
+                // rather than reported as 0, the value for "no insurance ID supplied".
+                throw;
             }
         }
 
