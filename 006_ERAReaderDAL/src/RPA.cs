@@ -90,7 +90,7 @@ namespace ERAReader.DAL
         }
         /// <summary>
         /// True only when the procedure returns at least one row for this file name and clearing
-        /// house; any exception is swallowed and reported as false.
+        /// house; any exception is logged and rethrown to the caller.
         /// </summary>
         public bool Is_RPAFileDownloaded(global::ERAReader.BO.RPA obj)
         {
@@ -109,9 +109,10 @@ namespace ERAReader.DAL
                     retVal = cmd.ExecuteReader().HasRows;
                 }
             }
-            catch
+            catch (Exception ex)
             {
-
+                LogFunctionflow("Exception On Is_RPAFileDownloaded " + ex.Message, obj.IxtavioLoginId);
+                throw;
             }
             return retVal;
         }
