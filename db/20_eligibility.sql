@@ -1,4 +1,4 @@
--- J1/J2/J21 (003 frmEligibilityCheck, 001 EligiblityClaimBucket, EligibilityCheck, DBHelper): the
+-- Eligibility (003 frmEligibilityCheck, 001 EligiblityClaimBucket, EligibilityCheck, DBHelper): the
 -- claims to check, the 271s, the parsed responses, the AAA reject reasons and the checker log.
 -- tbl_271 and tbl_AAA_Code are in 01_tables.sql.
 

@@ -1,4 +1,4 @@
--- J3-J5 (frmDeleteMigration, BL/DAL DeleteMigration): client list, the deletion queue, the
+-- Delete migration (frmDeleteMigration, BL/DAL DeleteMigration): client list, the deletion queue, the
 -- deletion of a client's migrated data and its error log.
 
 -- Clients queued for deletion (prc_InsertDeletedClients); SDT_Deletion_Date keeps whole seconds,

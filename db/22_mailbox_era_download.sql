@@ -1,4 +1,4 @@
--- J7/J14 (003 frmClaimRequest btnReadResponse, btnERA; BL ClaimUtil, RPA, PaySpan; DAL Claim, RPA,
+-- Mailbox and ERA download (003 frmClaimRequest btnReadResponse, btnERA; BL ClaimUtil, RPA, PaySpan; DAL Claim, RPA,
 -- PaySpan): pending responses (tbl_Emdeon_GetFiles, in 01_tables.sql), the page's audit row
 -- (tbl_Audit_Trail, in 01_tables.sql) and the RPA / PaySpan SFTP logins and downloaded ERA files.
 -- The client list (prc_GetClient_For_ERAReader) is in 40_clients_users.sql.

@@ -1,4 +1,4 @@
--- J8/J9/J15 (003 frmClaimRequest btnSegregateNonERA, btnSegregate, btnERASegerate(FORIT); BL/DAL
+-- Segregation (003 frmClaimRequest btnSegregateNonERA, btnSegregate, btnERASegerate(FORIT); BL/DAL
 -- Claim837Request / Claim): pending responses (tbl_Emdeon_GetFiles) split into segregated records
 -- (tbl_Emdeon_Segregated_Responses) tied to the 837 batch (tbl_Emdeon_837_Claims) and claim
 -- (tbl_Emdeon_837_Claims_details) they answer. Tables are in 01_tables.sql.

@@ -1,4 +1,4 @@
--- J17 (claim page, Generate Claim): the Medisoft claim inputs BL.Claim.GetClaimCollection reads
+-- Generate Claim (claim page): the Medisoft claim inputs BL.Claim.GetClaimCollection reads
 -- through DAL Claim (GetClaimInputsFromMedisoft, GetPatient, GetPatientInsuranceInfo,
 -- GetProcedureCodes, GetClient, GetProvider with its speciality code). Tables from 01_tables.sql:
 -- tbl_Transactions (Medisoft visit lines), tbl_Patient, tbl_Patient_Insurance_Info (N_Patient_IDF

@@ -1,4 +1,4 @@
--- J12/J13 (003 frmClaimRequest btnTriZetto, btnRPA, Button2; BL Claim.SchedularCallback_Elapsed,
+-- TriZetto and RPA 277 files (003 frmClaimRequest btnTriZetto, btnRPA, Button2; BL Claim.SchedularCallback_Elapsed,
 -- RPA_DownLoadAndRead_277, Read277DownloadedFile): 277 files downloaded by SFTP, the RPA files
 -- listed, and the claim states read from them.
 

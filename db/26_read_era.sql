@@ -1,4 +1,4 @@
--- J16 (003 frmClaimRequest btnReadERAFORIT, btnReadERA; BL ERAReader; DAL ERAReader, Claim, Insurance):
+-- Read ERA (003 frmClaimRequest btnReadERAFORIT, btnReadERA; BL ERAReader; DAL ERAReader, Claim, Insurance):
 -- each unread segregated 835 (tbl_Emdeon_Segregated_Responses) is parsed and saved into the ERA
 -- tables of 01_tables.sql (tbl_Emdeon_ERAs, ..._Claims, ..._ClaimServices, ..._Transactions,
 -- ..._HC_Remarks, tbl_ProviderAdjustment), then marked read.

@@ -1,9 +1,9 @@
--- J10/J11 (003 frmClaimRequest btnUpdateClaims, btnEMDEON; BL Claim Read_RPT52_X12, Read_RPT05_MRF,
+-- Claim status reports (003 frmClaimRequest btnUpdateClaims, btnEMDEON; BL Claim Read_RPT52_X12, Read_RPT05_MRF,
 -- Read_RPT53_X12, Read_RPT11_MRF, Read_RPT53/11/05_EMDEONFiles): the stored clearinghouse reports
 -- read, and the acceptances and rejections they carry recorded on the 837 claim
 -- (tbl_Emdeon_837_Claims_details), its error log (tbl_Emdeon_ClaimDetail_ErrorLog) and the claim
--- (tbl_Claims.N_Status_ID). J18 (btnGetClaimStatus) works through LINQ on the same tables.
--- Statuses stored (BO ConstantsEnums.ClaimStatus, as J18 stores them): CHCleared 8 (the
+-- (tbl_Claims.N_Status_ID). btnGetClaimStatus works through LINQ on the same tables.
+-- Statuses stored (BO ConstantsEnums.ClaimStatus, as btnGetClaimStatus stores them): CHCleared 8 (the
 -- clearinghouse accepted: RPT-52), Accepted 9 (the payer accepted: RPT-53), Rejected 5. The
 -- clearinghouse level (RPT-52, RPT-05) fills the RPT52 columns and the Emdeon trace number, the
 -- payer level (RPT-53, RPT-11) the RPT53 columns and the payer trace number. tbl_Claims keeps

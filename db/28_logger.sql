@@ -1,4 +1,4 @@
--- J28: log entries written by JalteTix.Logger.LogToDB through prc_LogMessage.
+-- Log entries written by JalteTix.Logger.LogToDB through prc_LogMessage.
 CREATE TABLE tbl_Log_Message (
   N_Log_ID INT AUTO_INCREMENT PRIMARY KEY,
   VC_Type VARCHAR(50) NULL,

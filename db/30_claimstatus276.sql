@@ -1,4 +1,4 @@
--- J20 (001 EDI276Request.Get276RequestData, Check276, DBHelper): the claims the claim status
+-- Claim status service (001 EDI276Request.Get276RequestData, Check276, DBHelper): the claims the claim status
 -- service asks about (the submitted 837 claims), the 276/277 it stores and the parsed 277 (header,
 -- claims, service lines).
 
@@ -91,7 +91,7 @@ CREATE TABLE IF NOT EXISTS prc_Insert277Response_Claim_CPT_Details_dtCptDetails 
 );
 
 DELIMITER //
--- One row per claim of a submitted 837 batch (tbl_Emdeon_837_Claims_details, J17), with what the
+-- One row per claim of a submitted 837 batch (tbl_Emdeon_837_Claims_details, from Generate Claim), with what the
 -- 837 was built from: the patient, the coverage billed and its subscriber and payer, the client,
 -- and the rendering provider of the visit's first line (ClientName, ProviderLastName,
 -- ProviderFirstName and ProviderNPI as stored, encrypted, as the caller decrypts them).

@@ -1,8 +1,8 @@
--- J24/J25 (BL UserMaster, BL/DAL Client): tokens and client lookups go through LINQ to SQL on the
+-- Login tokens and client lookups (BL UserMaster, BL/DAL Client): tokens and client lookups go through LINQ to SQL on the
 -- tables of 01_tables.sql; the client list and the NPI lookup are procedures.
 
 DELIMITER //
--- DAL Client.GetClientList (IsClientCodeExist; J6's client list): every client not deleted that
+-- DAL Client.GetClientList (IsClientCodeExist; the claim page's client list): every client not deleted that
 -- has a name (BL decrypts each name it gets).
 CREATE OR REPLACE PROCEDURE prc_GetClient_For_ERAReader()
 BEGIN

@@ -1,4 +1,4 @@
--- J26/J27 (DAL Patient, Provider, Insurance, ClientType): most calls are LINQ to SQL on the tables
+-- Patient, provider, insurance and client-type services (DAL Patient, Provider, Insurance, ClientType): most calls are LINQ to SQL on the tables
 -- of 01_tables.sql; these are the procedures they call by SqlCommand.
 
 -- The type of each client (prc_GetClientType, DAL ClientType.IsIxtavio): 'Ixtavio' or another.

@@ -1,4 +1,4 @@
--- J22/J23 (003 Demographic, Insurance): patients and their subscribers, lookups and search,
+-- Demographics and insurance data (003 Demographic, Insurance): patients and their subscribers, lookups and search,
 -- healing-hour appointments; 271 staging and lookups, hospitals, insurance companies.
 -- Child records come as XML the way OPENXML reads it: xmlSchema<X> is the row pattern (e.g.
 -- '/Insurance/Row'), xmlMap<X> 1 = values in attributes, 2 = in elements, named as the columns.
@@ -414,7 +414,7 @@ BEGIN
   ORDER BY a.STIME DESC, a.N_Patient_App_ID DESC;
 END//
 
--- ---------------------------------------------------------------------------------- J23: 271s
+-- ---------------------------------------------------------------------------------- Insurance: 271s
 -- Insurance.Insert271: the 271 (VC_Name) received for the 270 (VC_270); Return = its N_ID.
 CREATE OR REPLACE PROCEDURE prc_I_tbl_271(OUT `Return` INT, IN VC_Name LONGTEXT, IN N_Client_IDF DECIMAL(18,0),
   IN VC_UID VARCHAR(50), IN VC_270 LONGTEXT, IN N_Patient_IDF DECIMAL(18,0))
@@ -547,7 +547,7 @@ BEGIN
   CALL prc_Select_271_Name_REF(VC_User_ID, '03');
 END//
 
--- ------------------------------------------------------------------------------ J23: hospitals
+-- ------------------------------------------------------------------------------ Insurance: hospitals
 CREATE OR REPLACE PROCEDURE prc_I_tbl_Hospital_Master(OUT `Return` INT, IN VC_Name VARCHAR(200), IN VC_Address_1 VARCHAR(75),
   IN VC_Address_2 VARCHAR(75), IN VC_Country VARCHAR(30), IN VC_PO_Box VARCHAR(10), IN VC_Zip_Code VARCHAR(10),
   IN VC_State VARCHAR(30), IN VC_City VARCHAR(50), IN VC_Phone1 VARCHAR(20), IN VC_Phone_Type1 VARCHAR(15),
@@ -586,7 +586,7 @@ BEGIN
   FROM tbl_Hospital_Master h WHERE h.N_HS_ID = N_HS_ID;
 END//
 
--- ---------------------------------------------------------------------- J23: insurance companies
+-- ---------------------------------------------------------------------- Insurance: insurance companies
 -- The company's locations, EDI ids, real-time options and contacts from their documents (the
 -- service type and attachment documents have no table and are not kept).
 CREATE OR REPLACE PROCEDURE prc_Insurance_Childs_Xml(IN iid DECIMAL(18,0),

@@ -1,8 +1,8 @@
 ''' <summary>
-''' The README's example: each library job (J20-J27) called once through its public call, against the
+''' The README's example: each library job called once through its public call, against the
 ''' started stand-ins (scripts/start.sh services), printing what came back. Only the rows no call of
 ''' the project makes are inserted: a client with its provider, a payer and the visits' Medisoft lines;
-''' the patients come from J26's SavePatient and J22's InsertPatient.
+''' the patients come from the patient services' SavePatient and Demographic's InsertPatient.
 ''' </summary>
 Module Program
     Sub Main()
@@ -24,7 +24,7 @@ Module Program
             db.SubmitChanges()
         End Using
 
-        Console.WriteLine("== J20 claim status service")
+        Console.WriteLine("== claim status service")
         ' The patients: DOE JOHN, insured as himself (an active member of the clearinghouse stand-in),
         ' and his child TIM; one visit each, submitted as the claim page's Generate Claim does.
         Dim john, tim As Decimal
@@ -69,7 +69,7 @@ Module Program
             Console.WriteLine("claim {0}: 276 {1}{5}  277: {2} {3}:{4}, {6} service line(s)", r(0), r(1), r(2), r(3), r(4), Environment.NewLine, r(5))
         Next
 
-        Console.WriteLine("== J21 TriZetto bucket")
+        Console.WriteLine("== TriZetto bucket")
         Rows(cs, "INSERT INTO tbl_Claims (PatientID, ClientID, Claim_Number, Insurance_Code_1, Policy_Number, DOS, Date_Created, User_Code, EMC_Receiver_1) " &
             "VALUES (@p0, @p1, @p2, @p3, 'MBR100001', @p4, @p4, 'EXAMPLE', 'Trizetto')", john, client.N_Client_ID, n, payer.N_Insurance_ID, DateTime.Today.AddDays(-1))
         Call New EligibilityCheckHelper.EligiblityClaimBucket(cs, user, pwd, pwd, "EXAMPLE").SetEligibilityClaimsBucketTriZetto()
@@ -78,7 +78,7 @@ Module Program
                 Rows(cs, "SELECT VC_270 FROM tbl_271 WHERE N_Patient_IDF = @p0", john).Rows(0)(0))
         Next
 
-        Console.WriteLine("== J22 patient demographics")
+        Console.WriteLine("== patient demographics")
         Dim d As New ERAReader.Demographic(cs)
         d.p_N_Client_IDF = client.N_Client_ID : d.p_VC_Chart_Number = "EX" & n : d.p_VC_Type = "Patient" : d.p_VC_First_Name = "ADA"
         d.p_VC_Last_Name = "LOVELACE" : d.p_VC_Gender = "Female" : d.p_SDT_DOB = New DateTime(1980, 1, 15) : d.p_VC_CreatedBy_IDF = "example"
@@ -86,7 +86,7 @@ Module Program
         Dim ada = d.PAID, p = d.GetPatientChild("P", "P", ada).Tables(0).Rows(0)
         Console.WriteLine("InsertPatient: {0}, read back {1}, {2} chart {3} {4}", ada, p("VC_Last_Name"), p("VC_First_Name"), p("VC_Chart_Number"), d.GetException())
 
-        Console.WriteLine("== J23 insurance data")
+        Console.WriteLine("== insurance data")
         Dim ins As New ERAReader.Insurance(cs)
         ins.p_VC_270 = "ISA*00*          *00*          *ZZ*SENDER         *ZZ*RECEIVER       *261215*1200*^*00501*000000001*0*T*:~" &
             "GS*HB*SENDER*RECEIVER*20261215*1200*1*X*005010X279A1~ST*271*0001*005010X279A1~HL*3**22*0~NM1*IL*1*LOVELACE*ADA****MI*POL" & n & "~" &
@@ -98,26 +98,26 @@ Module Program
             Console.WriteLine("Get271EB: EB01 {0} ({1}), service {2} ({3}), amount {4}, MSG {5}", r("EB_01"), r("VC_EB_Type"), r("EB_03"), r("VC_Service_Type"), r("EB_07"), r("MSG_01"))
         Next
 
-        Console.WriteLine("== J24 login tokens")
+        Console.WriteLine("== login tokens")
         Dim um As New ERAReader.BL.UserMaster()
         um.SetToken(client.VC_AX_Client_ID, "example", "tok" & n)
         Console.WriteLine("SetToken, then IsLogin(own token)={0} IsLogin(other token)={1} IsTokenActive={2}", um.IsLogin(client.VC_AX_Client_ID, "example", "tok" & n, True),
             um.IsLogin(client.VC_AX_Client_ID, "example", "other", True), um.IsTokenActive(client.VC_AX_Client_ID, "example", "tok" & n))
 
-        Console.WriteLine("== J25 client lookups")
+        Console.WriteLine("== client lookups")
         Dim bl As New ERAReader.BL.Client(), c = bl.GetClientById(client.N_Client_ID.ToString(), 0)
         Console.WriteLine("GetClientAXID={0} IsClientCodeExist={1} GetClientById: {2}, NPI {3}, {4}; by tax id: {5}; by NPI: {6}", bl.GetClientAXID(client.N_Client_ID),
             bl.IsClientCodeExist(client.VC_AX_Client_ID), c.ClientName, c.NPI, c.City, bl.GetClientIdFromTaxid(enc("363456789")), bl.GetClientIdNPI(enc("1234567893")))
 
-        Console.WriteLine("== J26 patient services")
+        Console.WriteLine("== patient services")
         Using pat As ERAReader.DAL.Interfaces.IPatient = New ERAReader.DAL.Patient()
             pat.UpdateCopayBalance(ada, 15, 0, DateTime.Today)
             Dim pa = pat.GetPatient(client.N_Client_ID.ToString(), ada)
-            Console.WriteLine("J22's patient {0}: {1}, {2} born {3:MM/dd/yyyy}; copay balance {4:0.00}; insurance of TIM: policy {5}", ada, pa.LastName, pa.FirstName,
+            Console.WriteLine("Demographic's patient {0}: {1}, {2} born {3:MM/dd/yyyy}; copay balance {4:0.00}; insurance of TIM: policy {5}", ada, pa.LastName, pa.FirstName,
                 pa.PatientDOB, pat.GetCopayBalance(ada).CoPayBalance, pat.GetPatientInsuranceInfo(tim.ToString()).PolicyNum)
         End Using
 
-        Console.WriteLine("== J27 provider, insurance and client-type services")
+        Console.WriteLine("== provider, insurance and client-type services")
         Using pr As ERAReader.DAL.Interfaces.IProvider = New ERAReader.DAL.Provider(), i As ERAReader.DAL.Interfaces.IInsurance = New ERAReader.DAL.Insurance(),
                 t As ERAReader.DAL.Interfaces.IClientType = New ERAReader.DAL.ClientType()
             For Each x In pr.GetAssignedProvider(client.N_Client_ID.ToString())

@@ -8,7 +8,7 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J10, J11, J18: the clearinghouse reports stored for submitted 837 claims, read by BL.Claim
+    // The clearinghouse reports stored for submitted 837 claims, read by BL.Claim
     // (frmClaimRequest btnUpdateClaims, btnEMDEON) and by the BL/DAL calls of btnGetClaimStatus,
     // and the statuses, rejection messages and claim states they leave.
     public class ClaimStatusReportTests : IDisposable
@@ -75,7 +75,7 @@ namespace ERAReader.Tests
         static string Mrf(string report, string tracking, decimal claim, string body) =>
             "MH|1|2|3|4|5|MRF|7|" + report + "~CI|1|2|3|EP" + tracking + "01|5|6|CHZ-" + claim + "|8|9|10|11|12|13|PAYERID~" + body + "~MT|1";
 
-        // J10: an RPT-52 277CA accepts one claim and rejects another; btnUpdateClaims' first reader
+        // Update Claims: an RPT-52 277CA accepts one claim and rejects another; btnUpdateClaims' first reader
         // records both (clearinghouse status, trace, rejection date), moves tbl_Claims and marks the reports read.
         [Fact]
         public void UpdateClaimsRecordsRpt52AcceptanceAndRejection()
@@ -164,7 +164,7 @@ namespace ERAReader.Tests
             Assert.False(Read(s));
         }
 
-        // J11: the old readers take the stored mailbox files: an RPT-53 A2 claim is accepted by the
+        // The old readers take the stored mailbox files: an RPT-53 A2 claim is accepted by the
         // payer, the other category is skipped; RPT-11 and RPT-05 rejections go to the error log
         // once, with who logged them.
         [Fact]
@@ -193,7 +193,7 @@ namespace ERAReader.Tests
             Assert.Equal((int)ConstantsEnums.ClaimStatus.Rejected, ClaimState(det[3], client));
         }
 
-        // J18: the page finds a claim's unread 999 and RPT-52 through BL.Claim837Request, stores
+        // Claim status: the page finds a claim's unread 999 and RPT-52 through BL.Claim837Request, stores
         // each step's Emdeon_ClaimStatus on the 837 claim and moves tbl_Claims: the steps are
         // stored as ClaimStatus numbers (999 accepted = Accepted999, RPT-52 = CHCleared).
         [Fact]
@@ -220,7 +220,7 @@ namespace ERAReader.Tests
             Assert.Equal((int)ConstantsEnums.ClaimStatus.CHCleared, ClaimState(det[0], client));
         }
 
-        // J18's error log: each error is stored for the claim with its report type and who logged it.
+        // The claim status error log: each error is stored for the claim with its report type and who logged it.
         [Fact]
         public void ClaimErrorLogStoresEachError()
         {

@@ -5,7 +5,7 @@ namespace ERAReader.Tests
 {
     public class CryptographyTests
     {
-        // J28: what Encrypt stores (tax ids, NPIs, names), Decrypt gives back.
+        // What Encrypt stores (tax ids, NPIs, names), Decrypt gives back.
         [Fact]
         public void DalDecryptReturnsWhatEncryptGave()
         {

@@ -7,7 +7,7 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J3-J5: what frmDeleteMigration does through BL.DeleteMigration.
+    // What frmDeleteMigration does through BL.DeleteMigration.
     public class DeleteMigrationTests
     {
         static readonly Random Rnd = new Random();
@@ -36,7 +36,7 @@ namespace ERAReader.Tests
             return new DeleteMigartion { ClientID = id, clientCode = "AXT" + id, DeletedDate = date, userCode = "tester" };
         }
 
-        // J3: the page's check list shows each client as ClientId / ClientCode.
+        // The page's check list shows each client as ClientId / ClientCode.
         [Fact]
         public void ClientListHoldsTheClient()
         {
@@ -45,7 +45,7 @@ namespace ERAReader.Tests
             Assert.Contains(t.Rows.Cast<DataRow>(), r => r["ClientId"].ToString() == id.ToString() && r["ClientCode"].ToString() == "AXT" + id);
         }
 
-        // J4: a queued client is due, its deletion removes its migrated rows and marks it deleted;
+        // Delete: a queued client is due, its deletion removes its migrated rows and marks it deleted;
         // another client's rows stay.
         [Fact]
         public void DeleteRemovesOnlyTheQueuedClientsMigratedRows()
@@ -66,7 +66,7 @@ namespace ERAReader.Tests
             Assert.Empty(due.Select("ClientID='" + id + "'"));
         }
 
-        // J5: the search lists the deletions queued on a date, and none for a date without any.
+        // The search lists the deletions queued on a date, and none for a date without any.
         [Fact]
         public void SearchFindsTheDeletionsQueuedOnADate()
         {
@@ -80,7 +80,7 @@ namespace ERAReader.Tests
             Assert.Equal(0, mig.GetDeletedClientList(new DeleteMigartion { DeletedDate = new DateTime(1760, 1, 1) }).Tables[0].Rows.Count);
         }
 
-        // J4 error path: a deletion that fails is logged (prc_LogMessage) and rethrown; the page
+        // Delete, error path: a deletion that fails is logged (prc_LogMessage) and rethrown; the page
         // then records it through LogError (prc_InsertError).
         [Fact]
         public void FailedDeletionIsLogged()

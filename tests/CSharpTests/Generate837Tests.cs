@@ -9,8 +9,8 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J17 (claim page, Generate Claim: the BL calls btnGenerateClaim makes) and J19 (Button1,
-    // BL.Claim.TestConnection), with the 837P rules they rest on.
+    // The claim page's Generate Claim (the BL calls btnGenerateClaim makes) and Button1
+    // (BL.Claim.TestConnection), with the 837P rules they rest on.
     public class Generate837Tests
     {
         static readonly Random Rnd = new Random();
@@ -80,7 +80,7 @@ namespace ERAReader.Tests
             return claim;
         }
 
-        // J17: the button's BL calls build one ST..SE per visit with every service line, and the
+        // Generate Claim: the button's BL calls build one ST..SE per visit with every service line, and the
         // batch and one row per claim (numbered as in CLM01) are saved.
         [Fact]
         public void GenerateClaimBuildsAndSavesTheClientsBatch()
@@ -115,7 +115,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J19: Button1 opens the connection named by TestConnectionString.
+        // Button1 opens the connection named by TestConnectionString.
         [Fact]
         public void TestConnectionOpens()
         {

@@ -23,7 +23,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J28: LogToDB writes the entry through prc_LogMessage and returns the new entry's id.
+        // LogToDB writes the entry through prc_LogMessage and returns the new entry's id.
         [Fact]
         public void LogToDBReturnsTheNewLogId()
         {
@@ -34,7 +34,7 @@ namespace ERAReader.Tests
             Assert.Equal("Error|" + text + "|DAL|tester|True", Row(id));
         }
 
-        // J28: the overload with typed parameters writes and returns the new id the same way.
+        // The overload with typed parameters writes and returns the new id the same way.
         [Fact]
         public void TypedLogToDBReturnsTheNewLogId()
         {

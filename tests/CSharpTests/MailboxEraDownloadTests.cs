@@ -9,7 +9,7 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J6, J7, J14: what frmClaimRequest's client list, Read Response and ERA buttons do through BL/DAL.
+    // What frmClaimRequest's client list, Read Response and ERA buttons do through BL/DAL.
     // The ERA files come from the SFTP stand-in (scripts/stubs.sh): RPA's era/ folder and the top folder
     // a PaySpan client's login sees.
     public class MailboxEraDownloadTests
@@ -59,7 +59,7 @@ namespace ERAReader.Tests
             WithPaySpanClient(u, () => WithRemoteFiles("era", rpa, () => WithRemoteFiles("", paySpan, run)));
         }
 
-        // J6: the list holds every AXCLnnnn client (name decrypted, upper case), ordered by code, and
+        // The client list holds every AXCLnnnn client (name decrypted, upper case), ordered by code, and
         // no client with another kind of code.
         [Fact]
         public void ClientListHoldsEveryAxclClientWithItsNameDecrypted()
@@ -77,7 +77,7 @@ namespace ERAReader.Tests
             finally { Scalar("DELETE FROM tbl_In_Client WHERE N_Client_ID IN (@p0, @p1, @p2)", a, b, other); }
         }
 
-        // J7: each file of a GetFile reply (a base64 zip) becomes an unread EMDEON response with its
+        // Read Response: each file of a GetFile reply (a base64 zip) becomes an unread EMDEON response with its
         // name and text.
         [Fact]
         public void StoreReadResponsesStoresEachMailboxFileAsPendingResponse()
@@ -96,7 +96,7 @@ namespace ERAReader.Tests
             Assert.Equal(new[] { "RPT-05 " + u + "|EMDEON|False" }, Pending("R" + u + ".RPT"));
         }
 
-        // J14: an RPA .ARA file and a client's PaySpan .edi file are downloaded, stored as unread
+        // ERA download: an RPA .ARA file and a client's PaySpan .edi file are downloaded, stored as unread
         // 835 responses (ERA_ + name) of their clearing house, and their downloads marked read.
         [Fact]
         public void EraDownloadStoresRpaAndPaySpanFilesAsPendingResponses()

@@ -8,8 +8,8 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J26 (DAL Patient via IPatient) and J27 (DAL Provider, Insurance, ClientType via IProvider,
-    // IInsurance, IClientType).
+    // DAL Patient via IPatient, and DAL Provider, Insurance, ClientType via IProvider,
+    // IInsurance, IClientType.
     public class PatientServicesTests
     {
         static readonly Random Rnd = new Random();
@@ -49,7 +49,7 @@ namespace ERAReader.Tests
             return p;
         }
 
-        // J26 records and search: a saved patient is read back, found by name, by address and by the
+        // Records and search: a saved patient is read back, found by name, by address and by the
         // name search, its chart number is taken, and Delete removes it.
         [Fact]
         public void SavedPatientIsFoundAndDeleted()
@@ -87,7 +87,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J26 insurance and subscriber: a subscriber's own policy is its insurance; a dependant saved
+        // Insurance and subscriber: a subscriber's own policy is its insurance; a dependant saved
         // on that insurance names the subscriber.
         [Fact]
         public void DependantOfASubscriberReadsBackInsuranceAndSubscriber()
@@ -127,7 +127,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J26 payments: the check and the card on file are read back; a second save replaces them.
+        // Payments: the check and the card on file are read back; a second save replaces them.
         [Fact]
         public void CheckAndCardAreReadBack()
         {
@@ -154,7 +154,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J26 copay: the balance adds up, the visit copay lands on the primary policy, and the
+        // Copay: the balance adds up, the visit copay lands on the primary policy, and the
         // history shows what is open on each appointment.
         [Fact]
         public void CopayBalanceVisitCopayAndHistory()
@@ -197,7 +197,7 @@ namespace ERAReader.Tests
                 Assert.Equal(17.5m, db.tbl_HH_Copay_Histories.Single(h => h.PatientID == p.ID).CoPayBalance);
         }
 
-        // J26 emergency contacts: a new contact is a cell phone; saving it again by id updates it.
+        // Emergency contacts: a new contact is a cell phone; saving it again by id updates it.
         [Fact]
         public void EmergencyContactIsAddedAndUpdated()
         {
@@ -219,7 +219,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J26 account: what the patient paid on appointments is the account balance; the status
+        // Account: what the patient paid on appointments is the account balance; the status
         // pages the patient's claims with what was paid on each.
         [Fact]
         public void AccountBalanceAndStatus()
@@ -255,7 +255,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J27 providers: the client's providers are listed, found by id, by name and by NPI.
+        // Providers: the client's providers are listed, found by id, by name and by NPI.
         [Fact]
         public void ProvidersOfAClient()
         {
@@ -283,7 +283,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J27 insurance: a saved 271 row is read back by patient and date; insurance lookups by
+        // Insurance: a saved 271 row is read back by patient and date; insurance lookups by
         // code, payer id and policy.
         [Fact]
         public void Saved271AndInsuranceLookups()
@@ -308,7 +308,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J27 client type: the client's type decides IsIxtavio; its taxonomy and zip are read back.
+        // Client type: the client's type decides IsIxtavio; its taxonomy and zip are read back.
         [Fact]
         public void ClientTypeOfAClient()
         {

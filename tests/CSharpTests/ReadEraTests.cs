@@ -7,7 +7,7 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J16: what frmClaimRequest's read-ERA buttons do with each segregated 835 through
+    // What frmClaimRequest's read-ERA buttons do with each segregated 835 through
     // BL.ERAReader.SaveRemittanceAdviceDetails (DAL ERAReader.SaveinToDB): the ERA tables filled, the record read.
     public class ReadEraTests
     {

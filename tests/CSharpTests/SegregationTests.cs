@@ -7,7 +7,7 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J8, J9, J15: what frmClaimRequest's segregate buttons do through BL.Claim837Request (DAL Claim):
+    // What frmClaimRequest's segregate buttons do through BL.Claim837Request (DAL Claim):
     // pending responses in, segregated records tied to the 837 batch and claim out, responses read.
     public class SegregationTests : IDisposable
     {
@@ -74,7 +74,7 @@ namespace ERAReader.Tests
         const string Era = "ISA*00*          *00*          *ZZ*PAYER*ZZ*SUBMITTER*261215*1200*^*00501*000000001*0*T*:~GS*HP*P*S*20261215*1200*1*X*005010X221A1~"
             + "ST*835*0001~BPR*I*10*C~SE*3*0001~ST*835*0002~BPR*I*20*C~SE*3*0002~GE*2*1~IEA*1*000000001~";
 
-        // J8: an MRF report for a stored claim is found among the non-ERA responses, its claim is
+        // Segregate non-ERA: an MRF report for a stored claim is found among the non-ERA responses, its claim is
         // found, and its record is stored against batch and claim with the response marked read.
         [Fact]
         public void NonEraSegregationStoresTheClaimRecordAndMarksTheResponseRead()
@@ -100,7 +100,7 @@ namespace ERAReader.Tests
             Assert.DoesNotContain(resp, Req.GetPendingEmdeonNonERAResponseFiles().Select(p => p.N_GetFile_Response_Id));
         }
 
-        // J9: the batch is pending with its tracking and ISA numbers, every pending response is
+        // Segregate: the batch is pending with its tracking and ISA numbers, every pending response is
         // offered, the claim number gives batch and claim, and the stored record ties them.
         [Fact]
         public void SegregateStoresRecordsAgainstThePending837()
@@ -128,7 +128,7 @@ namespace ERAReader.Tests
             Assert.DoesNotContain(resp, Req.GetPendingEmdeonResponseFiles().Select(p => p.N_GetFile_Response_Id));
         }
 
-        // J15: only 835s (and the MCDPRD acknowledgements) are pending ERA files; each ST..SE is
+        // Segregate ERA: only 835s (and the MCDPRD acknowledgements) are pending ERA files; each ST..SE is
         // stored as its own record of the response, which is then read.
         [Fact]
         public void EraSegregationStoresOneRecordPerTransactionSet()

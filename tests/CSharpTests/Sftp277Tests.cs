@@ -9,7 +9,7 @@ using static ERAReader.Tests.TestDb;
 
 namespace ERAReader.Tests
 {
-    // J12, J13: what frmClaimRequest's TriZetto, RPA and "Read RPA 277" buttons do through BL.Claim. The
+    // What frmClaimRequest's TriZetto, RPA and "Read RPA 277" buttons do through BL.Claim. The
     // 277 files come from the SFTP stand-in (scripts/stubs.sh): folders 277 (TriZetto) and reports (RPA).
     public class Sftp277Tests
     {
@@ -62,7 +62,7 @@ namespace ERAReader.Tests
             return Rows("SELECT N_ClaimNumber, VC_ClaimStatus, VC_RejectionReason, ClientID, RPA_ICNNumber, CH_TracerID FROM tbl_CH_ClaimStates WHERE VC_FileName = @p0 ORDER BY N_ID", file);
         }
 
-        // J12: a new 277 in the TriZetto folder is downloaded and read once (its claims' states stored,
+        // TriZetto: a new 277 in the TriZetto folder is downloaded and read once (its claims' states stored,
         // rejections with their reason); a file recorded as downloaded before is not fetched again.
         [Fact]
         public void TriZettoDownloadsEachNewFileOnceAndStoresItsClaimStates()
@@ -86,7 +86,7 @@ namespace ERAReader.Tests
             Assert.Equal(new[] { n + "1|ACCEPTED||" + client + "||", n + "2|REJECTED|SUBSCRIBER ID INVALID|" + client + "||" }, States(file));
         }
 
-        // J13: of the RPA reports folder, the _277.INS and .REC files are downloaded and read once and
+        // RPA: of the RPA reports folder, the _277.INS and .REC files are downloaded and read once and
         // marked read; every file listed is recorded with its times.
         [Fact]
         public void RpaDownloadsThe277ReportsOnceAndMarksThemRead()

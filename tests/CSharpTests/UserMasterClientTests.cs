@@ -26,7 +26,7 @@ namespace ERAReader.Tests
             }
         }
 
-        // J24: a token set for a known user is stored on that user and lets it log in.
+        // A token set for a known user is stored on that user and lets it log in.
         [Fact]
         public void SetTokenStoresTheTokenOfAKnownUser()
         {
@@ -121,7 +121,7 @@ namespace ERAReader.Tests
             return d;
         }
 
-        // J25: the client is found by id, AX code, tax id and NPI, with its name and NPI decrypted.
+        // The client is found by id, AX code, tax id and NPI, with its name and NPI decrypted.
         [Fact]
         public void ClientLookupsFindTheClient()
         {

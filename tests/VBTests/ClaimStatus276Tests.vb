@@ -1,5 +1,5 @@
 ''' <summary>
-''' J20: the claim status service (001 EDI276Request, Check276, DBHelper) against the SQL Server and
+''' The claim status service (001 EDI276Request, Check276, DBHelper) against the SQL Server and
 ''' clearinghouse stand-ins (scripts/start.sh services), and the 277 rules its parse rests on.
 ''' </summary>
 Public Class ClaimStatus276Tests
@@ -51,7 +51,7 @@ Public Class ClaimStatus276Tests
         "FROM tbl_276_Request r JOIN tbl_277Response_Header h ON h.N_276RequestID = r.N_276RequestID JOIN tbl_277Response_Claim c ON c.N_277HeaderIDF = h.N_277HeaderID " &
         "JOIN tbl_277Response_CPT p ON p.N_277ClaimIDF = c.N_277ClaimID WHERE r.N_ClaimNumber = @p0 ORDER BY p.N_277CptID"
 
-    ' J20: each submitted claim gets one 276 of its own values, and its 277 stored and parsed; a
+    ' Each submitted claim gets one 276 of its own values, and its 277 stored and parsed; a
     ' second run on the same day asks nothing.
     <Fact>
     Public Sub SubmittedClaimsGetTheir277StoredWithClaimAndServiceLines()

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J28: 001's Cryptography must give back what it encrypted (client names, tax ids and NPIs are
+''' 001's Cryptography must give back what it encrypted (client names, tax ids and NPIs are
 ''' stored encrypted and decrypted before a 270 is built).
 ''' </summary>
 Public Class CryptographyTests

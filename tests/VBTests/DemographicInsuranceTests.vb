@@ -1,7 +1,7 @@
 Imports ERAReader
 
 ''' <summary>
-''' J22 and J23: 003's Demographic and Insurance against the SQL Server stand-in (scripts/start.sh
+''' 003's Demographic and Insurance against the SQL Server stand-in (scripts/start.sh
 ''' services), each test on a client, user or name of its own.
 ''' </summary>
 Public Class DemographicInsuranceTests
@@ -51,7 +51,7 @@ Public Class DemographicInsuranceTests
         Assert.Null(d.GetException())
     End Sub
 
-    ' J22 with J26 on the rules of SQL Server's identity and smalldatetime columns: a patient deleted
+    ' Demographic with DAL Patient on the rules of SQL Server's identity and smalldatetime columns: a patient deleted
     ' by the patient services leaves its id unused, so the next patient owns no policy of the old one;
     ' a patient registered by Demographic (created at the minute) is updated by the LINQ services.
     <Fact>

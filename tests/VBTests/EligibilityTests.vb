@@ -1,5 +1,5 @@
 ''' <summary>
-''' J1, J2 and J21: the eligibility check (001 DBHelper, EligiblityClaimBucket, EligibilityCheck)
+''' The eligibility check (001 DBHelper, EligiblityClaimBucket, EligibilityCheck)
 ''' against the SQL Server and clearinghouse stand-ins (scripts/start.sh services; members in
 ''' stubs/Clearinghouse/data/members.txt), and the rules its reading of a 271 rests on.
 ''' </summary>
@@ -52,7 +52,7 @@ Public Class EligibilityTests
         Next
     End Sub
 
-    ' J21: only the Trizetto claims, whose 270 is built and stored with an empty 271 (nothing is sent).
+    ' The TriZetto bucket: only the Trizetto claims, whose 270 is built and stored with an empty 271 (nothing is sent).
     <Fact>
     Public Sub TriZettoBucketStoresThe270OfTrizettoClaimsOnly()
         Dim trizetto = Claim("DOE", "JOHN", "MBR100001", "Trizetto"), other = Claim("ROE", "JANE", "MBR100002", "RPA")
