@@ -14,7 +14,6 @@ namespace JalteTix
 
         public static int LogToDB(String connstr,MessageType Type, String Description, SourceType src,String User , DateTime CreationDate, bool Status)
         {
-            Int32 newId=0;
             try
             {
                 SqlParameter param1 = new SqlParameter("@LogID", SqlDbType.Int);
@@ -31,8 +30,7 @@ namespace JalteTix
 
                 // Convert.ToInt32 turns a DBNull @LogID into 0 rather than throwing, so an unset
                 // output id reads as a failed write.
-                newId = Convert.ToInt32(param1.Value);
-                return newId;
+                return Convert.ToInt32(param1.Value);
 
             }
             catch (Exception)

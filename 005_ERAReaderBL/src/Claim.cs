@@ -97,13 +97,13 @@ namespace ERAReader.BL
                 lstClaim = dConnect.GetClaimInputsFromMedisoft(ClientId);
 
             BO.Claim claim;
-            foreach (ClaimInputs PId in lstClaim)
+            foreach (ClaimInputs claimInput in lstClaim)
             {
                 claim = null;
                 if (bIsMedisoftClaim)
-                    claim = GetMedisoftClaim(PId.DOS, Convert.ToString(PId.PatientId));
+                    claim = GetMedisoftClaim(claimInput.DOS, Convert.ToString(claimInput.PatientId));
                 else
-                    claim = GetOpteliClaim(PId.DOS, Convert.ToString(PId.PatientId));
+                    claim = GetOpteliClaim(claimInput.DOS, Convert.ToString(claimInput.PatientId));
 
                 if (claim != null)
                     collection.Add(claim);
@@ -173,16 +173,16 @@ namespace ERAReader.BL
             try
             {
                 claim = md.GetClaimDetail(ClaimId, ClientId);
-                claim.ClaimPatient = md.GetPatient(Convert.ToDecimal(claim.PatientId));
+                claim.ClaimPatient = md.GetPatient(claim.PatientId);
                 // The primary insurance is chosen by the claim's own insurance id and policy
-                // number, not just by the patient. The cast throws if primaryInsuranceId is null.
-                claim.PrimaryInsurance = md.GetPatientInsuranceInfo("Primary", Convert.ToDecimal(claim.PatientId), (decimal)claim.primaryInsuranceId, claim.primaryPolicyNum);
+                // number, not just by the patient.
+                claim.PrimaryInsurance = md.GetPatientInsuranceInfo("Primary", claim.PatientId, claim.primaryInsuranceId, claim.primaryPolicyNum);
 
                 // Secondary coverage is loaded only when the claim itself is billed as secondary.
                 // Otherwise SecondaryInsurance stays null and the secondary subscriber stays
                 // blank.
                 if (claim.InsuranceType.ToUpper() == "SECONDARY")
-                    claim.SecondaryInsurance = md.GetPatientInsuranceInfo("Secondary", Convert.ToDecimal(claim.PatientId), (decimal)claim.secondaryInsuranceId, claim.secondaryPolicyNum);
+                    claim.SecondaryInsurance = md.GetPatientInsuranceInfo("Secondary", claim.PatientId, claim.secondaryInsuranceId, claim.secondaryPolicyNum);
 
                 claim.PrimarySubscriber = new Patient();
                 claim.SecondarySubscriber = new Patient();
@@ -880,12 +880,12 @@ namespace ERAReader.BL
 
         public void ReadAndInsert()
         {
-            string strAccessToken = "";
+            string fileName = "";
             String strFilePath = @"D:\\ERAReader\2018-05-28\";
             DirectoryInfo directory = new DirectoryInfo(strFilePath);
             foreach (FileInfo file in directory.GetFiles().OrderBy(f => f.CreationTime))
             {
-                strAccessToken = file.Name;
+                fileName = file.Name;
             }
         }
 
@@ -939,7 +939,7 @@ namespace ERAReader.BL
 
             catch (Exception ex)
             {
-                LogtoDB("RPADownLoadError + : " + ex.Message + " , " + ex.StackTrace.ToString());
+                LogtoDB("RPADownLoadError + : " + ex.Message + " , " + ex.StackTrace);
             }
             finally
             {
@@ -1225,7 +1225,7 @@ namespace ERAReader.BL
 
                     String[] arr = result.Replace("\r", "").Replace("\n", "").Split(new string[] { "~" }, StringSplitOptions.None);
                     bool IsRPTTRESponseFile = false;
-                    decimal intClientId = 0;
+                    decimal clientId = 0;
                     String NPICode = "";
 
                     for (int j = 0; j <= arr.Length - 1; j++)
@@ -1257,16 +1257,16 @@ namespace ERAReader.BL
                                         // sets the client id to 0 when element 9 is absent.
                                         if (arr[j].Split('*').GetValue(9) != null)
                                         {
-                                            NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
+                                            NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "");
                                             c = new Client();
-                                            intClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
+                                            clientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
                                         }
                                         else
-                                            intClientId = 0;
+                                            clientId = 0;
                                     }
                                     catch
                                     {
-                                        intClientId = 0;
+                                        clientId = 0;
                                     }
                                 }
                             }
@@ -1325,7 +1325,7 @@ namespace ERAReader.BL
                                                     // and the per-segment catch skips only this claim.
                                                     dr["N_ClaimNumber"] = Convert.ToInt64(Cnumber.Split('-').GetValue(1).ToString().Replace(" ", ""));
                                                     dr["VC_ClearingHouse"] = "TRIZETTO";
-                                                    dr["ClientID"] = intClientId;
+                                                    dr["ClientID"] = clientId;
                                                     Cnumber = arr[j + 1].Split('*').GetValue(1).ToString();
                                                     strSTCCode = Cnumber.Split(':').GetValue(0).ToString();
                                                     switch (strSTCCode)
@@ -1387,7 +1387,7 @@ namespace ERAReader.BL
 
                     String[] arr = result.Replace("\r", "").Replace("\n", "").Split(new string[] { "~" }, StringSplitOptions.None);
                     bool IsRPTTRESponseFile = false;
-                    decimal intClientId = 0;
+                    decimal clientId = 0;
                     String NPICode = "";
 
                     for (int j = 0; j <= arr.Length - 1; j++)
@@ -1409,16 +1409,16 @@ namespace ERAReader.BL
                                     {
                                         if (arr[j].Split('*').GetValue(9) != null)
                                         {
-                                            NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
+                                            NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "");
                                             c = new Client();
-                                            intClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
+                                            clientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
                                         }
                                         else
-                                            intClientId = 0;
+                                            clientId = 0;
                                     }
                                     catch
                                     {
-                                        intClientId = 0;
+                                        clientId = 0;
                                     }
                                 }
                             }
@@ -1460,7 +1460,7 @@ namespace ERAReader.BL
                                                     // Trizetto_Process277Files.
                                                     dr["N_ClaimNumber"] = Convert.ToInt64(Cnumber.Split('-').GetValue(1).ToString().Replace(" ", ""));
                                                     dr["VC_ClearingHouse"] = "RPA";
-                                                    dr["ClientID"] = intClientId;
+                                                    dr["ClientID"] = clientId;
                                                     Cnumber = arr[j + 1].Split('*').GetValue(1).ToString();
                                                     strSTCCode = Cnumber.Split(':').GetValue(0).ToString();
                                                     // The status is read from STC element 3: WQ gives
@@ -1511,20 +1511,20 @@ namespace ERAReader.BL
                 {
                     string result = reader.ReadToEnd();
                     reader.Close();
-                    String strSTCCode = "";
+                    String rejectionReason = "";
 
                     String[] arr = result.Replace("\r", "").Replace("\n", "").Split(new string[] { "~" }, StringSplitOptions.None);
 
                     bool IsRPTTRESponseFile = false;
                     bool IStransaction277 = false;
-                    bool strFileNameClaimNum = false;
-                    long strFileClaimNumber = 0;
+                    bool hasClaimTrace = false;
+                    long claimNumber = 0;
                     DataRow dr = null;
                     String STCResult = "";
                     String ProDt = "";
                     String PatientControlNumber = "";
 
-                    decimal intClientId = 0;
+                    decimal clientId = 0;
                     String NPICode = "";
 
                     for (int j = 0; j <= arr.Length - 1; j++)
@@ -1556,16 +1556,16 @@ namespace ERAReader.BL
                                         {
                                             if (arr[j].Split('*').GetValue(9) != null)
                                             {
-                                                NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "").ToString();
+                                                NPICode = arr[j].Split('*').GetValue(9).ToString().Replace(" ", "");
                                                 c = new Client();
-                                                intClientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
+                                                clientId = c.GetClientIdNPI(DAL.Cryptography.Encrypt(NPICode));
                                             }
                                             else
-                                                intClientId = 0;
+                                                clientId = 0;
                                         }
                                         catch
                                         {
-                                            intClientId = 0;
+                                            clientId = 0;
                                         }
                                     }
                                 }
@@ -1597,10 +1597,10 @@ namespace ERAReader.BL
                                             // PatientControlNumber.
                                             if (arr[j].Split('*').GetValue(2).ToString().Replace(" ", "").Length > 10)
                                             {
-                                                strFileNameClaimNum = true;
+                                                hasClaimTrace = true;
 
                                                 String strFileNameClaimNumber = arr[j].Split('*').GetValue(2).ToString();
-                                                strFileClaimNumber = Convert.ToInt64(strFileNameClaimNumber.Split('-').GetValue(1).ToString().Replace(" ", ""));
+                                                claimNumber = Convert.ToInt64(strFileNameClaimNumber.Split('-').GetValue(1).ToString().Replace(" ", ""));
                                                 PatientControlNumber = arr[j].Split('*').GetValue(2).ToString();
                                             }
                                         }
@@ -1611,16 +1611,16 @@ namespace ERAReader.BL
                             // Once a claim trace has been seen, every later STC in the same
                             // transaction rewrites the row's status. The last WQ or U before SE
                             // decides the stored status.
-                            if (strFileNameClaimNum)
+                            if (hasClaimTrace)
                             {
                                 // A claim number of 0 means no usable trace has been read in this
                                 // transaction, so its STC segments are ignored.
-                                if (arr[j].Split('*').GetValue(0).ToString().Replace(" ", "") == "STC" && strFileClaimNumber > 0)
+                                if (arr[j].Split('*').GetValue(0).ToString().Replace(" ", "") == "STC" && claimNumber > 0)
                                 {
                                     dr["VC_FileName"] = FileName;
-                                    dr["N_ClaimNumber"] = strFileClaimNumber;
+                                    dr["N_ClaimNumber"] = claimNumber;
                                     dr["VC_ClearingHouse"] = "RPA";
-                                    dr["ClientID"] = intClientId;
+                                    dr["ClientID"] = clientId;
                                     dr["FilePath"] = Filepath;
                                     dr["PatientControlNumber"] = PatientControlNumber;
 
@@ -1635,7 +1635,7 @@ namespace ERAReader.BL
                                         // Clearing the accumulated reason makes an acceptance that
                                         // comes after a rejection in the same transaction store an
                                         // empty rejection reason.
-                                        strSTCCode = "";
+                                        rejectionReason = "";
                                     }
 
                                     if (STCResult == "U")
@@ -1643,7 +1643,7 @@ namespace ERAReader.BL
                                         dr["VC_ClaimStatus"] = "REJECTED";
                                         // Rejection texts build up as " : text" pieces. Two U
                                         // statuses in one transaction give " : first : second".
-                                        strSTCCode = strSTCCode + " : " + arr[j].Split('*').GetValue(12).ToString();
+                                        rejectionReason = rejectionReason + " : " + arr[j].Split('*').GetValue(12).ToString();
                                         ProDt = arr[j].Split('*').GetValue(12).ToString();
                                         // Element 12 is used as the processed date only when its
                                         // first space-separated token parses as a date in the
@@ -1682,16 +1682,16 @@ namespace ERAReader.BL
                             // every row sent to the database.
                             if (arr[j].Split('*').GetValue(0).ToString().Replace(" ", "") == "SE")
                             {
-                                dr["VC_RejectionReason"] = strSTCCode;
-                                strSTCCode = "";
+                                dr["VC_RejectionReason"] = rejectionReason;
+                                rejectionReason = "";
                                 dt.Rows.Add(dr);
                                 IsRPTTRESponseFile = false;
                                 IStransaction277 = false;
-                                strFileNameClaimNum = false;
+                                hasClaimTrace = false;
                                 // Resetting these values at SE stops one transaction's claim
                                 // number, NPI or patient control number from carrying into the
                                 // next transaction in the same file.
-                                strFileClaimNumber = 0;
+                                claimNumber = 0;
                                 NPICode = "";
                                 PatientControlNumber = "";
                             }
@@ -2002,7 +2002,7 @@ namespace ERAReader.BL
                                     Int64 nC837Number = 0;
                                     // The 837 claim number is the part after the first hyphen of
                                     // the claim-level TRN value, so "X-555" gives 555.
-                                    nC837Number = Convert.ToInt64(TraceNumber.ToString().Split('-').GetValue(1).ToString().Replace(" ", ""));
+                                    nC837Number = Convert.ToInt64(TraceNumber.Split('-').GetValue(1).ToString().Replace(" ", ""));
 
                                     ClaimInfo ci = new ClaimInfo();
                                     ci.ClientId = ClaimClientId;
@@ -2258,7 +2258,7 @@ namespace ERAReader.BL
                                         string patientAccnt = CHECKNULL(arr[j], '|', 4);
 
                                         String TraceNumber = CHECKNULL(arr[j], '|', 7);
-                                        Int64 nC837Number = Convert.ToInt64(TraceNumber.ToString().Split('-').GetValue(1).ToString().Replace(" ", ""));
+                                        Int64 nC837Number = Convert.ToInt64(TraceNumber.Split('-').GetValue(1).ToString().Replace(" ", ""));
 
                                         String REC = CHECKNULL(arr[j], '|', 20);
                                         Client c = new Client();
@@ -2671,7 +2671,7 @@ namespace ERAReader.BL
                                     {
                                         string patientAccnt = CHECKNULL(arr[j], '|', 4);
                                         String TraceNumber = CHECKNULL(arr[j], '|', 7);
-                                        nC837Number = Convert.ToInt64(TraceNumber.ToString().Split('-').GetValue(1).ToString().Replace(" ", ""));
+                                        nC837Number = Convert.ToInt64(TraceNumber.Split('-').GetValue(1).ToString().Replace(" ", ""));
 
                                         // The CI-level lookups run only when SI gave no client.
                                         // The client id then stays for every later CI in the same
@@ -2731,7 +2731,7 @@ namespace ERAReader.BL
                                         // after CI, which must be PS. Its text is element 14. A CI
                                         // not followed by PS records nothing. A CI in the last
                                         // position throws on j + 1.
-                                        if (CHECKNULL(arr[j + 1], '|', 0).ToString().Trim() == "PS")
+                                        if (CHECKNULL(arr[j + 1], '|', 0).Trim() == "PS")
                                         {
                                             strRejMessage = arr[j + 1].Split('|').GetValue(14).ToString();
                                             dr = dt.NewRow();

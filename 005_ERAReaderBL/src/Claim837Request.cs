@@ -826,20 +826,20 @@ namespace ERAReader.BL
 
         private static string GetAdjudicationDateServiceSegment(DateTime date)
         {
-            StringBuilder sPayerPayment = new StringBuilder();
+            StringBuilder adjudicationDate = new StringBuilder();
 
             try
             {
-                sPayerPayment.Append("DTP").Append(ClaimsSettings.SeparatorChar).Append("573").Append(ClaimsSettings.SeparatorChar);
-                sPayerPayment.Append("D8").Append(ClaimsSettings.SeparatorChar).Append(ClaimUtil.GetDateString(DateType.YYYYMMDD, date));
-                sPayerPayment.Append(ClaimsSettings.TerminatorChar);
+                adjudicationDate.Append("DTP").Append(ClaimsSettings.SeparatorChar).Append("573").Append(ClaimsSettings.SeparatorChar);
+                adjudicationDate.Append("D8").Append(ClaimsSettings.SeparatorChar).Append(ClaimUtil.GetDateString(DateType.YYYYMMDD, date));
+                adjudicationDate.Append(ClaimsSettings.TerminatorChar);
                 TotalSESegmentsCount++;
             }
             catch (System.Exception ex)
             {
                 HandleException("GetAdjudicationDateServiceSegment", ex);
             }
-            return sPayerPayment.ToString();
+            return adjudicationDate.ToString();
         }
 
         /// <summary>
@@ -1135,9 +1135,7 @@ namespace ERAReader.BL
                     }
                 }
             }
-            string Codes2 = Codes.ToString().Replace(".", "");
-            string[] Codes3 = GetStringArray(Codes2);
-            return Codes3;
+            return GetStringArray(Codes.Replace(".", ""));
         }
 
         private static string[] GetStringArray(string commaSeparatedCodes)
@@ -1493,7 +1491,7 @@ namespace ERAReader.BL
 
         private static string GetDMGSegment(Patient p)
         {
-            StringBuilder gender = new StringBuilder();
+            StringBuilder dmgSegment = new StringBuilder();
 
             try
             {
@@ -1504,15 +1502,15 @@ namespace ERAReader.BL
                 {
                     DateTime.TryParse(p.DOB, out tmpDOB);
                 }
-                gender.Append("DMG").Append(ClaimsSettings.SeparatorChar).Append("D8").Append(ClaimsSettings.SeparatorChar);
-                gender.Append(ClaimUtil.GetDateString(DateType.YYYYMMDD, tmpDOB)).Append(ClaimsSettings.SeparatorChar).Append(ClaimUtil.GetGender(p.Gender)).Append(ClaimsSettings.TerminatorChar);
+                dmgSegment.Append("DMG").Append(ClaimsSettings.SeparatorChar).Append("D8").Append(ClaimsSettings.SeparatorChar);
+                dmgSegment.Append(ClaimUtil.GetDateString(DateType.YYYYMMDD, tmpDOB)).Append(ClaimsSettings.SeparatorChar).Append(ClaimUtil.GetGender(p.Gender)).Append(ClaimsSettings.TerminatorChar);
                 TotalSESegmentsCount++;
             }
             catch (System.Exception ex)
             {
                 HandleException("GetDMGSegment", ex);
             }
-            return gender.ToString();
+            return dmgSegment.ToString();
         }
 
         private static String GetPatientSegment(string sRelationship)

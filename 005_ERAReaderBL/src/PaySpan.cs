@@ -24,25 +24,25 @@ namespace ERAReader.BL
 
         public void LogFunctionflow(string logmsg)
         {
-            using (IPaySpan _objERAReaderDAL = new global::ERAReader.DAL.PaySpan())
+            using (IPaySpan objPaySpanDAL = new global::ERAReader.DAL.PaySpan())
             {
-                _objERAReaderDAL.LogFunctionflow(logmsg, _IxtavioLoginId);
+                objPaySpanDAL.LogFunctionflow(logmsg, _IxtavioLoginId);
             }
         }
 
         public void LogErrorOrDebugg(string logmsg, string ixtavioLoginId, MessageType type)
         {
-            using (IPaySpan _objERAReaderDAL = new global::ERAReader.DAL.PaySpan())
+            using (IPaySpan objPaySpanDAL = new global::ERAReader.DAL.PaySpan())
             {
-                _objERAReaderDAL.LogErrorOrDebugg(logmsg, _IxtavioLoginId, type);
+                objPaySpanDAL.LogErrorOrDebugg(logmsg, _IxtavioLoginId, type);
             }
         }
 
         public List<BO.PaySpan> GetPaySpanLoginDetails()
         {
-            using (IPaySpan objrpaDAL = new global::ERAReader.DAL.PaySpan())
+            using (IPaySpan objPaySpanDAL = new global::ERAReader.DAL.PaySpan())
             {
-                return objrpaDAL.GetPaySpanLoginDetails();
+                return objPaySpanDAL.GetPaySpanLoginDetails();
             }
         }
 
@@ -211,9 +211,9 @@ namespace ERAReader.BL
 
         public bool Is_PaySpanFile_Downloaded(BO.PaySpan obj)
         {
-            using (IPaySpan objrpaDAL = new global::ERAReader.DAL.PaySpan())
+            using (IPaySpan objPaySpanDAL = new global::ERAReader.DAL.PaySpan())
             {
-                return objrpaDAL.Is_PaySpanFile_Downloaded(obj);
+                return objPaySpanDAL.Is_PaySpanFile_Downloaded(obj);
             }
         }
         public void InsertdownloadedpayspanfileInfo(BO.PaySpan objBO)

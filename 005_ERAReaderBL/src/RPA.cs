@@ -24,17 +24,17 @@ namespace ERAReader.BL
 
         public void LogFunctionflow(string logmsg)
         {
-            using (IRPA _objERAReaderDAL = new global::ERAReader.DAL.RPA())
+            using (IRPA objrpaDAL = new global::ERAReader.DAL.RPA())
             {
-                _objERAReaderDAL.LogFunctionflow(logmsg, _IxtavioLoginId);
+                objrpaDAL.LogFunctionflow(logmsg, _IxtavioLoginId);
             }
         }
 
         public void LogErrorOrDebugg(string logmsg, string ixtavioLoginId, MessageType type)
         {
-            using (IRPA _objERAReaderDAL = new global::ERAReader.DAL.RPA())
+            using (IRPA objrpaDAL = new global::ERAReader.DAL.RPA())
             {
-                _objERAReaderDAL.LogErrorOrDebugg(logmsg, _IxtavioLoginId, type);
+                objrpaDAL.LogErrorOrDebugg(logmsg, _IxtavioLoginId, type);
             }
         }
 
@@ -77,7 +77,7 @@ namespace ERAReader.BL
 
                     foreach (SftpItem file in sftpFilesInServer)
                     {
-                        if (file.Name.ToString().ToUpper().Contains(".ARA"))
+                        if (file.Name.ToUpper().Contains(".ARA"))
                         {
                             LogFunctionflow("SftpItem loop " + file.Name + " -" + DateTime.Now.ToString());
 
@@ -111,7 +111,7 @@ namespace ERAReader.BL
                                     System.Threading.Thread.Sleep(1000);
                                     // Every file reaching this point contains ".ARA", so the type
                                     // is always "835".
-                                    if (file.Name.ToString().ToUpper().Contains(".ARA"))
+                                    if (file.Name.ToUpper().Contains(".ARA"))
                                     {
                                         objRPA.strFileType = "835";
                                     }
@@ -156,7 +156,7 @@ namespace ERAReader.BL
             catch (Exception ex)
             {
                 // The whole accumulated RPAError is logged, not just this message.
-                RPAError += ex.Message.ToString();
+                RPAError += ex.Message;
                 this.LogErrorOrDebugg("Error :GetFileFromRPA() - " + RPAError, this._IxtavioLoginId, MessageType.Error);
             }
 
