@@ -158,7 +158,6 @@ namespace ERAReader.DAL
         /// </summary>
         public ClaimInfo GetEmdeonResponseById(decimal ResponseId)
         {
-            ClaimInfo ResponseToReturn = new ClaimInfo();
             var tbl = _dataContext.tbl_Emdeon_GetFiles.Where(a => a.N_Response_Id.Equals(ResponseId));
 
             var q = from a in tbl
@@ -167,12 +166,11 @@ namespace ERAReader.DAL
                         N_GetFile_Response_Id = a.N_Response_Id,
                         Emdeon_Response = a.VC_Emdeon_Response,
                         File_Name = a.VC_File_Name,
-                        Received_On = Convert.ToDateTime(a.SDT_Received_On.Value),
+                        Received_On = a.SDT_Received_On.Value,
                         ReceivedBy = a.VC_ReceivedBy,
-                        Response_Read_Status = Convert.ToBoolean(a.B_Read_Status)
+                        Response_Read_Status = a.B_Read_Status
                     };
-            ResponseToReturn = q.ToList().FirstOrDefault();
-            return ResponseToReturn;
+            return q.ToList().FirstOrDefault();
         }
         /// <summary>
         /// Inserts one row per item, each flagged unread, sharing one open connection. The

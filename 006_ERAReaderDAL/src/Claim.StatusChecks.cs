@@ -232,7 +232,7 @@ namespace ERAReader.DAL
                 // and 3.5 becomes 4. Values outside the int range throw an OverflowException,
                 // which the catch below logs.
                 command.Parameters.Add("@SegId", System.Data.SqlDbType.Int).Value = System.Convert.ToInt32(intSegId);
-                command.Parameters.Add("@IsAutoPost", System.Data.SqlDbType.Int).Value = System.Convert.ToInt32(IsAutoPost);
+                command.Parameters.Add("@IsAutoPost", System.Data.SqlDbType.Int).Value = IsAutoPost;
                 // A null UserID or Errormsg throws a NullReferenceException before the procedure
                 // runs. That exception is logged like any other failure.
                 command.Parameters.Add("@UserID", System.Data.SqlDbType.VarChar).Value = UserID.ToString();

@@ -99,11 +99,11 @@ namespace ERAReader.DAL
 
         public void UpdateStatus(string ClaimId, BO.Common.ConstantsEnums.ClaimStatus c, decimal clientId)
         {
-            // Claims whose current status is 3, 15 or 10 are excluded, so their status is never
+            // Completed, partially paid and denied claims are excluded, so their status is never
             // changed by this method.
             tbl_Claim claim = _dataContext.tbl_Claims.Where(p => p.Claim_Number.Equals(Convert.ToDecimal(ClaimId))
                                                                             && p.ClientID.Equals(clientId)
-                                                                            && p.N_Status_ID != 3 && p.N_Status_ID != 15 && p.N_Status_ID != 10).SingleOrDefault();
+                                                                            && p.N_Status_ID != (int)BO.Common.ConstantsEnums.ClaimStatus.Completed && p.N_Status_ID != (int)BO.Common.ConstantsEnums.ClaimStatus.PartialPayment && p.N_Status_ID != (int)BO.Common.ConstantsEnums.ClaimStatus.Denied).SingleOrDefault();
             if (claim != null)
             {
                 claim.N_Status_ID = Convert.ToInt32(c);
@@ -188,11 +188,11 @@ namespace ERAReader.DAL
         public void UpdateEmdeonClaimStatus(decimal ClaimId, BO.Common.ConstantsEnums.ClaimStatus c, decimal clientId)
         {
             // The status update is keyed only by detail id; clientId is not used in the lookup.
-            tbl_Emdeon_837_Claims_detail oClient = _dataContext.tbl_Emdeon_837_Claims_details.Where(p => p.N_837Det_Id.Equals(Convert.ToDecimal(ClaimId))).SingleOrDefault();
+            tbl_Emdeon_837_Claims_detail claimDetail = _dataContext.tbl_Emdeon_837_Claims_details.Where(p => p.N_837Det_Id.Equals(ClaimId)).SingleOrDefault();
 
-            if (oClient != null)
+            if (claimDetail != null)
             {
-                oClient.N_Status = Convert.ToInt32(c);
+                claimDetail.N_Status = Convert.ToInt32(c);
                 _dataContext.SubmitChanges();
             }
         }

@@ -448,8 +448,8 @@ namespace ERAReader.DAL
                 objMclDet.VC_PayerId = ofile.sPayerId;
 
                 objMclDet.VC_Submitted_InsuranceType = ofile.sInsuranceType;
-                // Every newly submitted detail row gets status 2.
-                objMclDet.N_Status = 2;
+                // Every newly submitted detail row gets status Submitted.
+                objMclDet.N_Status = (int)BO.Common.ConstantsEnums.ClaimStatus.Submitted;
                 objMclDet.N_837Det_Id = ofile.ClaimDetailsId;
                 _dataContext.tbl_Emdeon_837_Claims_details.InsertOnSubmit(objMclDet);
                 // SubmitChanges runs once per claim, so each detail row is committed on its own.

@@ -181,15 +181,15 @@ namespace ERAReader.DAL
                 // one alone.
                 if (string.IsNullOrEmpty(medisoftCode))
                 {
-                    SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@ProviderId", SqlDbType.Decimal);
-                    norvelinSqlParameter.Direction = ParameterDirection.Input;
-                    norvelinSqlParameter.Value = providerId;
+                    SqlParameter providerIdSqlParameter = objCommand.Parameters.Add("@ProviderId", SqlDbType.Decimal);
+                    providerIdSqlParameter.Direction = ParameterDirection.Input;
+                    providerIdSqlParameter.Value = providerId;
                 }
                 else
                 {
-                    SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@MedisoftCode", SqlDbType.VarChar);
-                    norvelinSqlParameter.Direction = ParameterDirection.Input;
-                    norvelinSqlParameter.Value = medisoftCode;
+                    SqlParameter medisoftCodeSqlParameter = objCommand.Parameters.Add("@MedisoftCode", SqlDbType.VarChar);
+                    medisoftCodeSqlParameter.Direction = ParameterDirection.Input;
+                    medisoftCodeSqlParameter.Value = medisoftCode;
                 }
                 objCommand.CommandText = "clm_GetProvider";
                 objDbConnection.Open();
@@ -274,7 +274,7 @@ namespace ERAReader.DAL
         }
 
         //It's a 2 step process; 1st GetTaxonomyCode 2) GetSpecialistCode 
-        #region Get Taxonomy /Provider endsify
+        #region Get Taxonomy / Provider
 
         public static string GetTaxonomyCode(string taxonomyStr)
         {
@@ -374,13 +374,13 @@ namespace ERAReader.DAL
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
                 objCommand.CommandType = CommandType.StoredProcedure;
-                SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@Taxonomy", SqlDbType.VarChar);
-                norvelinSqlParameter.Direction = ParameterDirection.Input;
-                norvelinSqlParameter.Value = sSpecTaxonomy;
+                SqlParameter taxonomySqlParameter = objCommand.Parameters.Add("@Taxonomy", SqlDbType.VarChar);
+                taxonomySqlParameter.Direction = ParameterDirection.Input;
+                taxonomySqlParameter.Value = sSpecTaxonomy;
 
-                SqlParameter norvelinSqlParameter1 = objCommand.Parameters.Add("@SpecType", SqlDbType.VarChar);
-                norvelinSqlParameter1.Direction = ParameterDirection.Input;
-                norvelinSqlParameter1.Value = sSpecType;
+                SqlParameter specTypeSqlParameter = objCommand.Parameters.Add("@SpecType", SqlDbType.VarChar);
+                specTypeSqlParameter.Direction = ParameterDirection.Input;
+                specTypeSqlParameter.Value = sSpecType;
 
                 objCommand.CommandText = "clm_GetSpecialityCode";
                 objDbConnection.Open();
@@ -433,15 +433,15 @@ namespace ERAReader.DAL
 
                 if (string.IsNullOrEmpty(medisoftCode))
                 {
-                    SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@ProviderId", SqlDbType.Decimal);
-                    norvelinSqlParameter.Direction = ParameterDirection.Input;
-                    norvelinSqlParameter.Value = providerId;
+                    SqlParameter providerIdSqlParameter = objCommand.Parameters.Add("@ProviderId", SqlDbType.Decimal);
+                    providerIdSqlParameter.Direction = ParameterDirection.Input;
+                    providerIdSqlParameter.Value = providerId;
                 }
                 else
                 {
-                    SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@MedisoftCode", SqlDbType.VarChar);
-                    norvelinSqlParameter.Direction = ParameterDirection.Input;
-                    norvelinSqlParameter.Value = medisoftCode;
+                    SqlParameter medisoftCodeSqlParameter = objCommand.Parameters.Add("@MedisoftCode", SqlDbType.VarChar);
+                    medisoftCodeSqlParameter.Direction = ParameterDirection.Input;
+                    medisoftCodeSqlParameter.Value = medisoftCode;
                 }
 
                 objCommand.CommandText = "clm_GetProvider";
@@ -486,9 +486,9 @@ namespace ERAReader.DAL
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
                 objCommand.CommandType = CommandType.StoredProcedure;
-                SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@PatientId", SqlDbType.Decimal);
-                norvelinSqlParameter.Direction = ParameterDirection.Input;
-                norvelinSqlParameter.Value = patientId;
+                SqlParameter patientIdSqlParameter = objCommand.Parameters.Add("@PatientId", SqlDbType.Decimal);
+                patientIdSqlParameter.Direction = ParameterDirection.Input;
+                patientIdSqlParameter.Value = patientId;
 
                 SqlParameter appDateSqlParameter = objCommand.Parameters.Add("@AppointmentDate", SqlDbType.DateTime);
                 appDateSqlParameter.Direction = ParameterDirection.Input;
@@ -499,8 +499,8 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 while (objReader.Read())
                 {
-                    CPTCode objProvider = LoadCPTCode(objReader);
-                    cptCodes.Add(objProvider);
+                    CPTCode objCPTCode = LoadCPTCode(objReader);
+                    cptCodes.Add(objCPTCode);
                 }
 
             }
@@ -550,8 +550,8 @@ namespace ERAReader.DAL
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 while (objReader.Read())
                 {
-                    CPTCode objProvider = LoadCPTCode(objReader);
-                    cptCodes.Add(objProvider);
+                    CPTCode objCPTCode = LoadCPTCode(objReader);
+                    cptCodes.Add(objCPTCode);
                 }
 
             }
@@ -581,17 +581,17 @@ namespace ERAReader.DAL
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
                 objCommand.CommandType = CommandType.StoredProcedure;
-                SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@AppointmentID", SqlDbType.Decimal);
-                norvelinSqlParameter.Direction = ParameterDirection.Input;
-                norvelinSqlParameter.Value = appointmentId;
+                SqlParameter appointmentIdSqlParameter = objCommand.Parameters.Add("@AppointmentID", SqlDbType.Decimal);
+                appointmentIdSqlParameter.Direction = ParameterDirection.Input;
+                appointmentIdSqlParameter.Value = appointmentId;
 
                 objCommand.CommandText = "clm_GetAppointmentCPTCodes";
                 objDbConnection.Open();
                 SqlDataReader objReader = objCommand.ExecuteReader();
                 while (objReader.Read())
                 {
-                    CPTCode objProvider = LoadCPTCode(objReader);
-                    cptCodes.Add(objProvider);
+                    CPTCode objCPTCode = LoadCPTCode(objReader);
+                    cptCodes.Add(objCPTCode);
                 }
 
             }
@@ -612,27 +612,27 @@ namespace ERAReader.DAL
         /// </summary>
         private static CPTCode LoadCPTCode(SqlDataReader objReader)
         {
-            CPTCode objProvider = new CPTCode();
-            objProvider.Id = objReader["TransactionID"] != DBNull.Value ? Convert.ToInt64(objReader["TransactionID"]) : 0;
-            objProvider.Code = objReader["Procedure_Code"] != DBNull.Value ? objReader["Procedure_Code"].ToString() : "";
-            objProvider.Unit = objReader["Units"] != DBNull.Value ? Convert.ToDecimal(objReader["Units"]) : 0;
+            CPTCode objCPTCode = new CPTCode();
+            objCPTCode.Id = objReader["TransactionID"] != DBNull.Value ? Convert.ToInt64(objReader["TransactionID"]) : 0;
+            objCPTCode.Code = objReader["Procedure_Code"] != DBNull.Value ? objReader["Procedure_Code"].ToString() : "";
+            objCPTCode.Unit = objReader["Units"] != DBNull.Value ? Convert.ToDecimal(objReader["Units"]) : 0;
             // Null service dates fall back to the current local time, not null. A line without
             // dates therefore looks like it is dated today.
-            objProvider.StartDate = objReader["Date_From"] != DBNull.Value ? Convert.ToDateTime(objReader["Date_From"]) : DateTime.Now;
-            objProvider.EndDate = objReader["Date_To"] != DBNull.Value ? Convert.ToDateTime(objReader["Date_To"]) : DateTime.Now;
-            objProvider.Amount = objReader["Amount"] != DBNull.Value ? Convert.ToDecimal(objReader["Amount"]) : 0;
-            objProvider.AttendingProviderCode = objReader["Attending_Provider"] != DBNull.Value ? objReader["Attending_Provider"].ToString() : "";
-            objProvider.Modifiers = objReader["modifiers"] != DBNull.Value ? objReader["modifiers"].ToString() : "";
-            objProvider.ICD9Codes = objReader["icd9codes"] != DBNull.Value ? objReader["icd9codes"].ToString() : "";
+            objCPTCode.StartDate = objReader["Date_From"] != DBNull.Value ? Convert.ToDateTime(objReader["Date_From"]) : DateTime.Now;
+            objCPTCode.EndDate = objReader["Date_To"] != DBNull.Value ? Convert.ToDateTime(objReader["Date_To"]) : DateTime.Now;
+            objCPTCode.Amount = objReader["Amount"] != DBNull.Value ? Convert.ToDecimal(objReader["Amount"]) : 0;
+            objCPTCode.AttendingProviderCode = objReader["Attending_Provider"] != DBNull.Value ? objReader["Attending_Provider"].ToString() : "";
+            objCPTCode.Modifiers = objReader["modifiers"] != DBNull.Value ? objReader["modifiers"].ToString() : "";
+            objCPTCode.ICD9Codes = objReader["icd9codes"] != DBNull.Value ? objReader["icd9codes"].ToString() : "";
             //For ERA
-            objProvider.PayerPaid = objReader["Payment"] != DBNull.Value ? Convert.ToDecimal(objReader["Payment"]) : 0;
-            objProvider.Adjustment = objReader["Adjustment Amount"] != DBNull.Value ? Convert.ToDecimal(objReader["Adjustment Amount"]) : 0;
+            objCPTCode.PayerPaid = objReader["Payment"] != DBNull.Value ? Convert.ToDecimal(objReader["Payment"]) : 0;
+            objCPTCode.Adjustment = objReader["Adjustment Amount"] != DBNull.Value ? Convert.ToDecimal(objReader["Adjustment Amount"]) : 0;
             // Unlike the service dates, a missing adjudication date stays null, so callers can
             // tell whether the line was adjudicated.
-            objProvider.AdjudicatedDate = objReader["Adjudicated Date"] != DBNull.Value ? Convert.ToDateTime(objReader["Adjudicated Date"]) : (DateTime?)null;
-            objProvider.NDCCode = objReader["NDCCode"] != DBNull.Value ? objReader["NDCCode"].ToString() : "";
-            objProvider.NDCMeasure = objReader["NDCMeasuement"] != DBNull.Value ? objReader["NDCMeasuement"].ToString() : "";
-            return objProvider;
+            objCPTCode.AdjudicatedDate = objReader["Adjudicated Date"] != DBNull.Value ? Convert.ToDateTime(objReader["Adjudicated Date"]) : (DateTime?)null;
+            objCPTCode.NDCCode = objReader["NDCCode"] != DBNull.Value ? objReader["NDCCode"].ToString() : "";
+            objCPTCode.NDCMeasure = objReader["NDCMeasuement"] != DBNull.Value ? objReader["NDCMeasuement"].ToString() : "";
+            return objCPTCode;
         }
 
         /// <summary>
@@ -649,9 +649,9 @@ namespace ERAReader.DAL
 
                 SqlCommand objCommand = objDbConnection.CreateCommand();
                 objCommand.CommandType = CommandType.StoredProcedure;
-                SqlParameter norvelinSqlParameter = objCommand.Parameters.Add("@ClientId", SqlDbType.Decimal);
-                norvelinSqlParameter.Direction = ParameterDirection.Input;
-                norvelinSqlParameter.Value = clmClient.ClientId;
+                SqlParameter clientIdSqlParameter = objCommand.Parameters.Add("@ClientId", SqlDbType.Decimal);
+                clientIdSqlParameter.Direction = ParameterDirection.Input;
+                clientIdSqlParameter.Value = clmClient.ClientId;
 
                 objCommand.CommandText = "clm_GetClient";
                 objDbConnection.Open();
@@ -708,9 +708,9 @@ namespace ERAReader.DAL
             {
                 SqlCommand objCommand = objDbConnection.CreateCommand();
                 objCommand.CommandType = CommandType.StoredProcedure;
-                SqlParameter refProIdSqlParameter = objCommand.Parameters.Add("@N_AlLocId", SqlDbType.Decimal);
-                refProIdSqlParameter.Direction = ParameterDirection.Input;
-                refProIdSqlParameter.Value = Convert.ToDecimal(clmClient.facilityId);
+                SqlParameter facilityIdSqlParameter = objCommand.Parameters.Add("@N_AlLocId", SqlDbType.Decimal);
+                facilityIdSqlParameter.Direction = ParameterDirection.Input;
+                facilityIdSqlParameter.Value = Convert.ToDecimal(clmClient.facilityId);
 
                 objCommand.CommandText = "prc_ClmGetServiceFacilityLocation";
                 objDbConnection.Open();

@@ -324,7 +324,7 @@ namespace ERAReader.DAL
                         // status 1.
                         var sDesc = e.Message + e.StackTrace;
                         LogErrorsInDB("ERROR SAVING ERA(2) : " + sDesc, SourceType.Other, "ERA Reader");
-                        errorOnSave = errorOnSave + " | On Insert ERA Claim Details " + sDesc.ToString();
+                        errorOnSave = errorOnSave + " | On Insert ERA Claim Details " + sDesc;
                     }
                      
                 }
@@ -409,7 +409,7 @@ namespace ERAReader.DAL
                         // Errors here are written straight to the logger and also added to
                         // errorOnSave, so they set the error status.
                         Logger.LogToDB(DBDataContext.ConnectionString, JalteTix.MessageType.Error, "ERROR SAVING ERA(3) : " + e.Message + " " + e.StackTrace, SourceType.Other, "SaveERA", DateTime.Now, true);
-                        errorOnSave = errorOnSave + " | On Saving Provider Adjustments " + e.Message.ToString();
+                        errorOnSave = errorOnSave + " | On Saving Provider Adjustments " + e.Message;
                     }
                 }
 
@@ -420,7 +420,7 @@ namespace ERAReader.DAL
                 
                 // Any text in errorOnSave, from the header insert, claims, service lines or provider
                 // adjustments, gives status 1.
-                if (errorOnSave.ToString().Length > 0)
+                if (errorOnSave.Length > 0)
                 {
                     ERA_ERROR_STATUS = 1;
                 }
@@ -563,7 +563,7 @@ namespace ERAReader.DAL
                 LogErrorsInDB(ex.Message + " :"+ ex.StackTrace, SourceType.Other, "ERA Reader");
                 // This adds to the shared errorOnSave, so SaveinToDB sees the failure and marks
                 // the response with an error.
-                errorOnSave = errorOnSave + " | On Insert into ERA Check details " + ex.Message.ToString();
+                errorOnSave = errorOnSave + " | On Insert into ERA Check details " + ex.Message;
                 return 0;
             }
             finally

@@ -128,18 +128,18 @@ namespace ERAReader.DAL
                         cmdTmp.Parameters.AddWithValue("@PayerId", sPayerId);
                         cmdTmp.Parameters.AddWithValue("@CHouse", strCHouse);
 
-                        SqlParameter outputDrBalAdjId = new SqlParameter();
-                        outputDrBalAdjId.ParameterName = "@InsuranceId";
-                        outputDrBalAdjId.DbType = DbType.Decimal;
-                        outputDrBalAdjId.Direction = ParameterDirection.Output;
-                        cmdTmp.Parameters.Add(outputDrBalAdjId);
+                        SqlParameter outputInsuranceId = new SqlParameter();
+                        outputInsuranceId.ParameterName = "@InsuranceId";
+                        outputInsuranceId.DbType = DbType.Decimal;
+                        outputInsuranceId.Direction = ParameterDirection.Output;
+                        cmdTmp.Parameters.Add(outputInsuranceId);
                         cmdTmp.Connection = cnn;
 
                         cnn.Open();
                         cmdTmp.ExecuteNonQuery();
                         // A DBNull output value makes Convert throw, so the catch turns a missing
                         // id into 0, just as it does with connection or procedure errors.
-                        nInsuranceId = Convert.ToDecimal(outputDrBalAdjId.Value);
+                        nInsuranceId = Convert.ToDecimal(outputInsuranceId.Value);
                     }
                 }
                 catch

@@ -19,24 +19,24 @@ namespace ERAReader.DAL
         public decimal GetPatientAccountBalance(decimal ClientID,int PatientID,DateTime DOApp)
         {
             decimal accbalance = 0;
-            IQueryable<Appointment> _accountName;
+            IQueryable<Appointment> accountAmounts;
             // The filter runs in SQL Server through LINQ to SQL, and only the amount column is
             // projected into each Appointment.
-            _accountName = _dataContext.tbl_Patient_Accounts.Where(a => a.N_Client_ID == ClientID && a.N_Patient_ID == PatientID && a.VC_Payment_Type=="PP")
+            accountAmounts = _dataContext.tbl_Patient_Accounts.Where(a => a.N_Client_ID == ClientID && a.N_Patient_ID == PatientID && a.VC_Payment_Type=="PP")
                  .Select(a => new Appointment()
                  {
                      AccountBalance = a.N_Amount
                  });
 
-            if (_accountName != null)
+            if (accountAmounts != null)
             {
                 // ToList runs the query once and loads every matching amount before the in-memory
                 // sum.
-                foreach (Appointment tt in _accountName.ToList())
+                foreach (Appointment account in accountAmounts.ToList())
                 {
                     // Convert.ToDecimal of a null value yields 0, so a row without an amount adds
                     // nothing.
-                    accbalance = accbalance + Convert.ToDecimal(tt.AccountBalance);
+                    accbalance = accbalance + Convert.ToDecimal(account.AccountBalance);
                 }
  
             }

@@ -56,11 +56,11 @@ namespace ERAReader.DAL
 		public IList<PatientCopayHistory> GetPatientCopayHistory(decimal pPatientID)
 		{
 			// Appointments with both OpenCopayBalance and CoPayRequired null are skipped, as are
-			// statuses 3 and 4.
+			// statuses X and N.
 			var patientAppointmentCopays = from h in _dataContext.tbl_HH_Appointments
 										   where h.OpenCopayBalance != null || h.CoPayRequired != null
 										   join p in _dataContext.tbl_In_Client_Providers on h.ProviderID equals p.N_PRO_ID
-										   where h.PatientID.Equals(pPatientID) && h.AppointmentStatus.Value != 3 && h.AppointmentStatus.Value != 4
+										   where h.PatientID.Equals(pPatientID) && h.AppointmentStatus.Value != (int)BO.Common.ConstantsEnums.AppointmentStatus.X && h.AppointmentStatus.Value != (int)BO.Common.ConstantsEnums.AppointmentStatus.N
 										   select new PatientCopayHistory
 										   {
 											   // Null parts count as 0, e.g. open 10 + required 20
@@ -102,7 +102,7 @@ namespace ERAReader.DAL
 		/// <returns>The updated copay balance</returns>
 		public decimal? UpdateCopayBalance(decimal pPatientID, decimal? pCoPayBalance, decimal providerID, DateTime appDate)
 		{
-			decimal? oldBalance = 0;
+			decimal? newBalance = 0;
 			tbl_Patient _patient =
 				 (from p in _dataContext.tbl_Patients
 				  where p.N_Patient_ID.Equals(pPatientID)
@@ -117,9 +117,9 @@ namespace ERAReader.DAL
 					   pCoPayBalance.Value) : pCoPayBalance.Value;
 				}
 
-				// Despite its name, this holds the balance after the addition, which is what the
-				// method returns; it stays 0 when no patient matches.
-				oldBalance = _patient.CoPayBalance;
+				// The balance after the addition is what the method returns; it stays 0 when no
+				// patient matches.
+				newBalance = _patient.CoPayBalance;
 
 				// Matches on calendar date only, so several calls on one day for the same provider
 				// update a single row; SingleOrDefault throws if more than one row matches.
@@ -160,7 +160,7 @@ namespace ERAReader.DAL
 				_dataContext.SubmitChanges();
 			}
 
-			return oldBalance;
+			return newBalance;
 		}
     }
 }

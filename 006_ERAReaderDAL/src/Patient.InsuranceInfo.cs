@@ -17,25 +17,17 @@ namespace ERAReader.DAL
         /// </summary>
         public BO.Patient GetPatientInsuranceInfo(string pPatientID)
         {
-            BO.Patient casePatient = new BO.Patient();
-
             // The empty string selects the ToModel overload for current coverage; "Demographics"
             // selects the subscriber view, so the literal decides which data comes back.
-            casePatient = PatientConverter.ToModel(_dataContext.tbl_Patient_Insurance_Infos, _dataContext.tbl_Insurances, _dataContext.tbl_Patients, _dataContext.tbl_In_Clients, _dataContext.tbl_Insurance_EDIs, Convert.ToDecimal(pPatientID), "");
-
-            return casePatient;
+            return PatientConverter.ToModel(_dataContext.tbl_Patient_Insurance_Infos, _dataContext.tbl_Insurances, _dataContext.tbl_Patients, _dataContext.tbl_In_Clients, _dataContext.tbl_Insurance_EDIs, Convert.ToDecimal(pPatientID), "");
 
         }
 
         public BO.Patient GetPatientInsuranceInfoPriorDosToCurrent(string pPatientID, decimal appointmentId)
         {
-            BO.Patient casePatient = new BO.Patient();
-
             // Reads the appointment's own insurance table rather than the patient's current one,
             // so coverage reflects what was recorded for that appointment.
-            casePatient = PatientConverter.ToModel(_dataContext.tbl_Appointments_Patient_Insurance_Infos, _dataContext.tbl_Insurances, _dataContext.tbl_Patients, _dataContext.tbl_In_Clients, _dataContext.tbl_Insurance_EDIs, Convert.ToDecimal(pPatientID), appointmentId);
-
-            return casePatient;
+            return PatientConverter.ToModel(_dataContext.tbl_Appointments_Patient_Insurance_Infos, _dataContext.tbl_Insurances, _dataContext.tbl_Patients, _dataContext.tbl_In_Clients, _dataContext.tbl_Insurance_EDIs, Convert.ToDecimal(pPatientID), appointmentId);
 
 
         }
@@ -54,11 +46,7 @@ namespace ERAReader.DAL
 
         public BO.Patient GetSubscriberInsuranceInfo(string pPatientID)
         {
-            BO.Patient casePatient = new BO.Patient();
-
-            casePatient = PatientConverter.ToModel(_dataContext.tbl_Patient_Insurance_Infos, _dataContext.tbl_Insurances, _dataContext.tbl_Patients, _dataContext.tbl_In_Clients, _dataContext.tbl_Insurance_EDIs, Convert.ToDecimal(pPatientID), "Demographics");
-
-            return casePatient;
+            return PatientConverter.ToModel(_dataContext.tbl_Patient_Insurance_Infos, _dataContext.tbl_Insurances, _dataContext.tbl_Patients, _dataContext.tbl_In_Clients, _dataContext.tbl_Insurance_EDIs, Convert.ToDecimal(pPatientID), "Demographics");
         }
     }
 }

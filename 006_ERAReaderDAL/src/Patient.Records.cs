@@ -125,39 +125,29 @@ namespace ERAReader.DAL
 
         public BO.Patient GetPatientAppointmentInfo(decimal pProviderID , decimal pPatientID)
         {
-            BO.Patient bo = new BO.Patient();
-            bo = Converters.PatientConverter.ToModel(this._dataContext, pProviderID,pPatientID);
-            return bo;
+            return Converters.PatientConverter.ToModel(this._dataContext, pProviderID,pPatientID);
         }
 
 
         public BO.Patient GetPatientInsuranceByType(decimal pPatientID, string pInsuranceType ,decimal pAppointmentID)
         {
-            BO.Patient bo = new BO.Patient();
-            bo = Converters.PatientConverter.ToModel(this._dataContext, pPatientID, pInsuranceType,pAppointmentID);
-            return bo;
+            return Converters.PatientConverter.ToModel(this._dataContext, pPatientID, pInsuranceType,pAppointmentID);
         }
 
         public BO.Patient GetPatientInsuranceByTypeForPrior(decimal pPatientID, string pInsuranceType, decimal pAppointmentID,bool priorDate)
         {
-            BO.Patient bo = new BO.Patient();
-            bo = Converters.PatientConverter.ToModel(this._dataContext, pPatientID, pInsuranceType, pAppointmentID,  priorDate);
-            return bo;
+            return Converters.PatientConverter.ToModel(this._dataContext, pPatientID, pInsuranceType, pAppointmentID,  priorDate);
         }
 
 
         public BO.Patient GetPatientInsuranceImage(decimal pPatientID, string pImageType)
         {
-            BO.Patient bo = new BO.Patient();
-              bo = Converters.PatientConverter.ToModel(this._dataContext, pPatientID, pImageType,"");
-            return bo;
+            return Converters.PatientConverter.ToModel(this._dataContext, pPatientID, pImageType,"");
         }
 
         public BO.Patient GetPatient(string ClientID, decimal pPatientID)
         {
-            BO.Patient bo = new BO.Patient();
-            bo = Converters.PatientConverter.ToModel(this._dataContext, ClientID, pPatientID);
-            return bo;
+            return Converters.PatientConverter.ToModel(this._dataContext, ClientID, pPatientID);
         }
 
 

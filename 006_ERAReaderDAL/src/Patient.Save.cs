@@ -39,7 +39,7 @@ namespace ERAReader.DAL
                     ObjPatient.VC_Last_Name = pPatient.LastName;
                     ObjPatient.VC_Middle_Name = pPatient.MiddleName;
                     if (pPatient.PatientDOB != null)
-                        ObjPatient.SDT_DOB = Convert.ToDateTime(pPatient.PatientDOB.Value);
+                        ObjPatient.SDT_DOB = pPatient.PatientDOB.Value;
                     ObjPatient.VC_Gender = pPatient.Gender;
                     ObjPatient.SD_Created_ON = DateTime.Today;
                     ObjPatient.VC_Address_1 = pPatient.Address1;
@@ -130,7 +130,7 @@ namespace ERAReader.DAL
                     ObjPatient.VC_Last_Name = pPatient.LastName;
                     ObjPatient.VC_Middle_Name = pPatient.MiddleName;
                     if (pPatient.PatientDOB != null)
-                        ObjPatient.SDT_DOB = Convert.ToDateTime(pPatient.PatientDOB.Value);
+                        ObjPatient.SDT_DOB = pPatient.PatientDOB.Value;
                     // Unlike SUB and SUBINS, a patient record also stores student, school and
                     // subscriber link fields, plus the optional race, ethnicity and language ids.
                     ObjPatient.VC_Student_Status = pPatient.StudentStatus;
@@ -156,11 +156,11 @@ namespace ERAReader.DAL
                     // Nullable ids are copied only when present, so the column keeps its default
                     // when the caller gives none.
                     if (pPatient.RaceID != null)
-                        ObjPatient.RaceID = (Decimal)pPatient.RaceID.Value;
+                        ObjPatient.RaceID = pPatient.RaceID.Value;
                     if (pPatient.EthnicityID != null)
-                        ObjPatient.EthnicityID = (Decimal)pPatient.EthnicityID.Value;
+                        ObjPatient.EthnicityID = pPatient.EthnicityID.Value;
                     if (pPatient.LanguageID != null)
-                        ObjPatient.LanguageID = (Decimal)pPatient.LanguageID.Value;
+                        ObjPatient.LanguageID = pPatient.LanguageID.Value;
 
                     ObjPatient.B_Is_Ixtavio = true;
                     ObjPatient.VC_ModifiedBy_IDF = pPatient.ModifiedByID;
@@ -331,7 +331,7 @@ namespace ERAReader.DAL
                     ObjPatient.VC_Last_Name = pPatient.LastName;
                     ObjPatient.VC_Middle_Name = pPatient.MiddleName;
                     if (pPatient.PatientDOB != null)
-                        ObjPatient.SDT_DOB = Convert.ToDateTime(pPatient.PatientDOB.Value);
+                        ObjPatient.SDT_DOB = pPatient.PatientDOB.Value;
                     ObjPatient.VC_Student_Status = pPatient.StudentStatus;
                     ObjPatient.VC_School_Name = pPatient.SchoolName;
                     ObjPatient.VC_Gender = pPatient.Gender;
@@ -353,11 +353,11 @@ namespace ERAReader.DAL
                     ObjPatient.B_Is_Deleted = false;
 
                     if (pPatient.RaceID != null)
-                        ObjPatient.RaceID = (Decimal)pPatient.RaceID.Value;
+                        ObjPatient.RaceID = pPatient.RaceID.Value;
                     if (pPatient.EthnicityID != null)
-                        ObjPatient.EthnicityID = (Decimal)pPatient.EthnicityID.Value;
+                        ObjPatient.EthnicityID = pPatient.EthnicityID.Value;
                     if (pPatient.LanguageID != null)
-                        ObjPatient.LanguageID = (Decimal)pPatient.LanguageID.Value;
+                        ObjPatient.LanguageID = pPatient.LanguageID.Value;
 
                     ObjPatient.B_Is_Ixtavio = true;
                     ObjPatient.VC_ModifiedBy_IDF = pPatient.ModifiedByID;
@@ -563,7 +563,7 @@ namespace ERAReader.DAL
                     ObjPatient.VC_Last_Name = pPatient.LastName;
                     ObjPatient.VC_Middle_Name = pPatient.MiddleName;
                     if (pPatient.PatientDOB != null)
-                        ObjPatient.SDT_DOB = Convert.ToDateTime(pPatient.PatientDOB.Value);
+                        ObjPatient.SDT_DOB = pPatient.PatientDOB.Value;
                     ObjPatient.VC_Gender = pPatient.Gender;
                     ObjPatient.SD_Created_ON = DateTime.Today;
                     ObjPatient.VC_Address_1 = pPatient.Address1;

@@ -222,7 +222,7 @@ namespace ERAReader.DAL
                         return pClientCode + chartNumber.ToString();
                     }
                     else
-                        return pClientCode + sDefaultChartNumber.ToString();
+                        return pClientCode + sDefaultChartNumber;
                 #endregion
                 case 3:
                     #region Chart Number Type: Client ID With Alphanumeric Number
@@ -267,23 +267,23 @@ namespace ERAReader.DAL
                         // drops the zeros again, the next call still finds the right maximum.
                         if (iClientId == 74 || iClientId == 76 || iClientId == 61) // Clients 74, 76 and 61 get "0" before the Chart Number
                         {
-                            NumberNxt = (long)(iNumber + 1);
+                            NumberNxt = iNumber + 1;
                             Number = "0" + NumberNxt.ToString();
                         }
                         else if (iClientId == 73) // Client 73 gets "00" before the Chart Number
                         {
-                            NumberNxt = (long)(iNumber + 1);
+                            NumberNxt = iNumber + 1;
                             Number = "00" + NumberNxt.ToString();
                         }
                         else
                         {
-                            NumberNxt = (long)(iNumber + 1);
+                            NumberNxt = iNumber + 1;
                             Number = NumberNxt.ToString();
                         }
                         return Number;
                     }
                     else
-                        return sDefaultChartNumber.ToString();
+                        return sDefaultChartNumber;
                 #endregion
                 default:
                     #region Chart Number Type: Default

@@ -194,15 +194,15 @@ namespace ERAReader.DAL
 
         public void SaveCreditCard(PatientCreditCardDetail objPatientCreditCardDetail)
         {
-            var objPatient = _dataContext.tbl_Patient_Credit_Card_Details.SingleOrDefault(p => p.N_Patient_ID.Equals(objPatientCreditCardDetail.PatientID));
+            var objPatientCreditCard = _dataContext.tbl_Patient_Credit_Card_Details.SingleOrDefault(p => p.N_Patient_ID.Equals(objPatientCreditCardDetail.PatientID));
 
-            if (objPatient != null)
+            if (objPatientCreditCard != null)
             {
-                objPatient.NameOnCard = objPatientCreditCardDetail.NameOnCard;
-                objPatient.CardCategory = objPatientCreditCardDetail.CardCategory;
-                objPatient.CC_Number = objPatientCreditCardDetail.CC_Number;
-                objPatient.ExpiryMonth = objPatientCreditCardDetail.ExpiryMonth;
-                objPatient.ExpiryYear = objPatientCreditCardDetail.ExpiryYear;
+                objPatientCreditCard.NameOnCard = objPatientCreditCardDetail.NameOnCard;
+                objPatientCreditCard.CardCategory = objPatientCreditCardDetail.CardCategory;
+                objPatientCreditCard.CC_Number = objPatientCreditCardDetail.CC_Number;
+                objPatientCreditCard.ExpiryMonth = objPatientCreditCardDetail.ExpiryMonth;
+                objPatientCreditCard.ExpiryYear = objPatientCreditCardDetail.ExpiryYear;
             }
             else
             {
@@ -212,7 +212,7 @@ namespace ERAReader.DAL
                 catch { lngMax = 1; }
 
                 // create credit card detail
-                objPatient = new tbl_Patient_Credit_Card_Detail
+                objPatientCreditCard = new tbl_Patient_Credit_Card_Detail
                 {
                     Id = lngMax,
                     N_Patient_ID = objPatientCreditCardDetail.PatientID,
@@ -222,7 +222,7 @@ namespace ERAReader.DAL
                     ExpiryMonth = objPatientCreditCardDetail.ExpiryMonth,
                     ExpiryYear = objPatientCreditCardDetail.ExpiryYear
                 };
-                _dataContext.tbl_Patient_Credit_Card_Details.InsertOnSubmit(objPatient);
+                _dataContext.tbl_Patient_Credit_Card_Details.InsertOnSubmit(objPatientCreditCard);
             }
 
             _dataContext.SubmitChanges();
