@@ -387,7 +387,7 @@ Public Class Check276
     ''' header to the database when SE is reached. Any exception stops the parse and sets
     ''' _IsError. Details already written at an earlier SE stay saved.
     ''' </summary>
-    Public Sub insert277Response(ByVal lstClaimStatus As Emdeon276Response)
+    Public Sub insert277Response(ByVal objRequest As Emdeon276Response)
         Dim arrSegments() As String
         Dim blnClaimLoop, blnHL5, blnHL1, blnHL3, blnHL2, blnHL4, blnServiceLine As Boolean
         Dim strDate As String
@@ -398,7 +398,7 @@ Public Class Check276
         objCptDetails = Nothing
         ' Both the literal two-character texts "\r" and "\n" and real CR/LF characters are
         ' removed, so a segment never starts with a line break.
-        Dim strResponse As String = lstClaimStatus._VC277Response.Replace("\r", "").Replace("\n", "").Replace(vbCr, "").Replace(vbLf, "")
+        Dim strResponse As String = objRequest._VC277Response.Replace("\r", "").Replace("\n", "").Replace(vbCr, "").Replace(vbLf, "")
         Dim arrComposite() As String
         Dim intIndex As Integer
         Dim objDBHelper As DBHelper
@@ -718,10 +718,10 @@ Public Class Check276
                     End If
                     If objHeader IsNot Nothing Then
                         objDBHelper = New DBHelper(strConString)
-                        objHeader.Request276ID = lstClaimStatus._Request276ID
-                        objHeader.ClientID = Convert.ToString(lstClaimStatus._ClientId)
-                        objHeader.PatientID = lstClaimStatus._PatientID
-                        objHeader.ClaimNumber = Convert.ToString(lstClaimStatus._ClaimNumber)
+                        objHeader.Request276ID = objRequest._Request276ID
+                        objHeader.ClientID = Convert.ToString(objRequest._ClientId)
+                        objHeader.PatientID = objRequest._PatientID
+                        objHeader.ClaimNumber = Convert.ToString(objRequest._ClaimNumber)
                         objDBHelper.Insert277Response(objHeader)
                         ' The header is cleared after saving, so a later transaction set in
                         ' the same response cannot be saved.
@@ -732,7 +732,7 @@ Public Class Check276
         Catch ex As Exception
             ' Details saved at an earlier SE stay in the database even though the request is
             ' flagged as an error.
-            lstClaimStatus._IsError = True
+            objRequest._IsError = True
         End Try
     End Sub
 

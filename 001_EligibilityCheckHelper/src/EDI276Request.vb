@@ -30,13 +30,13 @@ Public Class EDI276Request
         Dim dsDeonClaimStatus As DataSet = Nothing
         Dim Response276 As Emdeon276Response
 
-        Dim dF As New EligibilityCheckHelper.DBHelper(strConString)
+        Dim objDBHelper As New EligibilityCheckHelper.DBHelper(strConString)
         Dim lst276Response As New List(Of EligibilityCheckHelper.Emdeon276Response)
         ' One Check276 instance, with the same credentials and message type, is reused for every
         ' claim in the run.
         Dim objCheck276 As New Check276(strConString, EmdeonClaimStatusUserID, EmdeonClaimStatusPassword, EmdeonClaimStatusMessageType)
         Try
-            dsDeonClaimStatus = dF.Get276RequestData()
+            dsDeonClaimStatus = objDBHelper.Get276RequestData()
             If dsDeonClaimStatus IsNot Nothing Then
                 ' Only the first table is read. A missing table or no rows leaves the list empty,
                 ' so nothing is sent.

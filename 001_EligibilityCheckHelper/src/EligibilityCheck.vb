@@ -53,15 +53,15 @@ Public Class EligibilityCheck
 #Region "ChangeHealthCare & Trizetto"
     Public Sub CheckEligibilityProcess(Eligb As Emdoen271Response)
         WriteToFile("In CheckEligibilityProcess() ")
-        Dim String270Response As String = createHealthBenefit(Eligb).ToString
+        Dim str270Request As String = createHealthBenefit(Eligb).ToString
         ' The line breaks added after each terminator are removed again by createStringBuilder,
         ' which trims every segment. The <BR> markers never reach the service. Replacing ^ with &
         ' turns the ISA11 repetition separator into &. Any ^ inside patient or payer data is
         ' changed as well.
-        String270Response = Replace(String270Response, "~", "~" & vbCr)
-        String270Response = Replace(String270Response, "<BR>", "")
-        String270Response = Replace(String270Response, "^", "&")
-        Display271_ChangeHealthCare(String270Response, Eligb)
+        str270Request = Replace(str270Request, "~", "~" & vbCr)
+        str270Request = Replace(str270Request, "<BR>", "")
+        str270Request = Replace(str270Request, "^", "&")
+        Display271_ChangeHealthCare(str270Request, Eligb)
     End Sub
     Private Function createHealthBenefit(Eligb As Emdoen271Response) As StringBuilder
         Dim strBuliderEligibilitcheck As New System.Text.StringBuilder()
@@ -495,10 +495,10 @@ Public Class EligibilityCheck
 
     Public Sub CheckEligibilityProcessTriZetto(Eligb As Emdoen271Response)
         WriteToFile("In CheckEligibilityProcessTriZetto() ")
-        Dim String270Response As String = createHealthBenefit_Trizetto(Eligb).ToString
-        String270Response = Replace(String270Response, "~", "~" & vbCr)
-        String270Response = Replace(String270Response, "<BR>", "")
-        Display271_TriZetto(String270Response, Eligb)
+        Dim str270Request As String = createHealthBenefit_Trizetto(Eligb).ToString
+        str270Request = Replace(str270Request, "~", "~" & vbCr)
+        str270Request = Replace(str270Request, "<BR>", "")
+        Display271_TriZetto(str270Request, Eligb)
     End Sub
     Private Function createHealthBenefit_Trizetto(Eligb As Emdoen271Response) As StringBuilder
         Dim strBuliderEligibilitcheck As New System.Text.StringBuilder()
@@ -779,16 +779,16 @@ Public Class EligibilityCheck
 
     Public Sub CheckEligibilityProcess_RPA(Eligb As Emdoen271Response)
         WriteToFile("In CheckEligibilityProcess_RPA() ")
-        Dim String270Response As String = createHealthBenefit_RPA(Eligb).ToString
-        String270Response = Replace(String270Response, "~", "~" & vbCr)
-        String270Response = Replace(String270Response, "<BR>", "")
-        String270Response = Replace(String270Response, "^", "&")
+        Dim str270Request As String = createHealthBenefit_RPA(Eligb).ToString
+        str270Request = Replace(str270Request, "~", "~" & vbCr)
+        str270Request = Replace(str270Request, "<BR>", "")
+        str270Request = Replace(str270Request, "^", "&")
 
-        Display271_RPA(String270Response, Eligb)
+        Display271_RPA(str270Request, Eligb)
     End Sub
     Private Function createHealthBenefit_RPA(Eligb As Emdoen271Response) As StringBuilder
         Dim _270req As New System.Text.StringBuilder()
-        Dim ClaimNumber As Integer
+        Dim insuranceId As Integer
         Dim policyNumber As String
         Dim newDate As DateTime = DateTime.Now
         ' The "yyyy-MM-dd" format minus its dashes gives CCYYMMDD for GS04 and BHT04. Substring(2)
@@ -796,10 +796,10 @@ Public Class EligibilityCheck
         Dim strDate As String = newDate.ToString("yyyy-MM-dd").Replace("-", "")
         Dim strTime As String = newDate.ToString("hh:mm").Replace(":", "")
         policyNumber = Eligb._policyNumber
-        ClaimNumber = Eligb._insID
+        insuranceId = Eligb._insID
         ' For insurance IDs 170 and 1384, the first three characters of the policy number are
         ' dropped. A policy number shorter than three characters makes Remove throw.
-        If (ClaimNumber = 170 Or ClaimNumber = 1384) Then
+        If (insuranceId = 170 Or insuranceId = 1384) Then
             policyNumber = policyNumber.Remove(0, 3)
         End If
 
@@ -1097,7 +1097,7 @@ Public Class EligibilityCheck
 #End Region
 
     Private Sub Read271(intID As Integer, strUID As String, elgib As Emdoen271Response)
-        Dim IsError As Boolean = False
+        Dim readingOtherPayer As Boolean = False
         ' INS_ID is compared as the string 156 in some tests and converted with CDbl in others.
         ' Both forms need the same value.
         INS_ID = elgib._insID
@@ -1105,15 +1105,15 @@ Public Class EligibilityCheck
         Dim drV As DataRow
         Dim ds As DataSet
         Dim db As New DBHelper(strConString)
-        Dim eligStatus As String = ""
+        Dim str271 As String = ""
 
         Try
             ds = db.Get271("271", intID)
 
             ' If several rows come back, the last row's VC_Name is the one parsed. No rows leaves
-            ' eligStatus empty, and nothing is parsed.
+            ' str271 empty, and nothing is parsed.
             For Each drV In ds.Tables(0).Rows
-                eligStatus = CStr(drV("VC_Name"))
+                str271 = CStr(drV("VC_Name"))
 
             Next
         Catch ex As Exception
@@ -1128,11 +1128,11 @@ Public Class EligibilityCheck
             db._strException = Nothing
         End Try
 
-        If eligStatus <> "" Then
+        If str271 <> "" Then
             ' Segments are split on ~ and elements on *, and every test splits the segment again.
             ' GetValue throws IndexOutOfRangeException for an element past the end of a segment;
             ' the many small Try blocks below exist to catch that.
-            Dim astr() As String = eligStatus.Split("~")
+            Dim astr() As String = str271.Split("~")
             For i As Integer = 0 To astr.Length - 1
                 ' HL01 values 1 to 4 select the payer, receiver, subscriber and dependent levels,
                 ' matching the numbering the request uses. Each HL segment sets exactly one flag
@@ -1455,7 +1455,7 @@ Public Class EligibilityCheck
                 End If
 
 
-                ' Inside Read271, IsError does not mean the parse failed. It switches on the
+                ' Inside Read271, readingOtherPayer does not mean the parse failed. It switches on the
                 ' reading of other-payer REF, DTP and NM1 segments further down. An EB segment
                 ' with EB01 R turns it on, and an EB with EB01 1 whose EB03 contains 30 turns it
                 ' off again. So only segments that come after a restricted benefit and before the
@@ -1473,13 +1473,13 @@ Public Class EligibilityCheck
                         If CDbl(INS_ID) = 156 Then 'TRIZETTO UHC takes outpatient hospital as main diag
                             If astr(i + 1).Split("*").GetValue(0) = "REF" And astr(i + 1).Split("*").GetValue(1) = "18" Then
                                 If astr(i + 2).Split("*").GetValue(0) = "DTP" And astr(i + 2).Split("*").GetValue(1) = "290" Then
-                                    IsError = True
+                                    readingOtherPayer = True
                                 End If
                             End If
 
                         End If
                         If CDbl(INS_ID) <> 156 Then
-                            IsError = True 'all other insurances consider the below entities as not active
+                            readingOtherPayer = True 'all other insurances consider the below entities as not active
                         End If
                     End If
 
@@ -1488,15 +1488,15 @@ Public Class EligibilityCheck
 
                         Try
                             If astr(i).Split("*").GetValue(3).Contains("30") Then
-                                IsError = False
+                                readingOtherPayer = False
                             End If
                         Catch ex As Exception
-                            IsError = True
+                            readingOtherPayer = True
                         End Try
                     End If
                 End If
                 ' The REF*18 and REF*1W branches below run only while other-payer mode is on.
-                If IsError = True Then
+                If readingOtherPayer = True Then
                     If astr(i).Split("*").GetValue(0) = "REF" Then
                         ' REF03 becomes the other insurance name. If the next segment is a DTP, it
                         ' supplies the coverage dates. astr(i + 1) must exist, so a REF*18 as the
@@ -1510,8 +1510,8 @@ Public Class EligibilityCheck
 
 
                             If astr(i + 1).Split("*").GetValue(0) = "DTP" Then
-                                Dim oDate As String = ""
-                                Dim odent As String = ""
+                                Dim otherStartDate As String = ""
+                                Dim otherEndDate As String = ""
                                 ' The DTP qualifier is tested in this order: 292, then 290 (only
                                 ' for insurance ID 156), then 291, then 348 and 349. An RD8 value
                                 ' holds CCYYMMDD-CCYYMMDD and fills both dates. A D8 value fills
@@ -1519,35 +1519,35 @@ Public Class EligibilityCheck
                                 If astr(i + 1).Split("*").GetValue(1) = "292" Then ' start and end date
                                     If astr(i + 1).Split("*").GetValue(2) = "RD8" Then
                                         Try
-                                            oDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
-                                            odent = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
+                                            otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
+                                            otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
 
                                         Catch ex As Exception
-                                            oDate = ""
-                                            odent = ""
+                                            otherStartDate = ""
+                                            otherEndDate = ""
                                         End Try
-                                        If oDate <> "" Then
+                                        If otherStartDate <> "" Then
                                             ' CCYYMMDD becomes MM/DD/CCYY by taking characters
                                             ' 5-6, then the last two, then the first four. A
                                             ' shorter value raises no exception; its pieces just
                                             ' come out short.
-                                            elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                            elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
                                         End If
-                                        If odent <> "" Then
-                                            elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                        If otherEndDate <> "" Then
+                                            elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
                                         End If
 
                                     End If
                                     If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                         Try
-                                            oDate = astr(i + 1).Split("*").GetValue(3)
+                                            otherStartDate = astr(i + 1).Split("*").GetValue(3)
                                         Catch ex As Exception
-                                            oDate = ""
+                                            otherStartDate = ""
 
                                         End Try
-                                        If oDate <> "" Then
-                                            elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                        If otherStartDate <> "" Then
+                                            elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                         End If
 
@@ -1556,30 +1556,30 @@ Public Class EligibilityCheck
                                     If astr(i + 1).Split("*").GetValue(1) = "290" And INS_ID = "156" Then ' PLAN SELECTION TRIZETTO UHC
                                         If astr(i + 1).Split("*").GetValue(2) = "RD8" Then
                                             Try
-                                                oDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
-                                                odent = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
+                                                otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
+                                                otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
                                             Catch ex As Exception
-                                                oDate = ""
-                                                odent = ""
+                                                otherStartDate = ""
+                                                otherEndDate = ""
                                             End Try
-                                            If oDate <> "" Then
-                                                elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                            If otherStartDate <> "" Then
+                                                elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
                                             End If
-                                            If odent <> "" Then
-                                                elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                            If otherEndDate <> "" Then
+                                                elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
                                             End If
 
                                         End If
                                         If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                             Try
-                                                oDate = astr(i + 1).Split("*").GetValue(3)
+                                                otherStartDate = astr(i + 1).Split("*").GetValue(3)
                                             Catch ex As Exception
-                                                oDate = ""
+                                                otherStartDate = ""
 
                                             End Try
-                                            If oDate <> "" Then
-                                                elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                            If otherStartDate <> "" Then
+                                                elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                             End If
 
@@ -1588,30 +1588,30 @@ Public Class EligibilityCheck
                                         If astr(i + 1).Split("*").GetValue(1) = "291" Then
                                             If astr(i + 1).Split("*").GetValue(2) = "RD8" Then
                                                 Try
-                                                    oDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
-                                                    odent = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
+                                                    otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
+                                                    otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
                                                 Catch ex As Exception
-                                                    oDate = ""
-                                                    odent = ""
+                                                    otherStartDate = ""
+                                                    otherEndDate = ""
                                                 End Try
-                                                If oDate <> "" Then
-                                                    elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                                If otherStartDate <> "" Then
+                                                    elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
                                                 End If
-                                                If odent <> "" Then
-                                                    elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                                If otherEndDate <> "" Then
+                                                    elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
                                                 End If
 
                                             End If
                                             If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                                 Try
-                                                    oDate = astr(i + 1).Split("*").GetValue(3).ToString
+                                                    otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString
                                                 Catch ex As Exception
-                                                    oDate = ""
+                                                    otherStartDate = ""
 
                                                 End Try
-                                                If oDate <> "" Then
-                                                    elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                                If otherStartDate <> "" Then
+                                                    elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                                 End If
 
@@ -1625,13 +1625,13 @@ Public Class EligibilityCheck
                                                     If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                                         Try
-                                                            oDate = astr(i + 1).Split("*").GetValue(3).ToString
+                                                            otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString
                                                         Catch ex As Exception
-                                                            oDate = ""
+                                                            otherStartDate = ""
 
                                                         End Try
-                                                        If oDate <> "" Then
-                                                            elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                                        If otherStartDate <> "" Then
+                                                            elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                                         End If
 
@@ -1642,13 +1642,13 @@ Public Class EligibilityCheck
                                                     If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                                         Try
-                                                            odent = astr(i + 1).Split("*").GetValue(3).ToString
+                                                            otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString
                                                         Catch ex As Exception
-                                                            odent = ""
+                                                            otherEndDate = ""
 
                                                         End Try
-                                                        If odent <> "" Then
-                                                            elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                                        If otherEndDate <> "" Then
+                                                            elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
 
                                                         End If
 
@@ -1673,36 +1673,36 @@ Public Class EligibilityCheck
 
 
                             If astr(i + 1).Split("*").GetValue(0) = "DTP" Then
-                                Dim oDate As String = ""
-                                Dim odent As String = ""
+                                Dim otherStartDate As String = ""
+                                Dim otherEndDate As String = ""
                                 If astr(i + 1).Split("*").GetValue(1) = "292" Then ' start and end date
                                     If astr(i + 1).Split("*").GetValue(2) = "RD8" Then
                                         Try
-                                            oDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
-                                            odent = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
+                                            otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
+                                            otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
 
                                         Catch ex As Exception
-                                            oDate = ""
-                                            odent = ""
+                                            otherStartDate = ""
+                                            otherEndDate = ""
                                         End Try
-                                        If oDate <> "" Then
-                                            elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                        If otherStartDate <> "" Then
+                                            elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
                                         End If
-                                        If odent <> "" Then
-                                            elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                        If otherEndDate <> "" Then
+                                            elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
                                         End If
 
                                     End If
                                     If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                         Try
-                                            oDate = astr(i + 1).Split("*").GetValue(3)
+                                            otherStartDate = astr(i + 1).Split("*").GetValue(3)
                                         Catch ex As Exception
-                                            oDate = ""
+                                            otherStartDate = ""
 
                                         End Try
-                                        If oDate <> "" Then
-                                            elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                        If otherStartDate <> "" Then
+                                            elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                         End If
 
@@ -1711,30 +1711,30 @@ Public Class EligibilityCheck
                                     If astr(i + 1).Split("*").GetValue(1) = "290" And INS_ID = "156" Then ' PLAN SELECTION TRIZETTO UHC
                                         If astr(i + 1).Split("*").GetValue(2) = "RD8" Then
                                             Try
-                                                oDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
-                                                odent = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
+                                                otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
+                                                otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
                                             Catch ex As Exception
-                                                oDate = ""
-                                                odent = ""
+                                                otherStartDate = ""
+                                                otherEndDate = ""
                                             End Try
-                                            If oDate <> "" Then
-                                                elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                            If otherStartDate <> "" Then
+                                                elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
                                             End If
-                                            If odent <> "" Then
-                                                elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                            If otherEndDate <> "" Then
+                                                elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
                                             End If
 
                                         End If
                                         If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                             Try
-                                                oDate = astr(i + 1).Split("*").GetValue(3)
+                                                otherStartDate = astr(i + 1).Split("*").GetValue(3)
                                             Catch ex As Exception
-                                                oDate = ""
+                                                otherStartDate = ""
 
                                             End Try
-                                            If oDate <> "" Then
-                                                elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                            If otherStartDate <> "" Then
+                                                elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                             End If
 
@@ -1743,30 +1743,30 @@ Public Class EligibilityCheck
                                         If astr(i + 1).Split("*").GetValue(1) = "291" Then
                                             If astr(i + 1).Split("*").GetValue(2) = "RD8" Then
                                                 Try
-                                                    oDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
-                                                    odent = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
+                                                    otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(0)
+                                                    otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString.Split("-").GetValue(1)
                                                 Catch ex As Exception
-                                                    oDate = ""
-                                                    odent = ""
+                                                    otherStartDate = ""
+                                                    otherEndDate = ""
                                                 End Try
-                                                If oDate <> "" Then
-                                                    elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                                If otherStartDate <> "" Then
+                                                    elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
                                                 End If
-                                                If odent <> "" Then
-                                                    elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                                If otherEndDate <> "" Then
+                                                    elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
                                                 End If
 
                                             End If
                                             If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                                 Try
-                                                    oDate = astr(i + 1).Split("*").GetValue(3).ToString
+                                                    otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString
                                                 Catch ex As Exception
-                                                    oDate = ""
+                                                    otherStartDate = ""
 
                                                 End Try
-                                                If oDate <> "" Then
-                                                    elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                                If otherStartDate <> "" Then
+                                                    elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                                 End If
 
@@ -1778,13 +1778,13 @@ Public Class EligibilityCheck
                                                     If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                                         Try
-                                                            oDate = astr(i + 1).Split("*").GetValue(3).ToString
+                                                            otherStartDate = astr(i + 1).Split("*").GetValue(3).ToString
                                                         Catch ex As Exception
-                                                            oDate = ""
+                                                            otherStartDate = ""
 
                                                         End Try
-                                                        If oDate <> "" Then
-                                                            elgib._otherInsurance_StartDate = Mid(oDate, 5, 2) & "/" & Right(oDate, 2) & "/" & Left(oDate, 4)
+                                                        If otherStartDate <> "" Then
+                                                            elgib._otherInsurance_StartDate = Mid(otherStartDate, 5, 2) & "/" & Right(otherStartDate, 2) & "/" & Left(otherStartDate, 4)
 
                                                         End If
 
@@ -1795,13 +1795,13 @@ Public Class EligibilityCheck
                                                     If astr(i + 1).Split("*").GetValue(2) = "D8" Then
 
                                                         Try
-                                                            odent = astr(i + 1).Split("*").GetValue(3).ToString
+                                                            otherEndDate = astr(i + 1).Split("*").GetValue(3).ToString
                                                         Catch ex As Exception
-                                                            odent = ""
+                                                            otherEndDate = ""
 
                                                         End Try
-                                                        If odent <> "" Then
-                                                            elgib._otherInsurance_EndDate = Mid(odent, 5, 2) & "/" & Right(odent, 2) & "/" & Left(odent, 4)
+                                                        If otherEndDate <> "" Then
+                                                            elgib._otherInsurance_EndDate = Mid(otherEndDate, 5, 2) & "/" & Right(otherEndDate, 2) & "/" & Left(otherEndDate, 4)
 
                                                         End If
 

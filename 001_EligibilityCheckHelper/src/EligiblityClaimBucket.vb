@@ -63,60 +63,60 @@ Public Class EligiblityClaimBucket
             Dim DB As DBHelper = New DBHelper(strConString)
             Dim dstClaimsBacket As New DataSet
             Dim ListClaims As New List(Of Emdoen271Response)
-            Dim c As New EligibilityCheck(strConString, EmdeonEligiblityUserID, EmdeonEligiblityPassword, EmdeonEligiblityMessageType)
+            Dim objEligibilityCheck As New EligibilityCheck(strConString, EmdeonEligiblityUserID, EmdeonEligiblityPassword, EmdeonEligiblityMessageType)
             dstClaimsBacket = DB.geteligibilityBucket(CreateDateFrom, CreatedDateTo, CHouse)
             ' With no table or no rows, nothing is built and nothing is sent.
             If (dstClaimsBacket.Tables.Count > 0 AndAlso dstClaimsBacket.Tables(0).Rows.Count > 0) Then
                 For Each ClaimRows As DataRow In dstClaimsBacket.Tables(0).Rows
-                    Dim obj As New Emdoen271Response
+                    Dim objRequest As New Emdoen271Response
                     ' Both ends come from the single DOS column, so every request covers one date
                     ' of service.
-                    obj._dosFrom = Convert.ToString(ClaimRows("DOS"))
-                    obj._dosTo = Convert.ToString(ClaimRows("DOS"))
+                    objRequest._dosFrom = Convert.ToString(ClaimRows("DOS"))
+                    objRequest._dosTo = Convert.ToString(ClaimRows("DOS"))
                     ' Convert.ToDecimal, ToInt32 and ToBoolean throw on DBNull, while
                     ' Convert.ToString returns an empty string. A null in a numeric or flag column
                     ' therefore stops the run.
-                    obj._patientID = Convert.ToDecimal(ClaimRows("PatientID"))
-                    obj._patientLastName = Convert.ToString(ClaimRows("PLName"))
-                    obj._patientFirstName = Convert.ToString(ClaimRows("PFName"))
-                    obj._dob = Convert.ToString(ClaimRows("PDOB"))
+                    objRequest._patientID = Convert.ToDecimal(ClaimRows("PatientID"))
+                    objRequest._patientLastName = Convert.ToString(ClaimRows("PLName"))
+                    objRequest._patientFirstName = Convert.ToString(ClaimRows("PFName"))
+                    objRequest._dob = Convert.ToString(ClaimRows("PDOB"))
                     ' Values above 2147483647 throw OverflowException. Fractional values are
                     ' rounded with halves going to the even number, so 2.5 becomes 2 and 3.5
                     ' becomes 4.
-                    obj._insID = Convert.ToInt32(ClaimRows("InsID"))
-                    obj._policyNumber = Convert.ToString(ClaimRows("PolicyNumber"))
-                    obj._insName = Convert.ToString(ClaimRows("Insuarance"))
-                    obj._payerID = Convert.ToString(ClaimRows("PayerID"))
+                    objRequest._insID = Convert.ToInt32(ClaimRows("InsID"))
+                    objRequest._policyNumber = Convert.ToString(ClaimRows("PolicyNumber"))
+                    objRequest._insName = Convert.ToString(ClaimRows("Insuarance"))
+                    objRequest._payerID = Convert.ToString(ClaimRows("PayerID"))
                     ' ClientName is always decrypted, but TaxId and NPI only when their flag
                     ' column is true. Either way the object ends up holding plain text.
-                    obj._clientName = Cryptography.Decrypt(Convert.ToString(ClaimRows("ClientName")))
-                    obj._rel = Convert.ToString(ClaimRows("Relation"))
-                    obj._gender = Convert.ToString(ClaimRows("Gender"))
+                    objRequest._clientName = Cryptography.Decrypt(Convert.ToString(ClaimRows("ClientName")))
+                    objRequest._rel = Convert.ToString(ClaimRows("Relation"))
+                    objRequest._gender = Convert.ToString(ClaimRows("Gender"))
                     If (Convert.ToBoolean(ClaimRows("ISTaxIdEnc"))) Then
-                        obj._taxId = Cryptography.Decrypt(Convert.ToString(ClaimRows("TaxId")))
+                        objRequest._taxId = Cryptography.Decrypt(Convert.ToString(ClaimRows("TaxId")))
                     Else
-                        obj._taxId = Convert.ToString(ClaimRows("TaxId"))
+                        objRequest._taxId = Convert.ToString(ClaimRows("TaxId"))
                     End If
                     If (Convert.ToBoolean(ClaimRows("ISNpiEnc"))) Then
-                        obj._npi = Cryptography.Decrypt(Convert.ToString(ClaimRows("NPI")))
+                        objRequest._npi = Cryptography.Decrypt(Convert.ToString(ClaimRows("NPI")))
                     Else
-                        obj._npi = Convert.ToString(ClaimRows("NPI"))
+                        objRequest._npi = Convert.ToString(ClaimRows("NPI"))
                     End If
 
-                    obj._claimNumber = Convert.ToDecimal(ClaimRows("ClaimNumber"))
-                    obj._271Description = ""
-                    obj._clientID = Convert.ToInt32(ClaimRows("ClientID"))
-                    obj._otherInsurance = ""
-                    obj._status = ""
-                    obj._chartNumber = Convert.ToString(ClaimRows("ChartNumber"))
+                    objRequest._claimNumber = Convert.ToDecimal(ClaimRows("ClaimNumber"))
+                    objRequest._271Description = ""
+                    objRequest._clientID = Convert.ToInt32(ClaimRows("ClientID"))
+                    objRequest._otherInsurance = ""
+                    objRequest._status = ""
+                    objRequest._chartNumber = Convert.ToString(ClaimRows("ChartNumber"))
                     ' Every request gets the same inquiry type, which is not read from the row.
-                    obj._eligibilityInquireType = "30"
-                    obj._groupNumber = Convert.ToString(ClaimRows("GroupNumber"))
-                    obj._claimCreatedBy = Convert.ToString(ClaimRows("CreatedBy"))
-                    obj._LoginID = LoginUserID
+                    objRequest._eligibilityInquireType = "30"
+                    objRequest._groupNumber = Convert.ToString(ClaimRows("GroupNumber"))
+                    objRequest._claimCreatedBy = Convert.ToString(ClaimRows("CreatedBy"))
+                    objRequest._LoginID = LoginUserID
                     ' This column, not the CHouse argument, decides which check method runs below.
-                    obj._defaultChouse = Convert.ToString(ClaimRows("DefaultChouse"))
-                    ListClaims.Add(obj)
+                    objRequest._defaultChouse = Convert.ToString(ClaimRows("DefaultChouse"))
+                    ListClaims.Add(objRequest)
                 Next
             End If
             ' Sending starts only after every row has been converted, so one failing row means no
@@ -127,13 +127,13 @@ Public Class EligiblityClaimBucket
                     ' value, including empty, goes to CheckEligibilityProcess.
                     Select Case item._defaultChouse
                         Case "RPA"
-                            c.CheckEligibilityProcess_RPA(item)
+                            objEligibilityCheck.CheckEligibilityProcess_RPA(item)
                             Exit Select
                         Case "Trizetto"
-                            c.CheckEligibilityProcessTriZetto(item)
+                            objEligibilityCheck.CheckEligibilityProcessTriZetto(item)
                             Exit Select
                         Case Else
-                            c.CheckEligibilityProcess(item)
+                            objEligibilityCheck.CheckEligibilityProcess(item)
                             Exit Select
                     End Select
                 Next
@@ -155,52 +155,52 @@ Public Class EligiblityClaimBucket
         Dim DB As DBHelper = New DBHelper(strConString)
         Dim dstClaimsBacket As New DataSet
         Dim ListClaims As New List(Of Emdoen271Response)
-        Dim c As New EligibilityCheck(strConString, EmdeonEligiblityUserID, EmdeonEligiblityPassword, EmdeonEligiblityMessageType)
+        Dim objEligibilityCheck As New EligibilityCheck(strConString, EmdeonEligiblityUserID, EmdeonEligiblityPassword, EmdeonEligiblityMessageType)
         dstClaimsBacket = DB.geteligibilityBucket(CreateDateFrom, CreatedDateTo, "Trizetto")
         If (dstClaimsBacket.Tables.Count > 0 AndAlso dstClaimsBacket.Tables(0).Rows.Count > 0) Then
             For Each ClaimRows As DataRow In dstClaimsBacket.Tables(0).Rows
-                Dim obj As New Emdoen271Response
-                obj._dosFrom = Convert.ToString(ClaimRows("DOS"))
-                obj._dosTo = Convert.ToString(ClaimRows("DOS"))
-                obj._patientID = Convert.ToDecimal(ClaimRows("PatientID"))
-                obj._patientLastName = Convert.ToString(ClaimRows("PLName"))
-                obj._patientFirstName = Convert.ToString(ClaimRows("PFName"))
-                obj._dob = Convert.ToString(ClaimRows("PDOB"))
-                obj._insID = Convert.ToInt32(ClaimRows("InsID"))
-                obj._policyNumber = Convert.ToString(ClaimRows("PolicyNumber"))
-                obj._insName = Convert.ToString(ClaimRows("Insuarance"))
-                obj._payerID = Convert.ToString(ClaimRows("PayerID"))
-                obj._clientName = Cryptography.Decrypt(Convert.ToString(ClaimRows("ClientName")))
-                obj._rel = Convert.ToString(ClaimRows("Relation"))
-                obj._gender = Convert.ToString(ClaimRows("Gender"))
+                Dim objRequest As New Emdoen271Response
+                objRequest._dosFrom = Convert.ToString(ClaimRows("DOS"))
+                objRequest._dosTo = Convert.ToString(ClaimRows("DOS"))
+                objRequest._patientID = Convert.ToDecimal(ClaimRows("PatientID"))
+                objRequest._patientLastName = Convert.ToString(ClaimRows("PLName"))
+                objRequest._patientFirstName = Convert.ToString(ClaimRows("PFName"))
+                objRequest._dob = Convert.ToString(ClaimRows("PDOB"))
+                objRequest._insID = Convert.ToInt32(ClaimRows("InsID"))
+                objRequest._policyNumber = Convert.ToString(ClaimRows("PolicyNumber"))
+                objRequest._insName = Convert.ToString(ClaimRows("Insuarance"))
+                objRequest._payerID = Convert.ToString(ClaimRows("PayerID"))
+                objRequest._clientName = Cryptography.Decrypt(Convert.ToString(ClaimRows("ClientName")))
+                objRequest._rel = Convert.ToString(ClaimRows("Relation"))
+                objRequest._gender = Convert.ToString(ClaimRows("Gender"))
                 If (Convert.ToBoolean(ClaimRows("ISTaxIdEnc"))) Then
-                    obj._taxId = Cryptography.Decrypt(Convert.ToString(ClaimRows("TaxId")))
+                    objRequest._taxId = Cryptography.Decrypt(Convert.ToString(ClaimRows("TaxId")))
                 Else
-                    obj._taxId = Convert.ToString(ClaimRows("TaxId"))
+                    objRequest._taxId = Convert.ToString(ClaimRows("TaxId"))
                 End If
 
                 If (Convert.ToBoolean(ClaimRows("ISNpiEnc"))) Then
-                    obj._npi = Cryptography.Decrypt(Convert.ToString(ClaimRows("NPI")))
+                    objRequest._npi = Cryptography.Decrypt(Convert.ToString(ClaimRows("NPI")))
                 Else
-                    obj._npi = Convert.ToString(ClaimRows("NPI"))
+                    objRequest._npi = Convert.ToString(ClaimRows("NPI"))
                 End If
-                obj._claimNumber = Convert.ToDecimal(ClaimRows("ClaimNumber"))
-                obj._271Description = ""
-                obj._clientID = Convert.ToInt32(ClaimRows("ClientID"))
-                obj._otherInsurance = ""
-                obj._status = ""
-                obj._chartNumber = Convert.ToString(ClaimRows("ChartNumber"))
-                obj._eligibilityInquireType = "30"
-                obj._groupNumber = Convert.ToString(ClaimRows("GroupNumber"))
-                obj._claimCreatedBy = Convert.ToString(ClaimRows("CreatedBy"))
-                obj._LoginID = LoginUserID
-                obj._defaultChouse = Convert.ToString(ClaimRows("DefaultChouse"))
-                ListClaims.Add(obj)
+                objRequest._claimNumber = Convert.ToDecimal(ClaimRows("ClaimNumber"))
+                objRequest._271Description = ""
+                objRequest._clientID = Convert.ToInt32(ClaimRows("ClientID"))
+                objRequest._otherInsurance = ""
+                objRequest._status = ""
+                objRequest._chartNumber = Convert.ToString(ClaimRows("ChartNumber"))
+                objRequest._eligibilityInquireType = "30"
+                objRequest._groupNumber = Convert.ToString(ClaimRows("GroupNumber"))
+                objRequest._claimCreatedBy = Convert.ToString(ClaimRows("CreatedBy"))
+                objRequest._LoginID = LoginUserID
+                objRequest._defaultChouse = Convert.ToString(ClaimRows("DefaultChouse"))
+                ListClaims.Add(objRequest)
             Next
         End If
         ' An empty list makes this loop run zero times.
         For Each item As Emdoen271Response In ListClaims
-            c.CheckEligibilityProcessTriZetto(item)
+            objEligibilityCheck.CheckEligibilityProcessTriZetto(item)
         Next
 
     End Sub

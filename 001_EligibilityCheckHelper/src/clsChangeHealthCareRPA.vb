@@ -12,15 +12,15 @@ Public Class clsChangeHealthCareRPA
     Public Function Execute(ByVal str270 As String) As ReturnStatus
         Dim soapResult As String = ""
         Dim strError As String = ""
-        Dim soapStr271 As String = ""
+        Dim soapRequestXml As String = ""
         Try
             Dim request As HttpWebRequest = CreateWebRequest()
 
             Dim soapEnvelopeXml As XmlDocument = New XmlDocument()
 
             str270 = str270.Replace("&", "^")
-            soapStr271 = GetSoapXml(str270)
-            soapEnvelopeXml.LoadXml(soapStr271)
+            soapRequestXml = GetSoapXml(str270)
+            soapEnvelopeXml.LoadXml(soapRequestXml)
 
             Using requestStream As Stream = request.GetRequestStream()
                 soapEnvelopeXml.Save(requestStream)
@@ -36,7 +36,7 @@ Public Class clsChangeHealthCareRPA
             xDoc.LoadXml(soapResult)
             Dim xNodes As XmlNodeList = xDoc.GetElementsByTagName("ErrorCode")
 
-            strError = InlineAssignHelper(soapResult, xNodes(0).InnerXml.ToString)
+            strError = xNodes(0).InnerXml
 
             If strError = "Success" Then
                 Dim xNodes1 = xDoc.GetElementsByTagName("Payload")
@@ -134,11 +134,6 @@ Public Class clsChangeHealthCareRPA
 
     Public Overloads Function RealTimeTransaction(ByVal request As RealTimeTransaction) As RealTimeTransactionResponse
         Return RealTimeTransaction1(request)
-    End Function
-
-    Private Shared Function InlineAssignHelper(Of T)(ByRef target As T, ByVal value As T) As T
-        target = value
-        Return value
     End Function
 
     Public Overloads Function RealTimeTransaction1(ByVal request As RealTimeTransaction) As RealTimeTransactionResponse

@@ -59,12 +59,12 @@ Public Class frmClaimRequest
             System.Net.ServicePointManager.Expect100Continue = True
             System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Ssl3 Or System.Net.SecurityProtocolType.Tls Or System.Net.SecurityProtocolType.Tls11 Or System.Net.SecurityProtocolType.Tls12
             Dim resp As New com.changehealthcare.its.ITSReturn
-            Dim w1 As New com.changehealthcare.its.ITSWS
+            Dim objITSWS As New com.changehealthcare.its.ITSWS
 
             Dim strResponse As String = ""
 
-            w1.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSUrl") 'For Emdeon Production
-            resp = w1.GetFile(Constants.EmdeonUserId, Constants.EmdeonPassword, Constants.EDIMessageType)
+            objITSWS.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSUrl") 'For Emdeon Production
+            resp = objITSWS.GetFile(Constants.EmdeonUserId, Constants.EmdeonPassword, Constants.EDIMessageType)
 
             If resp.ErrorCode.ToString = "0" Then
                 strResponse = resp.Response.ToString
@@ -235,14 +235,14 @@ Public Class frmClaimRequest
     Protected Sub btnReadERAFORIT_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnReadERAFORIT.Click
         Dim sb As New System.Text.StringBuilder()
         Dim iErr As Integer = 0, iSuccess As Integer = 0, strMsg As String, strExceptionMsg As String
-        Dim lstSegError As List(Of BO.ClaimInfo), obj837Request As BL.Claim837Request, objERA As BL.ERAReader
+        Dim lstUnreadERA As List(Of BO.ClaimInfo), obj837Request As BL.Claim837Request, objERA As BL.ERAReader
 
         LogAuditTrail("Update ERA", Date.Now.ToString())
-        lstSegError = New List(Of BO.ClaimInfo)
+        lstUnreadERA = New List(Of BO.ClaimInfo)
         obj837Request = New BL.Claim837Request()
         objERA = New BL.ERAReader()
-        lstSegError = obj837Request.GetEDISegregatedResponse("835", "ERA")
-        For Each objClaimInfo As BO.ClaimInfo In lstSegError
+        lstUnreadERA = obj837Request.GetEDISegregatedResponse("835", "ERA")
+        For Each objClaimInfo As BO.ClaimInfo In lstUnreadERA
             objERA.Errormsg = ""
             Try
                 objERA.SaveRemittanceAdviceDetails(objClaimInfo.Response_Text, Convert.ToDecimal(objClaimInfo.N_Seg_Id), objClaimInfo.CHouse, SessionManager.LoginID.ToString())
@@ -809,9 +809,9 @@ Public Class frmClaimRequest
             System.Net.ServicePointManager.Expect100Continue = True
             System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Ssl3 Or System.Net.SecurityProtocolType.Tls Or System.Net.SecurityProtocolType.Tls11 Or System.Net.SecurityProtocolType.Tls12
             Dim resp As New com.changehealthcare.its.ITSReturn
-            Dim w1 As New com.changehealthcare.its.ITSWS
-            w1.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSUrl") 'For Emdeon Production
-            resp = w1.GetFile(Constants.EmdeonUserId, Constants.EmdeonPassword, Constants.EDIERAMessageType)
+            Dim objITSWS As New com.changehealthcare.its.ITSWS
+            objITSWS.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSUrl") 'For Emdeon Production
+            resp = objITSWS.GetFile(Constants.EmdeonUserId, Constants.EmdeonPassword, Constants.EDIERAMessageType)
 
             LogToDB(strConString, MessageType.Warning, "In btnERA_Click()", SourceType.EMDEON_835, SessionManager.LoginID, Date.Now, True)
 
@@ -875,7 +875,7 @@ Public Class frmClaimRequest
         Dim objAdmin As Admin = New Admin(strConString)
         Dim strRemarks As String = ""
         strRemarks = "EmdeonMailBox" & status & "on " & DateUpdated & " by " & SessionManager.LoginID
-        objAdmin.InsertAuditTrail(SessionManager.LoginID, strRemarks, Request.ServerVariables("REMOTE_ADDR"), 9)
+        objAdmin.InsertAuditTrail(SessionManager.LoginID, strRemarks, Request.ServerVariables("REMOTE_ADDR"), ConstantsEnums.AuditType.READMAILBOX)
     End Sub
 
     Function CHECKNULL(ByVal arrMessage As String, splitter As Char, Index As Integer) As String
@@ -905,19 +905,19 @@ Public Class frmClaimRequest
         Dim objClaimCollect As BO.ClaimCollection = New BO.ClaimCollection()
         Try
             objClaimCollect = BL.Claim.GetClaimCollection(dtCurrent, tbPatientId.Text, Not chkIsIxtavioClaim.Checked, CDec(ddlClient.SelectedValue))
-            Dim str837Response As String = BL.Claim837Request.Get837RequestStringTest(objClaimCollect, claimInfo, lstClaimInfo, lstError)
-            tbRequest.Text = str837Response
+            Dim str837Request As String = BL.Claim837Request.Get837RequestStringTest(objClaimCollect, claimInfo, lstClaimInfo, lstError)
+            tbRequest.Text = str837Request
             If lstError.Count = 0 Then
                 If (chkITSRequest.Checked = True) Then
                     claimInfo.SubmittedBy = SessionManager.LoginID
                     Try
                         Dim strResponse As String = ""
                         Dim resp As New com.changehealthcare.its.ITSReturn
-                        Dim w1 As New com.changehealthcare.its.ITSWS
-                        w1.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSCertUrl")
+                        Dim objITSWS As New com.changehealthcare.its.ITSWS
+                        objITSWS.Url = ConfigurationManager.AppSettings("ChangeHealthCareITSCertUrl")
                         Dim strB64str As String = ""
-                        ClaimUtil.GetEncodedFileContent(str837Response, "TEST", strB64str)
-                        resp = w1.PutFile(ConfigurationManager.AppSettings("ChangeHealthCareITSCertUserId"), ConfigurationManager.AppSettings("ChangeHealthCareITSCertPassword"), "MCT", strB64str)
+                        ClaimUtil.GetEncodedFileContent(str837Request, "TEST", strB64str)
+                        resp = objITSWS.PutFile(ConfigurationManager.AppSettings("ChangeHealthCareITSCertUserId"), ConfigurationManager.AppSettings("ChangeHealthCareITSCertPassword"), "MCT", strB64str)
 
                         If resp.ErrorCode.ToString = "0" Then
                             strResponse = resp.Response.ToString
@@ -931,7 +931,7 @@ Public Class frmClaimRequest
                             claimInfo.IsError = True
                         End If
                         tbResponse.Text = strResponse
-                        ClaimUtil.WriteToFile(str837Response, False, False)
+                        ClaimUtil.WriteToFile(str837Request, False, False)
                         ClaimUtil.WriteToFile(strResponse, False, False)
                     Catch ex As Exception
                         claimInfo.Emdeon_Tracking_Num = ""
@@ -1413,12 +1413,12 @@ Public Class frmClaimRequest
 #End Region
     Private Sub btnReadERA_Click(sender As Object, e As EventArgs) Handles btnReadERA.Click
         LogAuditTrail("Update ERA", Date.Now.ToString())
-        Dim lstSegError As List(Of BO.ClaimInfo), obj837Request As BL.Claim837Request, objERA As BL.ERAReader
-        lstSegError = New List(Of BO.ClaimInfo)
+        Dim lstUnreadERA As List(Of BO.ClaimInfo), obj837Request As BL.Claim837Request, objERA As BL.ERAReader
+        lstUnreadERA = New List(Of BO.ClaimInfo)
         obj837Request = New BL.Claim837Request()
         objERA = New BL.ERAReader()
-        lstSegError = obj837Request.GetEDISegregatedResponse("835", "ERA")
-        For Each objClaimInfo As BO.ClaimInfo In lstSegError
+        lstUnreadERA = obj837Request.GetEDISegregatedResponse("835", "ERA")
+        For Each objClaimInfo As BO.ClaimInfo In lstUnreadERA
             objERA.SaveRemittanceAdviceDetails(objClaimInfo.Response_Text, Convert.ToDecimal(objClaimInfo.N_Seg_Id), objClaimInfo.CHouse, SessionManager.LoginID.ToString())
         Next objClaimInfo
     End Sub
@@ -1613,30 +1613,30 @@ Public Class frmClaimRequest
                     claimInfo_277CA_RPT53 = New BO.ClaimInfo()
                     claimInfo_277CA_RPT53 = objC837Request.GetEDIRPT53277CAResponse(objClaimInfo.N_837RequestId, claimInfo.N_837_Claim_Id)
                     If Not IsNothing(claimInfo_277CA_RPT53) Then
-                        Dim strTempRes_RPT52() As String
-                        ReDim strTempRes_RPT52(0)
-                        strTempRes_RPT52 = Replace(claimInfo_277CA_RPT53.Response_Text, " ", String.Empty).Split("~")
-                        For iRPT53 = 0 To strTempRes_RPT52.Length - 1
-                            If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "HL" Then
-                                If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "1" Then
+                        Dim strTempRes_RPT53() As String
+                        ReDim strTempRes_RPT53(0)
+                        strTempRes_RPT53 = Replace(claimInfo_277CA_RPT53.Response_Text, " ", String.Empty).Split("~")
+                        For iRPT53 = 0 To strTempRes_RPT53.Length - 1
+                            If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "HL" Then
+                                If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "1" Then
                                     is277CAResponse = True
                                     isRPT53Response = False
                                     isRPT52Response = False
                                     isRPT05Response = False
                                 End If
-                                If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "2" Then
+                                If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "2" Then
                                     isRPT53Response = True
                                     is277CAResponse = False
                                     isRPT52Response = False
                                     isRPT05Response = False
                                 End If
-                                If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "3" Then
+                                If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "3" Then
                                     isRPT05Response = True
                                     isRPT53Response = False
                                     is277CAResponse = False
                                     isRPT52Response = False
                                 End If
-                                If CInt(Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "")) >= 4 Then
+                                If CInt(Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "")) >= 4 Then
                                     isRPT52Response = True
                                     is277CAResponse = False
                                     isRPT53Response = False
@@ -1644,38 +1644,38 @@ Public Class frmClaimRequest
                                 End If
                             End If
                             If isRPT05Response Then
-                                If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "QTY" Then
-                                    If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "QA" Then
-                                        claimInfo_Status.N_277CA_RPT53_Total_Accepted_Quantity = Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, "")
+                                If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "QTY" Then
+                                    If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "QA" Then
+                                        claimInfo_Status.N_277CA_RPT53_Total_Accepted_Quantity = Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, "")
                                     End If
                                 End If
-                                If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "AMT" Then
-                                    If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "YU" Then
-                                        claimInfo_Status.N_277CA_RPT53_Total_Accepted_Amount = Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, "")
+                                If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "AMT" Then
+                                    If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "YU" Then
+                                        claimInfo_Status.N_277CA_RPT53_Total_Accepted_Amount = Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, "")
                                     End If
                                 End If
                             End If
                             If isRPT52Response Then
-                                If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "STC" Then
-                                    claimInfo_Status.Payer_Status_Category_Code = Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "").Split(":").GetValue(0)
-                                    If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(3).ToString().Trim(), vbCrLf, "") = "WQ" Then
+                                If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "STC" Then
+                                    claimInfo_Status.Payer_Status_Category_Code = Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "").Split(":").GetValue(0)
+                                    If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(3).ToString().Trim(), vbCrLf, "") = "WQ" Then
                                         claimInfo_Status.s277CA_RPT53_Claim_Status = "WQ"
                                         claimInfo_Status.B_277RPT53_ClaimStatus = True
                                         claimInfo_Status.EmdeonClaimStatus = ConstantsEnums.Emdeon_ClaimStatus.RPT53_Accepted
                                         objC837Request.UpdateStatus(claimInfo_Status.Claim_Ixtavio_Id, ConstantsEnums.ClaimStatus.Payer_Accepted, claimInfo.ClientId)
-                                    ElseIf Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(3).ToString().Trim(), vbCrLf, "") = "U" Then
+                                    ElseIf Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(3).ToString().Trim(), vbCrLf, "") = "U" Then
                                         claimInfo_Status.s277CA_RPT53_Claim_Status = "U"
                                         claimInfo_Status.B_277RPT53_ClaimStatus = False
                                         claimInfo_Status.EmdeonClaimStatus = ConstantsEnums.Emdeon_ClaimStatus.RPT53_Rejected
-                                        claimInfo_Status.transactionDate = Date.ParseExact(Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, ""), "yyyyMMdd", System.Globalization.CultureInfo.CurrentCulture)
+                                        claimInfo_Status.transactionDate = Date.ParseExact(Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, ""), "yyyyMMdd", System.Globalization.CultureInfo.CurrentCulture)
 
                                         objC837Request.UpdateStatus(claimInfo_Status.Claim_Ixtavio_Id, ConstantsEnums.ClaimStatus.Claim_Rejected, claimInfo.ClientId)
                                     End If
                                     objC837Request.UpdateClaimStatus(claimInfo_Status)
                                 End If
-                                If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "REF" Then
-                                    If Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "1K" Then
-                                        claimInfo_Status.Payer_Trace_No = Replace(strTempRes_RPT52(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, "")
+                                If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(0).ToString().Trim(), vbCrLf, "") = "REF" Then
+                                    If Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(1).ToString().Trim(), vbCrLf, "") = "1K" Then
+                                        claimInfo_Status.Payer_Trace_No = Replace(strTempRes_RPT53(iRPT53).Split("*").GetValue(2).ToString().Trim(), vbCrLf, "")
                                         objC837Request.UpdateClaimStatus(claimInfo_Status)
                                     End If
                                 End If
