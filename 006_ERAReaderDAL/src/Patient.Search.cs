@@ -23,7 +23,7 @@ namespace ERAReader.DAL
             int search_type = Convert.ToInt32(type);
             switch (search_type)
             {
-                case 1:   /// by Name
+                case (int)BO.Common.ConstantsEnums.FilterCriteria.LAST_FIRST_NAME:   /// by Name
                     // "Smith Jo" searches last name "Smith" and first name "Jo". Parts after the
                     // second are ignored. Two consecutive spaces produce an empty part, and
                     // StartsWith with an empty string matches every row.
@@ -46,7 +46,7 @@ namespace ERAReader.DAL
                     }
                     
                     break;
-                case 2:   /// by First Name
+                case (int)BO.Common.ConstantsEnums.FilterCriteria.FIRST_LAST_NAME:   /// by First Name
                     // This is the name search with the order reversed, so "Jo Smith" matches first
                     // name "Jo" and last name "Smith".
                     temp = term.Split(' ');
@@ -67,7 +67,7 @@ namespace ERAReader.DAL
                     }
                     break;
 
-                case 3:   /// by DOB
+                case (int)BO.Common.ConstantsEnums.FilterCriteria.DOB:   /// by DOB
                     try
                     {
                         // "3" or "3/" selects by month only, "3/14" or "3/14/" by month and day,
@@ -118,7 +118,7 @@ namespace ERAReader.DAL
         
 
                     break;
-                case 4:   /// by Telephone
+                case (int)BO.Common.ConstantsEnums.FilterCriteria.PHONE:   /// by Telephone
 
                   // The term is a prefix match on the stored phone text, so it must use the same
                   // formatting as the stored value.
@@ -129,7 +129,7 @@ namespace ERAReader.DAL
                 
     
                     break;
-                case 5:  /// by email
+                case (int)BO.Common.ConstantsEnums.FilterCriteria.EMAIL:  /// by email
 
                     // Like the phone search, this matches on a prefix, capped at ten rows and
                     // unordered.

@@ -137,7 +137,7 @@ namespace ERAReader.DAL
                 }
                 catch
                 {
-                    iChartNumberType = 1; //Month and date will be consider for Chart Number
+                    iChartNumberType = (int)BO.Common.ConstantsEnums.CHARTNUMBERTYPE.LAST_FIRST_NUMBER;
                 }
             }
             else
@@ -151,7 +151,7 @@ namespace ERAReader.DAL
                     iChartNumberType = _tblInClient.N_ChartNumber_Type;
                 }
                 else
-                    iChartNumberType = 1; //Month and date will be consider for Chart Number
+                    iChartNumberType = (int)BO.Common.ConstantsEnums.CHARTNUMBERTYPE.LAST_FIRST_NUMBER;
             }
             return iChartNumberType;
         }
@@ -165,7 +165,7 @@ namespace ERAReader.DAL
         /// <returns>Auto Generate Chart Number</returns>
         public string AutoGenerateChartNumber(string pPatientFirstName, string pPatientLastName, string pClientCode = "")
         {
-            int? iChartNumberType = 1; //Month and date will be consider for Chart Number
+            int? iChartNumberType = (int)BO.Common.ConstantsEnums.CHARTNUMBERTYPE.LAST_FIRST_NUMBER;
             string sDefaultChartNumber = "1000";
             string sChartNumber = string.Empty;
             decimal iClientId = 0;
@@ -186,7 +186,7 @@ namespace ERAReader.DAL
                 }
                 catch
                 {
-                    iChartNumberType = 1; //Month and date will be consider for Chart Number
+                    iChartNumberType = (int)BO.Common.ConstantsEnums.CHARTNUMBERTYPE.LAST_FIRST_NUMBER;
                 }
             }
             else
@@ -206,7 +206,7 @@ namespace ERAReader.DAL
             // including null, uses the name-based default.
             switch (iChartNumberType)
             {
-                case 2:
+                case (int)BO.Common.ConstantsEnums.CHARTNUMBERTYPE.CLIENT_NUMBER:
                     #region Chart Number Type : Incremental
                     // The next number is the starting number plus the client's current patient
                     // count. For example, with start 1000 and 25 patients, client code "X" gives
@@ -224,7 +224,7 @@ namespace ERAReader.DAL
                     else
                         return pClientCode + sDefaultChartNumber;
                 #endregion
-                case 3:
+                case (int)BO.Common.ConstantsEnums.CHARTNUMBERTYPE.NUMBER:
                     #region Chart Number Type: Client ID With Alphanumeric Number
                     long iNumber = 0;
                     try
