@@ -56,33 +56,26 @@ namespace ERAReader.DAL
             sqlCmd.Connection = sqlCon;
             DataTable dtResponse = new DataTable();
 
-            try
-            {
-                // Fill opens and closes the connection itself, so no explicit Open is needed here.
-                SqlDataAdapter sda = new SqlDataAdapter(sqlCmd);
-                sda.Fill(dtResponse);
-                // Direct casts throw on DBNull. One row with a null column drops the whole result
-                // and the error reaches the caller.
-                lstResponses = (from r in dtResponse.AsEnumerable()
-                                select new ClaimInfo()
-                                               {
-                                                   // Column names must match what the procedure
-                                                   // returns. A renamed column throws here and the
-                                                   // error reaches the caller.
-                                                   N_GetFile_Response_Id = (decimal)r["N_Response_Id"],
-                                                   Emdeon_Response = (string)r["VC_Emdeon_Response"],
-                                                   File_Name = (string)r["VC_File_Name"],
-                                                   Received_On = (DateTime)r["SDT_Received_On"],
-                                                   ReceivedBy = (string)r["VC_ReceivedBy"],
-                                                   Response_Read_Status = (bool)r["B_Read_Status"]
+            // Fill opens and closes the connection itself, so no explicit Open is needed here.
+            SqlDataAdapter sda = new SqlDataAdapter(sqlCmd);
+            sda.Fill(dtResponse);
+            // Direct casts throw on DBNull. One row with a null column drops the whole result
+            // and the error reaches the caller.
+            lstResponses = (from r in dtResponse.AsEnumerable()
+                            select new ClaimInfo()
+                                           {
+                                               // Column names must match what the procedure
+                                               // returns. A renamed column throws here and the
+                                               // error reaches the caller.
+                                               N_GetFile_Response_Id = (decimal)r["N_Response_Id"],
+                                               Emdeon_Response = (string)r["VC_Emdeon_Response"],
+                                               File_Name = (string)r["VC_File_Name"],
+                                               Received_On = (DateTime)r["SDT_Received_On"],
+                                               ReceivedBy = (string)r["VC_ReceivedBy"],
+                                               Response_Read_Status = (bool)r["B_Read_Status"]
 
-                                               }).ToList<ClaimInfo>();
-                return lstResponses;
-           }
-            catch
-            {
-                throw;
-            }
+                                           }).ToList<ClaimInfo>();
+            return lstResponses;
            
         }
         public IList<ClaimInfo> GetPendingEmdeonNonERAResponseFiles()
@@ -96,27 +89,20 @@ namespace ERAReader.DAL
             sqlCmd.Connection = sqlCon;
             DataTable dtResponse = new DataTable();
 
-            try
-            {
-                SqlDataAdapter sda = new SqlDataAdapter(sqlCmd);
-                sda.Fill(dtResponse);
-                lstResponses = (from r in dtResponse.AsEnumerable()
-                                select new ClaimInfo()
-                                {
-                                    N_GetFile_Response_Id = (decimal)r["N_Response_Id"],
-                                    Emdeon_Response = (string)r["VC_Emdeon_Response"],
-                                    File_Name = (string)r["VC_File_Name"],
-                                    Received_On = (DateTime)r["SDT_Received_On"],
-                                    ReceivedBy = (string)r["VC_ReceivedBy"],
-                                    Response_Read_Status = (bool)r["B_Read_Status"]
+            SqlDataAdapter sda = new SqlDataAdapter(sqlCmd);
+            sda.Fill(dtResponse);
+            lstResponses = (from r in dtResponse.AsEnumerable()
+                            select new ClaimInfo()
+                            {
+                                N_GetFile_Response_Id = (decimal)r["N_Response_Id"],
+                                Emdeon_Response = (string)r["VC_Emdeon_Response"],
+                                File_Name = (string)r["VC_File_Name"],
+                                Received_On = (DateTime)r["SDT_Received_On"],
+                                ReceivedBy = (string)r["VC_ReceivedBy"],
+                                Response_Read_Status = (bool)r["B_Read_Status"]
 
-                                }).ToList<ClaimInfo>();
-                return lstResponses;
-            }
-            catch
-            {
-                throw;
-            }
+                            }).ToList<ClaimInfo>();
+            return lstResponses;
 
         }
         public List<ClaimInfo> GetPendingERAFiles()
@@ -129,27 +115,20 @@ namespace ERAReader.DAL
             sqlCmd.Parameters.Add("@Type", SqlDbType.VarChar).Value = "ERA";
             sqlCmd.Connection = sqlCon;
             DataTable dtResponse = new DataTable();
-            try
-            {
-                SqlDataAdapter sda = new SqlDataAdapter(sqlCmd);
-                sda.Fill(dtResponse);
-                lstERAResponses = (from r in dtResponse.AsEnumerable()
-                                select new ClaimInfo()
-                                {
-                                    N_GetFile_Response_Id = (decimal)r["N_Response_Id"],
-                                    Emdeon_Response = (string)r["VC_Emdeon_Response"],
-                                    File_Name = (string)r["VC_File_Name"],
-                                    Received_On = (DateTime)r["SDT_Received_On"],
-                                    ReceivedBy = (string)r["VC_ReceivedBy"],
-                                    Response_Read_Status = (bool)r["B_Read_Status"]
+            SqlDataAdapter sda = new SqlDataAdapter(sqlCmd);
+            sda.Fill(dtResponse);
+            lstERAResponses = (from r in dtResponse.AsEnumerable()
+                            select new ClaimInfo()
+                            {
+                                N_GetFile_Response_Id = (decimal)r["N_Response_Id"],
+                                Emdeon_Response = (string)r["VC_Emdeon_Response"],
+                                File_Name = (string)r["VC_File_Name"],
+                                Received_On = (DateTime)r["SDT_Received_On"],
+                                ReceivedBy = (string)r["VC_ReceivedBy"],
+                                Response_Read_Status = (bool)r["B_Read_Status"]
 
-                                }).ToList<ClaimInfo>();
-                return lstERAResponses;
-            }
-            catch(Exception ex)
-            {
-                throw;
-            }
+                            }).ToList<ClaimInfo>();
+            return lstERAResponses;
             
         }
         /// <summary>
@@ -243,10 +222,6 @@ namespace ERAReader.DAL
 
                 }
             }
-            catch (Exception ex)
-            {
-                throw;
-            }
             finally
             {
                 if (sqlCon != null)
@@ -328,10 +303,6 @@ namespace ERAReader.DAL
                         UpdateResponseAsRead(ct.N_GetFile_Response_Id);
                     
                 }
-            }
-            catch (Exception ex)
-            {
-                throw;
             }
             finally
             {

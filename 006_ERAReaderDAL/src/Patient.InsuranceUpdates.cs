@@ -88,54 +88,45 @@ namespace ERAReader.DAL
 
         public decimal InsertPatientInsuranceInfo(BO.Patient pPatient)
         {
-            try
+            if (pPatient.InsuranceID != null)
             {
-                if (pPatient.InsuranceID != null)
-                {
-                    tbl_Patient_Insurance_Info objtblPatientInsurance = new tbl_Patient_Insurance_Info();
+                tbl_Patient_Insurance_Info objtblPatientInsurance = new tbl_Patient_Insurance_Info();
 
-                    objtblPatientInsurance.N_Dependant_IDF = pPatient.ID;
-                    objtblPatientInsurance.N_Patient_IDF = pPatient.SubscriberID;
+                objtblPatientInsurance.N_Dependant_IDF = pPatient.ID;
+                objtblPatientInsurance.N_Patient_IDF = pPatient.SubscriberID;
 
-                    objtblPatientInsurance.N_Insurance_IDF = pPatient.InsuranceID.Value;
+                objtblPatientInsurance.N_Insurance_IDF = pPatient.InsuranceID.Value;
 
 
-                    objtblPatientInsurance.VC_DependantRelationship = pPatient.SubscriberRelationship;
-                    // The type is always stored as "Primary", whatever InsuranceType the caller
-                    // passed.
-                    objtblPatientInsurance.VC_Insurance_Type = "Primary";
+                objtblPatientInsurance.VC_DependantRelationship = pPatient.SubscriberRelationship;
+                // The type is always stored as "Primary", whatever InsuranceType the caller
+                // passed.
+                objtblPatientInsurance.VC_Insurance_Type = "Primary";
 
-                    objtblPatientInsurance.VC_Policy_Num = pPatient.PolicyNum;
-                    objtblPatientInsurance.VC_Sub_Chart_Number = pPatient.SubScriberChartNumber;
+                objtblPatientInsurance.VC_Policy_Num = pPatient.PolicyNum;
+                objtblPatientInsurance.VC_Sub_Chart_Number = pPatient.SubScriberChartNumber;
 
-                    objtblPatientInsurance.VC_PatientName = pPatient.SubscriberName;
+                objtblPatientInsurance.VC_PatientName = pPatient.SubscriberName;
 
-                    objtblPatientInsurance.SDT_Effective_Date = pPatient.EffectiveDate;
-                    objtblPatientInsurance.SDT_Termination_Date = pPatient.TerminationDate;
+                objtblPatientInsurance.SDT_Effective_Date = pPatient.EffectiveDate;
+                objtblPatientInsurance.SDT_Termination_Date = pPatient.TerminationDate;
 
-                    objtblPatientInsurance.SDT_Modified_ON = DateTime.Today;
-                    objtblPatientInsurance.N_Case_Num = 0;
+                objtblPatientInsurance.SDT_Modified_ON = DateTime.Today;
+                objtblPatientInsurance.N_Case_Num = 0;
 
-                    objtblPatientInsurance.VC_ModifiedBy_Id = pPatient.ModifiedByID;
-
-
-                    _dataContext.tbl_Patient_Insurance_Infos.InsertOnSubmit(objtblPatientInsurance);
-                    _dataContext.SubmitChanges();
+                objtblPatientInsurance.VC_ModifiedBy_Id = pPatient.ModifiedByID;
 
 
-                    // N_INS_ID is read after SubmitChanges, so it holds the key the database
-                    // assigned to the new row.
-                    return objtblPatientInsurance.N_INS_ID;
-                }
+                _dataContext.tbl_Patient_Insurance_Infos.InsertOnSubmit(objtblPatientInsurance);
+                _dataContext.SubmitChanges();
 
-                return 0;
+
+                // N_INS_ID is read after SubmitChanges, so it holds the key the database
+                // assigned to the new row.
+                return objtblPatientInsurance.N_INS_ID;
             }
-            catch (Exception)
-            {
-                // Every exception, including a failed SubmitChanges, is passed on to the caller
-                // rather than reported as 0, the value for "no insurance ID supplied".
-                throw;
-            }
+
+            return 0;
         }
 
         public void UpdateRelationShipInInsurance(BO.Patient pPatient)
