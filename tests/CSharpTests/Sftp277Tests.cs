@@ -16,7 +16,7 @@ namespace ERAReader.Tests
         static readonly Random Rnd = new Random();
         static readonly string Local = Path.GetFullPath("run/tests/277") + "/";
 
-        static string Unique() { return DateTime.Now.ToString("HHmmss") + Rnd.Next(1000, 10000); }
+        static string Unique() { return Rnd.Next(1000, 10000) + DateTime.Now.ToString("HHmmss"); }
 
         // The rows as text, their values joined by "|".
         static List<string> Rows(string text, params object[] values) =>
