@@ -29,9 +29,10 @@ Public Class Check276
         ' sent text.
         strRequest = Replace(strRequest, "~", "~" & vbCr)
         strRequest = Replace(strRequest, "<BR>", "")
-        ' Every "^" becomes "&". This restores the ampersands that createHealthBenefit turned
-        ' into "^" in names, and it also turns the ISA repetition separator "^" into "&".
-        strRequest = Replace(strRequest, "^", "&")
+        ' Every "^" after the ISA segment becomes "&". This restores the ampersands that
+        ' createHealthBenefit turned into "^" in names, and the ISA repetition separator stays "^".
+        Dim intIsaEnd As Integer = strRequest.IndexOf("~"c)
+        strRequest = strRequest.Substring(0, intIsaEnd + 1) & Replace(strRequest.Substring(intIsaEnd + 1), "^", "&")
         Display271(strRequest, objEDI276Request)
     End Sub
 
@@ -145,9 +146,9 @@ Public Class Check276
             sb.Append("<BR>")
         Else
             sb.Append("NM1*IL*1*")
-            sb.Append(objEDI276Request._DependentLastName)
+            sb.Append(objEDI276Request._SubScriberLastName)
             sb.Append("*")
-            sb.Append(objEDI276Request._DependentFirstName)
+            sb.Append(objEDI276Request._SubScriberFirstName)
             sb.Append("****")
             sb.Append("MI")
             sb.Append("*")
@@ -175,11 +176,11 @@ Public Class Check276
                 sb.Append("~")
                 sb.Append("<BR>")
             End If
-            ' The QC name is taken from the subscriber fields, not the dependent fields.
+            ' The QC name is taken from the dependent fields.
             sb.Append("NM1*QC*1*")
-            sb.Append(objEDI276Request._SubScriberLastName)
+            sb.Append(objEDI276Request._DependentLastName)
             sb.Append("*")
-            sb.Append(objEDI276Request._SubScriberFirstName)
+            sb.Append(objEDI276Request._DependentFirstName)
             sb.Append("~")
             sb.Append("<BR>")
         End If
@@ -223,11 +224,12 @@ Public Class Check276
         sb.Append("~")
         sb.Append("<BR>")
         ' SE01 counts the segments from ST through SE inclusive. 18 for a dependent and 16 for
-        ' a subscriber, both counting the DMG segment.
+        ' a subscriber, both counting the DMG segment when it is written.
+        Dim intDmgCount As Integer = If(objEDI276Request._DOB <> "" AndAlso IsDate(objEDI276Request._DOB), 1, 0)
         If objEDI276Request._RelationShip <> "S" Then
-            sb.Append("SE*18*0001~")
+            sb.Append("SE*" & (17 + intDmgCount).ToString() & "*0001~")
         Else
-            sb.Append("SE*16*0001~")
+            sb.Append("SE*" & (15 + intDmgCount).ToString() & "*0001~")
         End If
         sb.Append("<BR>")
         sb.Append("GE*1*100000001~")
@@ -256,6 +258,7 @@ Public Class Check276
             strExp = ex.Message & "<BR>"
             strExp = strExp & ex.StackTrace & "<BR>"
             strExp &= "Please report this error to the admin."
+            objEDI276Request._IsError = True
         End Try
     End Sub
 
@@ -290,6 +293,10 @@ Public Class Check276
         Dim strResponse As String = ""
         objReturn = New EligibilityCheckHelper.com.emdeon.its.ITSReturn()
         objRequest = CType(e.UserState, Emdeon276Response)
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            objRequest._IsError = True
+            Exit Sub
+        End If
         objReturn = e.Result
         ' Only on success is _VC277Response set, and insert277Response depends on it.
         If objReturn.ErrorCode.ToString() = "0" Then
@@ -307,7 +314,7 @@ Public Class Check276
                     ' Local: the completions of one run's requests can run at the same time.
                     Dim _obj276 As New ClaimStatus()
                     ' CDec throws on a non-numeric claim number. That lands in the inner
-                    ' Catch, which records strExp and leaves _IsError unchanged.
+                    ' Catch, which records strExp and sets _IsError.
                     _obj276.ClaimNumber = CDec(objRequest._ClaimNumber)
                     _obj276.ClientID = objRequest._ClientId
                     _obj276.VC276Request = objRequest._VC276Request
@@ -329,6 +336,7 @@ Public Class Check276
                     strExp = ex.Message & "<BR>"
                     strExp = strExp & ex.StackTrace & "<BR>"
                     strExp &= "Please report this error to the admin."
+                    objRequest._IsError = True
                     Exit Sub
                 Finally
                     ' After a save attempt strExp is never Nothing. It is "" when no error was
@@ -415,6 +423,8 @@ Public Class Check276
         arrComposite = Nothing
         Try
             For intIndex = 0 To arrSegments.Length - 1
+                ' An empty piece, such as the one after the final "~", holds no segment.
+                If arrSegments(intIndex).Trim() = "" Then Continue For
                 ' The level is chosen by the HL01 ID number, not by the HL03 level code. Only
                 ' IDs 1 to 5 fill header fields. Any other ID turns all five flags off until
                 ' the next HL.
@@ -514,7 +524,7 @@ Public Class Check276
                 ' TRN01 of 1 or 2 starts a new claim. The previous claim and its pending
                 ' service line are first moved into the header, so no claim is lost between
                 ' TRNs.
-                If arrSegments(intIndex).Split("*"c).GetValue(0).ToString().Replace(" ", "") = "TRN" And (arrSegments(intIndex).Split("*"c).GetValue(1).ToString().Replace(" ", "") = "2" Or arrSegments(intIndex).Split("*"c).GetValue(1).ToString().Replace(" ", "") = "1") Then
+                If arrSegments(intIndex).Split("*"c).GetValue(0).ToString().Replace(" ", "") = "TRN" AndAlso (arrSegments(intIndex).Split("*"c).GetValue(1).ToString().Replace(" ", "") = "2" OrElse arrSegments(intIndex).Split("*"c).GetValue(1).ToString().Replace(" ", "") = "1") Then
                     If Not objHeader Is Nothing And Not objClaimDetails Is Nothing Then
                         If objClaimDetails.ClaimCptDetails Is Nothing And Not objCptDetails Is Nothing Then
                             objClaimDetails.ClaimCptDetails = New List(Of EDI277ResposnseCptDetails)
@@ -663,9 +673,13 @@ Public Class Check276
                         End If
                         objCptDetails.LineItemChargeAmount = arrSegments(intIndex).Split("*"c).GetValue(2).ToString().Replace(" ", "")
                         objCptDetails.LineItemPaymentAmount = arrSegments(intIndex).Split("*"c).GetValue(3).ToString().Replace(" ", "")
-                        ' SVC07 is read without a guard, so an SVC with fewer than seven
-                        ' elements stops the parse.
-                        objCptDetails.LineItemunits = arrSegments(intIndex).Split("*"c).GetValue(7).ToString().Replace(" ", "")
+                        ' SVC07 is optional. A short segment leaves the units Nothing instead
+                        ' of stopping the parse.
+                        Try
+                            objCptDetails.LineItemunits = arrSegments(intIndex).Split("*"c).GetValue(7).ToString().Replace(" ", "")
+                        Catch ex As Exception
+                            objCptDetails.LineItemunits = Nothing
+                        End Try
                     End If
 
                     If arrSegments(intIndex).Split("*"c).GetValue(0).ToString().Replace(" ", "") = "STC" And blnServiceLine Then

@@ -57,12 +57,12 @@ Public Class ClaimStatus276Tests
     Public Sub SubmittedClaimsGetTheir277StoredWithClaimAndServiceLines()
         Dim claims = SubmittedClaims()
         Call New EligibilityCheckHelper.EDI276Request(cs, user, pwd, "X12").Get276RequestData()
-        For Each c In {(Row:=claims.Rows(0), Member:="NM1*IL*1*DOE*JOHN****MI*MBR100001~", Category:="A2", Status:="20"),
-                       (Row:=claims.Rows(1), Member:="NM1*IL*1*POE*TIM****MI*MBR100003~", Category:="F2", Status:="109")}
+        For Each c In {(Row:=claims.Rows(0), Member:="NM1*IL*1*DOE*JOHN****MI*MBR100001~", Patient:="HL*4*3*22*0~", Category:="A2", Status:="20"),
+                       (Row:=claims.Rows(1), Member:="NM1*IL*1*POE*MARY****MI*MBR100003~", Patient:="NM1*QC*1*POE*TIM~", Category:="F2", Status:="109")}
             Dim dt = WaitFor(60, 2, Stored, c.Row(0))
             Assert.Equal(2, dt.Rows.Count)
             Dim r = dt.Rows(0), sent = r("VC_276Request").ToString()
-            For Each s In {c.Member, "REF*EJ*" & c.Row(1).ToString() & "~", "AMT*T3*150.00~", "DTP*472*RD8*20240105-20240106~", "NM1*1P*2*SMITH ANNA MD*****XX*1987654321~", "NM1*PR*2*MEDICARE*****PI*12345~"}
+            For Each s In {c.Member, c.Patient, "REF*EJ*" & c.Row(1).ToString() & "~", "AMT*T3*150.00~", "DTP*472*RD8*20240105-20240106~", "NM1*1P*2*SMITH ANNA MD*****XX*1987654321~", "NM1*PR*2*MEDICARE*****PI*12345~"}
                 Assert.Contains(s, sent)
             Next
             Assert.Contains("ST*277*", r("VC_277Response").ToString())
@@ -77,7 +77,8 @@ Public Class ClaimStatus276Tests
 
     ' insert277Response on a 277 of two claims: claim-level STC/REF/DTP come before the first SVC,
     ' line STC and DTP after it; an RD8 line date gives both dates, a D8 one only the first; STC06,
-    ' STC08 and STC09 are the adjudication and remittance dates and the EFT number.
+    ' STC08 and STC09 are the adjudication and remittance dates and the EFT number. The empty piece
+    ' after the final "~" is no error.
     <Fact>
     Public Sub Parse277SplitsClaimAndLineStatusAndDates()
         Dim no = Threading.Interlocked.Increment(seq)
@@ -88,6 +89,7 @@ Public Class ClaimStatus276Tests
                 "REF*EJ*PCN1~DTP*472*RD8*20240105-20240106~SVC*HC:99213:25:59*100*80****1~STC*F2:96*20240201~DTP*472*RD8*20240105-20240106~" &
                 "SVC*HC:85025*50*40****2~STC*F1:65*20240201~DTP*472*D8*20240106~TRN*2*T2~STC*A1:19*20240201~SE*24*0001~GE*1*1~IEA*1*000000001~"}
         Call New EligibilityCheckHelper.Check276(cs, user, pwd, "X12").insert277Response(req)
+        Assert.False(req._IsError)
         Dim dt = Rows("SELECT h.VC_PayerCommunicationQualifier, h.VC_PayerCommunicationNumber, c.VC_ClaimStatusTrackingNumber, c.VC_ClaimStatusCategoryCode, " &
             "c.VC_ClaimStatusCode, c.N_TotalPaymentAmount, c.SDT_AdjudicationFinalizedDate, c.SDT_RemittanceDate, c.VC_EftCheckNumber, c.VC_PayerClaimControlNumber, " &
             "p.VC_ProcedureCode, p.VC_Modifier2, p.N_LineItemunits, p.SDT_DateTo, p.VC_ClaimStatusCategoryCode AS LineCategory, p.VC_ClaimStatusCode AS LineStatus " &
@@ -105,6 +107,7 @@ Public Class ClaimStatus276Tests
     End Sub
 
     ' An ITS answer other than ErrorCode 0 (here a wrong password) stores nothing and flags the request.
+    ' The 276 sent keeps "^" as ISA11, and with no date of birth SE01 counts no DMG segment.
     <Fact>
     Public Sub RefusedInquiryStoresNothing()
         Dim no = Threading.Interlocked.Increment(seq)
@@ -118,6 +121,8 @@ Public Class ClaimStatus276Tests
             Threading.Thread.Sleep(250)
         Next
         Assert.True(req._IsError)
+        Assert.Contains("*^*00501*", req._VC276Request)
+        Assert.Contains("~SE*15*0001~", req._VC276Request)
         Assert.Equal(0, Rows("SELECT N_276RequestID FROM tbl_276_Request WHERE N_ClaimNumber = @p0", no).Rows.Count)
     End Sub
 End Class
