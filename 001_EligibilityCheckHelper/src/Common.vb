@@ -4,8 +4,11 @@ Public Class Common
         'Eligibility Check Service
         Dim path As String = "D:\\wsEligibilityService\\Logs\\ServiceLog.txt"
         Dim writer As StreamWriter = New StreamWriter(path, True)
-        writer.WriteLine(String.Format(text, DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss tt")))
-        writer.Close()
-        writer.Dispose()
+        Try
+            writer.WriteLine(String.Format(text, DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss tt")))
+        Finally
+            writer.Close()
+            writer.Dispose()
+        End Try
     End Sub
 End Class
