@@ -92,7 +92,7 @@ Public Class EDI276Request
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
 
