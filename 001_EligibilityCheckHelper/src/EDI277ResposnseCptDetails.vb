@@ -12,7 +12,7 @@ Public Class EDI277ResposnseCptDetails
     Private _ClaimStatusCode As String
     Private _DateForm As String
     Private _DateTo As String
-    Private _N_277IDF As Decimal
+    Private _N_277IDF As String
     Private _Modifiers As String
     Private _CptStatus As String
     Private _CptStatusDescription As String
