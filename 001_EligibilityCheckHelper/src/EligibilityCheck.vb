@@ -341,17 +341,22 @@ Public Class EligibilityCheck
         Dim ITSreturn As New com.changehealthcare.its.ITSReturn
         Dim strVal As String = ""
         Dim elgib As Emdoen271Response = DirectCast(e.UserState, Emdoen271Response)
-        ' e.Result throws when the call ended with an error or was cancelled, and this line is
-        ' outside any Try.
-        ITSreturn = e.Result
+        ' e.Result throws when the call ended with an error or was cancelled, so it is read only
+        ' when neither happened.
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            IsError = True
+            strVal = "Error in response from emdeon,please wait for some time."
+        Else
+            ITSreturn = e.Result
 
-        Select Case ITSreturn.ErrorCode.ToString
-            Case "0"
-                strVal = base64Decode(ITSreturn.Response.ToString)
-            Case Else
-                IsError = True
-                strVal = ITSreturn.ErrorCode.ToString
-        End Select
+            Select Case ITSreturn.ErrorCode.ToString
+                Case "0"
+                    strVal = base64Decode(ITSreturn.Response.ToString)
+                Case Else
+                    IsError = True
+                    strVal = ITSreturn.ErrorCode.ToString
+            End Select
+        End If
 
         Dim lst271Response As New List(Of Emdoen271Response)
 
@@ -441,15 +446,20 @@ Public Class EligibilityCheck
         Dim ITSreturn As New com.emdeon.its.ITSReturn
         Dim strVal As String = ""
         Dim elgib As Emdoen271Response = DirectCast(e.UserState, Emdoen271Response)
-        ITSreturn = e.Result
+        If e.Error IsNot Nothing OrElse e.Cancelled Then
+            IsError = True
+            strVal = "Error in response from emdeon,please wait for some time."
+        Else
+            ITSreturn = e.Result
 
-        Select Case ITSreturn.ErrorCode.ToString
-            Case "0"
-                strVal = base64Decode(ITSreturn.Response.ToString)
-            Case Else
-                IsError = True
-                strVal = ITSreturn.ErrorCode.ToString
-        End Select
+            Select Case ITSreturn.ErrorCode.ToString
+                Case "0"
+                    strVal = base64Decode(ITSreturn.Response.ToString)
+                Case Else
+                    IsError = True
+                    strVal = ITSreturn.ErrorCode.ToString
+            End Select
+        End If
 
         Dim lst271Response As New List(Of Emdoen271Response)
         If IsError = False Then
@@ -792,9 +802,9 @@ Public Class EligibilityCheck
         Dim policyNumber As String
         Dim newDate As DateTime = DateTime.Now
         ' The "yyyy-MM-dd" format minus its dashes gives CCYYMMDD for GS04 and BHT04. Substring(2)
-        ' cuts that to the six-digit YYMMDD that ISA09 takes. The hh format is a 12-hour clock.
+        ' cuts that to the six-digit YYMMDD that ISA09 takes. The HH format is a 24-hour clock.
         Dim strDate As String = newDate.ToString("yyyy-MM-dd").Replace("-", "")
-        Dim strTime As String = newDate.ToString("hh:mm").Replace(":", "")
+        Dim strTime As String = newDate.ToString("HH:mm").Replace(":", "")
         policyNumber = Eligb._policyNumber
         insuranceId = Eligb._insID
         ' For insurance IDs 170 and 1384, the first three characters of the policy number are
@@ -1264,7 +1274,7 @@ Public Class EligibilityCheck
                                                     elgib._InsurancePlan = "A"
                                                 End If
                                                 If elgib._InsurancePlan = "" Then
-                                                    lstrIns = elgib._InsurancePlan.Split(" ")
+                                                    lstrIns = lstmsgSegmt.Split(" ")
                                                     For Each str As String In lstrIns
                                                         If str.ToUpper = "A" Or str.ToUpper = "ABP" Or str.ToUpper = "ABD" Or str.ToUpper = "MA" Then
                                                             elgib._InsurancePlan = "A"
@@ -1299,7 +1309,7 @@ Public Class EligibilityCheck
                         ' status, to the mixed-case Active or Inactive. EB01 values other than 1
                         ' and 6 leave the status alone. No plan is derived in this branch; only
                         ' the MSG check further down can set one.
-                        If UBound(astr(i).Split("*")) >= 3 Then
+                        If UBound(astr(i).Split("*")) >= 4 Then
                             If astr(i).Split("*").GetValue(0) = "EB" Then
                                 If astr(i).Split("*").GetValue(3).Contains("30") Or astr(i).Split("*").GetValue(3).Contains("1") Then
                                     If astr(i).Split("*").GetValue(1) = "1" Then
@@ -1382,7 +1392,7 @@ Public Class EligibilityCheck
                                                     elgib._InsurancePlan = "A"
                                                 End If
                                                 If elgib._InsurancePlan = "" Then
-                                                    lstrIns = elgib._InsurancePlan.Split(" ")
+                                                    lstrIns = lstmsgSegmt.Split(" ")
                                                     For Each str As String In lstrIns
                                                         If str.ToUpper = "A" Or str.ToUpper = "ABP" Or str.ToUpper = "ABD" Or str.ToUpper = "MA" Then
                                                             elgib._InsurancePlan = "A"
@@ -1411,7 +1421,7 @@ Public Class EligibilityCheck
                             End If
                         End If
                     ElseIf INS_ID = "156" Then
-                        If UBound(astr(i).Split("*")) >= 3 Then
+                        If UBound(astr(i).Split("*")) >= 4 Then
                             If astr(i).Split("*").GetValue(0) = "EB" Then
                                 If astr(i).Split("*").GetValue(3).Contains("30") Or astr(i).Split("*").GetValue(3).Contains("1") Then
                                     If astr(i).Split("*").GetValue(1) = "1" Then
