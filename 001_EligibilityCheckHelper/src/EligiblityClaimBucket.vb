@@ -13,8 +13,8 @@ Public Class EligiblityClaimBucket
     Public LogPath As String = "C:\\IxtavioLogs\ServiceLog.txt"
     Public constr As String = Convert.ToString(ConfigurationManager.AppSettings("constring"))
     ''' <summary>
-    ''' Every query and every EligibilityCheck built here use this connection string, read from the
-    ''' "constring" app setting when the instance is created.
+    ''' Every query and every EligibilityCheck built here use this connection string, which the
+    ''' constructor sets from its ConnectionString argument.
     ''' </summary>
     Public strConString As String = Convert.ToString(ConfigurationManager.AppSettings("constring"))
     Private LoginUserID As String
@@ -23,6 +23,7 @@ Public Class EligiblityClaimBucket
     ''' loginID is stamped on every request this instance builds.
     ''' </summary>
     Public Sub New(ByVal ConnectionString As String, ByVal UserId As String, ByVal Password As String, ByVal MessageType As String, loginID As String)
+        strConString = ConnectionString
         EmdeonEligiblityUserID = UserId
         EmdeonEligiblityPassword = Password
         EmdeonEligiblityMessageType = MessageType
