@@ -18,7 +18,7 @@ Public Class clsChangeHealthCareRPA
 
             Dim soapEnvelopeXml As XmlDocument = New XmlDocument()
 
-            str270 = str270.Replace("&", "^")
+            str270 = System.Security.SecurityElement.Escape(str270.Replace("&", "^"))
             soapRequestXml = GetSoapXml(str270)
             soapEnvelopeXml.LoadXml(soapRequestXml)
 
@@ -81,8 +81,8 @@ Public Class clsChangeHealthCareRPA
         sb.Append(" <ns1:COREEnvelopeRealTimeRequest xmlns:ns1='http://www.caqh.org/SOAP/WSDL/CORERule2.2.0.xsd'>")
         sb.Append(" <PayloadType>X12_270_Request_005010X279A1</PayloadType>")
         sb.Append(" <ProcessingMode>RealTime</ProcessingMode>")
-        sb.Append(" <PayloadID>f81d4fae-7dec-11d0-a765-00a0c91e6bf6</PayloadID>")
-        sb.Append(" <TimeStamp>8/3/2017 7:05:09 PM</TimeStamp>")
+        sb.Append(" <PayloadID>" & Guid.NewGuid().ToString() & "</PayloadID>")
+        sb.Append(" <TimeStamp>" & DateTime.Now.ToString("M/d/yyyy h:mm:ss tt", System.Globalization.CultureInfo.InvariantCulture) & "</TimeStamp>")
         sb.Append(" <SenderID>HospitalA</SenderID>")
         sb.Append(" <ReceiverID>PayerB</ReceiverID>")
         sb.Append(" <CORERuleVersion>2.2.0</CORERuleVersion>")
