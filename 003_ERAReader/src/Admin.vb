@@ -907,7 +907,11 @@ Public Class Admin
         Catch ex As SqlException
             ' Rollback comes first, so nothing from the failed insert is kept. The message is
             ' built only after the transaction has ended.
-            tr.Rollback()
+            Try
+                tr.Rollback()
+            Catch rbEx As Exception
+                ' The transaction may already have ended with the connection.
+            End Try
             ' The number comes first and a "|" separates it from the text, so callers can split on
             ' the first "|". For example, error number N with message M and source S gives
             ' "N|Error: M<BR>Error reported by: S".
@@ -953,7 +957,11 @@ Public Class Admin
         Catch ex As SqlException
             ' The rollback and message format match the three-argument version, so callers can
             ' parse _strException the same way for either overload.
-            tr.Rollback()
+            Try
+                tr.Rollback()
+            Catch rbEx As Exception
+                ' The transaction may already have ended with the connection.
+            End Try
             _strException = Convert.ToString(ex.Number)
             _strException = _strException & "|Error: " & ex.Message & "<BR>"
             _strException = _strException & "Error reported by: " & ex.Source
