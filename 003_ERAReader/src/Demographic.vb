@@ -653,7 +653,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException &= "Error reported by: " & ex.Source & "<BR>"
             _strException &= "No changes has been made in the database"
@@ -779,7 +779,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException = _strException & "Error reported by: " & ex.Source & "<BR>"
             _strException = _strException & "No changes has been made in the database"
@@ -805,7 +805,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException = _strException & "Error reported by: " & ex.Source & "<BR>"
             _strException = _strException & "No changes has been made in the database"
@@ -1038,7 +1038,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException &= "Error reported by: " & ex.Source & "<BR>"
             _strException &= "No changes has been made in the database"
@@ -1064,7 +1064,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException &= "Error reported by: " & ex.Source & "<BR>"
             _strException &= "No changes has been made in the database"
@@ -1101,7 +1101,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException &= "Error reported by: " & ex.Source & "<BR>"
             _strException &= "No changes has been made in the database"
@@ -1162,7 +1162,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException &= "Error reported by: " & ex.Source & "<BR>"
             _strException &= "No changes has been made in the database"
@@ -1190,7 +1190,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException &= "Error reported by: " & ex.Source & "<BR>"
             _strException &= "No changes has been made in the database"
@@ -1298,7 +1298,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException &= "Error reported by: " & ex.Source & "<BR>"
             _strException &= "No changes has been made in the database"
@@ -1333,7 +1333,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException = _strException & "Error reported by: " & ex.Source & "<BR>"
             _strException = _strException & "No changes has been made in the database"
@@ -1411,7 +1411,7 @@ Public Class Demographic
             objTrans.Commit()
 
         Catch ex As Exception
-            objTrans.Rollback()
+            If objTrans IsNot Nothing Then objTrans.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException = _strException & "Error reported by: " & ex.Source & "<BR>"
             _strException = _strException & "No changes has been made in the database"
