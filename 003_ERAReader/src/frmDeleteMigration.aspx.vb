@@ -128,6 +128,14 @@ Public Class frmDeleteMigration
         Dim objMigItem As New BO.DeleteMigartion
         Dim objMig As New BL.DeleteMigration()
 
+        If Not IsDate(txtDate.Text) Then
+            dgMigrationList.DataSource = Nothing
+            dgMigrationList.DataBind()
+            rec.Style.Add("display", "none")
+            tdNoRec.Style.Add("display", "")
+            Exit Sub
+        End If
+
         objMigItem.DeletedDate = CDate(txtDate.Text)
 
         objMigItem.isReadyForDeletion = False
