@@ -128,19 +128,15 @@ Public Class frmDeleteMigration
         Dim objMigItem As New BO.DeleteMigartion
         Dim objMig As New BL.DeleteMigration()
 
-        If Not IsDate(txtDate.Text) Then
-            dgMigrationList.DataSource = Nothing
-            dgMigrationList.DataBind()
-            rec.Style.Add("display", "none")
-            tdNoRec.Style.Add("display", "")
-            Exit Sub
+        If IsDate(txtDate.Text) Then
+            objMigItem.DeletedDate = CDate(txtDate.Text)
+
+            objMigItem.isReadyForDeletion = False
+
+            dsDeleteClients = objMig.GetDeletedClientList(objMigItem)
+        Else
+            dsDeleteClients.Tables.Add()
         End If
-
-        objMigItem.DeletedDate = CDate(txtDate.Text)
-
-        objMigItem.isReadyForDeletion = False
-
-        dsDeleteClients = objMig.GetDeletedClientList(objMigItem)
 
         If sender Is btnSearch Then dgMigrationList.CurrentPageIndex = 0
         If dsDeleteClients.Tables(0).Rows.Count > 0 Then
