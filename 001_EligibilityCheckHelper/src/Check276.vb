@@ -65,8 +65,8 @@ Public Class Check276
         sb.Append("*")
         sb.Append("2")
         sb.Append("*")
-        ' Create276RequestResponse turns every "^" back into "&", so the name keeps its
-        ' ampersands.
+        ' Create276RequestResponse turns every "^" after the ISA segment back into "&", so the
+        ' name keeps its ampersands.
         sb.Append(Replace(objEDI276Request._InsuranceName, "&", "^"))
         sb.Append("*****")
         sb.Append("PI")
