@@ -19,9 +19,9 @@ namespace ERAReader.BL
     public class Claim837Request
     {
         /// <summary>
-        /// Number of ST transaction sets opened in this interchange. It is written into GE01 and is
-        /// also used as the BHT03 reference. It is raised even for a claim whose build later
-        /// throws, so GE01 counts attempts rather than sets written.
+        /// Number of ST transaction sets written in this interchange. It is written into GE01 and is
+        /// also used as the BHT03 reference. It is raised before a claim is built and lowered again
+        /// when that claim throws.
         /// </summary>
         static int STHeaderCount;
         static int HLSegmentsCount;
@@ -377,8 +377,8 @@ namespace ERAReader.BL
             StringBuilder strClaimRequest = new StringBuilder();
 
             // Each claim gets its own ST/SE transaction set inside the one GS group. A claim that
-            // throws is dropped without logging, but its counters have already advanced, so
-            // control numbers can skip.
+            // throws is dropped and logged in ClmErrorLog, but its control number has already
+            // advanced, so control numbers can skip.
             foreach (BO.Claim cl in claims)
             {
                 strClaimRequest.Clear();
@@ -472,22 +472,28 @@ namespace ERAReader.BL
                     strClaimRequest.Append(GetProcedureSegment(cl));
                     strClaimRequest.Append(GetSTTrailerString());
 
-                    // The claim text is appended to the interchange only after every segment has
-                    // been built, so a claim that throws leaves no partial segments in the file.
-                    eClaimRequest.Append(strClaimRequest.ToString());
-
                     objCls.ST_Ctrl_Num = TransactionSetControlId;
                     objCls.Claim_Ixtavio_Id = cl.ClaimId.ToString();
                     objCls.Total_Amount = cl.TotalAmount;
                     objCls.PatientId = cl.ClaimPatient.ID;
                     // Procedures[0] must exist. With no procedures this throws, and the claim is
-                    // dropped after its segments were already appended.
+                    // dropped like any other claim that throws.
                     objCls.DateOfService = cl.Procedures[0].StartDate;
                     objCls.ClaimDetailsId = cl.ClaimDetailsId;
+
+                    // The claim text is appended to the interchange only after every segment has
+                    // been built, so a claim that throws leaves no partial segments in the file.
+                    eClaimRequest.Append(strClaimRequest.ToString());
                     claim837Sub.Add(objCls);
                 }
                 catch (Exception ex)
                 {
+                    // The dropped set is not counted in GE01, and its error is logged with the others.
+                    STHeaderCount--;
+                    oErrorLog = new ErrorLog();
+                    oErrorLog.Id = TransactionSetControlId;
+                    oErrorLog.Error = ex.Message;
+                    ClaimErrorLog.Add(oErrorLog);
                 }
             }
             eClaimRequest.Append(GetGSTrailerString());
@@ -505,7 +511,7 @@ namespace ERAReader.BL
         /// <summary>
         /// Builds one interchange with one GS group and one ST set per claim. ClmErrorLog collects
         /// data that is missing but not fatal, keyed by ST control number. Claims that throw are
-        /// skipped without any entry.
+        /// skipped, with their error logged the same way.
         /// </summary>
         public static string GenerateClaimEDI837(ClaimCollection claims, bool isResubmission, ref ClaimInfo Clm837, ref List<ClaimInfo> CLm837Sub, ref List<ErrorLog> ClmErrorLog)
         {
@@ -698,7 +704,6 @@ namespace ERAReader.BL
                     }
                     strClaimRequest.Append(GetProcedureSegment(cl));
                     strClaimRequest.Append(GetSTTrailerString());
-                    eClaimRequest.Append(strClaimRequest.ToString());
 
                     objCls.ST_Ctrl_Num = TransactionSetControlId;
                     objCls.Claim_Ixtavio_Id = cl.ClaimId.ToString();
@@ -706,12 +711,18 @@ namespace ERAReader.BL
                     objCls.PatientId = cl.ClaimPatient.ID;
                     objCls.DateOfService = cl.Procedures[0].StartDate;
                     objCls.ClaimDetailsId = cl.ClaimDetailsId;
+                    eClaimRequest.Append(strClaimRequest.ToString());
 
                     claim837Sub.Add(objCls);
 
                 }
                 catch (Exception ex)
                 {
+                    STHeaderCount--;
+                    oErrorLog = new ErrorLog();
+                    oErrorLog.Id = TransactionSetControlId;
+                    oErrorLog.Error = ex.Message;
+                    ClaimErrorLog.Add(oErrorLog);
                 }
             }
             eClaimRequest.Append(GetGSTrailerString());
@@ -965,7 +976,7 @@ namespace ERAReader.BL
                         {
                             appoint.Append("DTP").Append(ClaimsSettings.SeparatorChar).Append("314").Append(ClaimsSettings.SeparatorChar);
                             appoint.Append("RD8").Append(ClaimsSettings.SeparatorChar).Append(ClaimUtil.GetDateString(DateType.YYYYMMDD, app.NoWorkStartDate.Value));
-                            appoint.Append("-").Append(ClaimsSettings.SeparatorChar).Append(ClaimUtil.GetDateString(DateType.YYYYMMDD, app.NoWorkEndDate.Value));
+                            appoint.Append("-").Append(ClaimUtil.GetDateString(DateType.YYYYMMDD, app.NoWorkEndDate.Value));
                             appoint.Append(ClaimsSettings.TerminatorChar);
                             TotalSESegmentsCount++;
                         }
@@ -1123,10 +1134,9 @@ namespace ERAReader.BL
                 foreach(string code in tmpCodes.Split(new string[] { "," },StringSplitOptions.None))
                 {
                     string tmpCode = code.Trim();
-                    // The duplicate test is a substring match on the joined string, so a code
-                    // contained in an earlier code, such as "12" after "123", is skipped. Dots are
-                    // removed only after this check.
-                    if (!Codes.Contains(tmpCode))
+                    // The duplicate test compares whole codes. Dots are removed only after this
+                    // check.
+                    if (!Codes.Split(',').Contains(tmpCode))
                     {
                         if (Codes.Length == 0)
                             Codes += tmpCode;

@@ -115,6 +115,14 @@ namespace ERAReader.Tests
             }
         }
 
+        // A stored batch that cannot be read back (no ISA control number) is an error, not an empty batch.
+        [Fact]
+        public void UnreadableBatchIsAnError()
+        {
+            decimal id = Convert.ToDecimal(Scalar("INSERT INTO tbl_Emdeon_837_Claims (VC_837, B_Status) VALUES ('ISA*', 1) SELECT CONVERT(Int, SCOPE_IDENTITY())"));
+            Assert.ThrowsAny<Exception>(() => new DAL.Claim().Get837ById(id));
+        }
+
         // Button1 opens the connection named by TestConnectionString.
         [Fact]
         public void TestConnectionOpens()
@@ -147,14 +155,40 @@ namespace ERAReader.Tests
             Assert.Contains(Segments(Build(OneClaim("7", "F32.9"), out errors)), s => s.StartsWith("CLM*") && El(s, 5) == "11:B:7");
         }
 
-        // HI lists each diagnosis once (dots removed, first BK, then BF); SV107 points into it.
+        // HI lists each diagnosis once (dots removed, first BK, then BF), a code that is part of an
+        // earlier one included; SV107 points into it.
         [Fact]
         public void DiagnosisPointersFollowTheHiList()
         {
             List<ErrorLog> errors;
-            var segs = Segments(Build(OneClaim(null, "F32.9,F41.1", "F41.1,Z63.0"), out errors));
-            Assert.Contains("HI*BK:F329*BF:F411*BF:Z630", segs);
-            Assert.Equal(new[] { "1:2", "2:3" }, segs.Where(s => s.StartsWith("SV1*")).Select(s => El(s, 7)));
+            var segs = Segments(Build(OneClaim(null, "F32.9,F41.1", "F41.1,Z63.0", "F32"), out errors));
+            Assert.Contains("HI*BK:F329*BF:F411*BF:Z630*BF:F32", segs);
+            Assert.Equal(new[] { "1:2", "2:3", "4" }, segs.Where(s => s.StartsWith("SV1*")).Select(s => El(s, 7)));
+        }
+
+        // The no-work period is one RD8 element, start-end.
+        [Fact]
+        public void NoWorkPeriodIsOneDateRange()
+        {
+            List<ErrorLog> errors;
+            var claim = OneClaim(null, "F32.9");
+            claim.ClaimAppointment = new Appointment { NoWorkStartDate = new DateTime(2026, 11, 2), NoWorkEndDate = new DateTime(2026, 11, 6) };
+            Assert.Contains("DTP*314*RD8*20261102-20261106", Segments(Build(claim, out errors)));
+        }
+
+        // A claim whose build throws (here one without its billing provider) is left out of the
+        // file and the claim rows, GE01 counts only the sets written, and the error is logged.
+        [Fact]
+        public void ClaimThatCannotBeBuiltIsLoggedAndNotCounted()
+        {
+            var broken = OneClaim(null, "F41.1");
+            broken.ProviderClient = null;
+            var info = new ClaimInfo(); var sub = new List<ClaimInfo>(); var errors = new List<ErrorLog>();
+            var segs = Segments(BL.Claim837Request.Get837RequestStringTest(new ClaimCollection { OneClaim(null, "F32.9"), broken }, ref info, ref sub, ref errors));
+            Assert.Single(segs, s => s.StartsWith("ST*"));
+            Assert.Equal("1", El(segs[segs.Length - 2], 1));
+            Assert.Single(sub);
+            Assert.Equal(1002, Assert.Single(errors).Id);
         }
     }
 }
