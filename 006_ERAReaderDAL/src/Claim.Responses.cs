@@ -14,8 +14,7 @@ namespace ERAReader.DAL
     {
         /// <summary>
         /// Returns null when no claim has this id, since FirstOrDefault runs on the projected list.
-        /// If the query throws, it returns the empty ClaimInfo built above instead, so callers
-        /// cannot tell a failure from an empty record.
+        /// If the query throws, the error reaches the caller.
         /// </summary>
         public ClaimInfo Get837ById(decimal Claim837Id)
         {
@@ -42,7 +41,7 @@ namespace ERAReader.DAL
             }
             catch
             {
-                return claimToReturn;
+                throw;
             }
         }
         public IList<ClaimInfo> GetPendingEmdeonResponseFiles()
