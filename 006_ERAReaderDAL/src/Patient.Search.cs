@@ -32,7 +32,7 @@ namespace ERAReader.DAL
                     {
                         _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                 p =>
-                                p.N_Client_IDF.Equals(ClientID) &&
+                                p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                 p.VC_Last_Name.StartsWith(temp[0]) &&
                                 p.VC_First_Name.StartsWith(temp[1])).OrderBy(p => p.VC_Last_Name).Take(10));
                     }
@@ -40,7 +40,7 @@ namespace ERAReader.DAL
                     {
                         _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                 p =>
-                                p.N_Client_IDF.Equals(ClientID) &&
+                                p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                 p.VC_Last_Name.StartsWith(temp[0])
                                 ).OrderBy(p => p.VC_Last_Name).Take(10));
                     }
@@ -54,7 +54,7 @@ namespace ERAReader.DAL
                     {
                         _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                 p =>
-                                p.N_Client_IDF.Equals(ClientID) &&
+                                p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                 p.VC_First_Name.StartsWith(temp[0]) &&
                                 p.VC_Last_Name.StartsWith(temp[1])).OrderBy(p => p.VC_First_Name).Take(10));
                     }
@@ -62,7 +62,7 @@ namespace ERAReader.DAL
                     {
                         _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                 p =>
-                                p.N_Client_IDF.Equals(ClientID) &&
+                                p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                 p.VC_First_Name.StartsWith(temp[0])).OrderBy(p => p.VC_First_Name).Take(10));
                     }
                     break;
@@ -88,7 +88,7 @@ namespace ERAReader.DAL
                         {
                             _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                 p =>
-                                p.N_Client_IDF.Equals(ClientID) &&
+                                p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                 p.SDT_DOB.HasValue && p.SDT_DOB.Value.Month.Equals(Convert.ToInt32(temp[0]))
                                 ));
                         }
@@ -96,7 +96,7 @@ namespace ERAReader.DAL
                         {
                             _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                 p =>
-                                p.N_Client_IDF.Equals(ClientID) &&
+                                p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                 p.SDT_DOB.HasValue && p.SDT_DOB.Value.Month.Equals(Convert.ToInt32(temp[0])) &&
                                 p.SDT_DOB.Value.Day.Equals(Convert.ToInt32(temp[1]))
                                 ));
@@ -105,7 +105,7 @@ namespace ERAReader.DAL
                         {
                             _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                 p =>
-                                p.N_Client_IDF.Equals(ClientID) &&
+                                p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                 p.SDT_DOB.HasValue && p.SDT_DOB.Value.Month.Equals(Convert.ToInt32(temp[0])) &&
                                 p.SDT_DOB.Value.Day.Equals(Convert.ToInt32(temp[1])) &&
                                 p.SDT_DOB.Value.Year.Equals(Convert.ToInt32(temp[2]))
@@ -124,7 +124,7 @@ namespace ERAReader.DAL
                   // formatting as the stored value.
                   _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                  p =>
-                                 p.N_Client_IDF.Equals(ClientID) &&
+                                 p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                  p.VC_Phone1.ToString().StartsWith(term)).Take(10));
                 
     
@@ -135,7 +135,7 @@ namespace ERAReader.DAL
                     // unordered.
                     _model = PatientConverter.ToModel(_dataContext.tbl_Patients.Where(
                                  p =>
-                                 p.N_Client_IDF.Equals(ClientID) &&
+                                 p.N_Client_IDF.Equals(ClientID) && p.B_Is_Deleted != true &&
                                  p.VC_Email.ToString().StartsWith(term)).Take(10));
 
 

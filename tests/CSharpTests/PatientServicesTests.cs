@@ -80,6 +80,10 @@ namespace ERAReader.Tests
             }
             using (var pat = Patients())
                 Assert.Equal(p.ID, pat.GetPatientInformationByAddress(client, last, "Ann", new DateTime(1980, 3, 14), "9 Oak Ave").Single().ID);
+            // A patient flagged deleted is left out of the search, as from the patient list.
+            Scalar("UPDATE tbl_Patient SET B_Is_Deleted = 1 WHERE N_Patient_ID = @p0", p.ID);
+            using (var pat = Patients())
+                Assert.Empty(pat.GetFilteredPatients(client.ToString(), last + " An", "1"));
             using (var pat = Patients())
             {
                 Assert.True(pat.Delete(p.ID));
