@@ -393,7 +393,8 @@ Public Class Check276
     ''' <summary>
     ''' Parses a 277 into one header, a claim per TRN and a service line per SVC, and writes the
     ''' header to the database when SE is reached. Any exception stops the parse and sets
-    ''' _IsError. Details already written at an earlier SE stay saved.
+    ''' _IsError, as does a save the database refuses. Details already written at an earlier SE
+    ''' stay saved.
     ''' </summary>
     Public Sub insert277Response(ByVal objRequest As Emdeon276Response)
         Dim arrSegments() As String
@@ -737,6 +738,7 @@ Public Class Check276
                         objHeader.PatientID = objRequest._PatientID
                         objHeader.ClaimNumber = Convert.ToString(objRequest._ClaimNumber)
                         objDBHelper.Insert277Response(objHeader)
+                        If objDBHelper.GetException() IsNot Nothing Then objRequest._IsError = True
                         ' The header is cleared after saving, so a later transaction set in
                         ' the same response cannot be saved.
                         objHeader = Nothing

@@ -295,7 +295,8 @@ Public Class DBHelper
     End Sub
     ''' <summary>
     ''' Saves a 277 header, then each claim with its line items, on one connection and transaction.
-    ''' The header id is written to obj277HeaderDetail.N_277HeaderID.
+    ''' The header id is written to obj277HeaderDetail.N_277HeaderID. A failure rolls all of it back
+    ''' and is recorded for GetException.
     ''' </summary>
     Public Sub Insert277Response(ByVal obj277HeaderDetail As EDI277HeaderDetails)
         Dim objSqlTransaction As SqlTransaction
@@ -404,10 +405,11 @@ Public Class DBHelper
                 _strException = "Error: " & ex.Message & "<BR>"
                 _strException = _strException & "Error reported by: " & ex.Source & "<BR>"
                 _strException = _strException & "No changes has been made in the database"
+                Exit Sub
             End Try
             objSqlTransaction.Commit()
         Catch ex As Exception
-            objSqlTransaction.Rollback()
+            If objSqlTransaction IsNot Nothing Then objSqlTransaction.Rollback()
             _strException = "Error: " & ex.Message & "<BR>"
             _strException = _strException & "Error reported by: " & ex.Source & "<BR>"
             _strException = _strException & "No changes has been made in the database"

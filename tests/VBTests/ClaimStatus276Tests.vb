@@ -106,6 +106,22 @@ Public Class ClaimStatus276Tests
         Assert.Equal({"T2", "A1", "19", DBNull.Value}, {dt.Rows(2)(2), dt.Rows(2)(3), dt.Rows(2)(4), dt.Rows(2)("VC_ProcedureCode")})
     End Sub
 
+    ' A 277 the database refuses (a claim charge that is no number, or a header client id that is
+    ' none) is rolled back and recorded for GetException, not thrown, and flags the request.
+    <Fact>
+    Public Sub Refused277SaveIsRolledBackAndFlagged()
+        Dim no = Threading.Interlocked.Increment(seq)
+        Dim req As New EligibilityCheckHelper.Emdeon276Response With {._ClaimNumber = no.ToString(), ._ClientId = 2, ._PatientID = no, ._Request276ID = no,
+            ._VC277Response = "ST*277*0001*005010X212~HL*1**20*1~NM1*PR*2*ACME*****PI*777~HL*2*1*21*1~NM1*41*2*CLINIC*****46*99~HL*3*2*19*1~" &
+                "NM1*1P*2*SMITH*****XX*1234567893~HL*4*3*22*0~NM1*IL*1*DOE*JOHN****MI*M1~TRN*2*T1~STC*F1:65*20240201**1O0*120~SE*11*0001~"}
+        Call New EligibilityCheckHelper.Check276(cs, user, pwd, "X12").insert277Response(req)
+        Assert.True(req._IsError)
+        Dim db As New EligibilityCheckHelper.DBHelper(cs)
+        db.Insert277Response(New EligibilityCheckHelper.EDI277HeaderDetails With {.ClientID = "x", .ClaimNumber = no.ToString()})
+        Assert.Contains("No changes has been made", db.GetException())
+        Assert.Equal(0, Rows("SELECT N_277HeaderID FROM tbl_277Response_Header WHERE N_ClaimNumber = @p0", no).Rows.Count)
+    End Sub
+
     ' An ITS answer other than ErrorCode 0 (here a wrong password) stores nothing and flags the request.
     ' The 276 sent keeps "^" as ISA11, and with no date of birth SE01 counts no DMG segment.
     <Fact>
