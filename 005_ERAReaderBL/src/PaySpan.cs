@@ -82,12 +82,11 @@ namespace ERAReader.BL
         /// </summary>
         public void GetFileFrom_Payspan_ForClient(BO.PaySpan ObjPaySpan)
         {
-
+            Sftp sftp = new Sftp();
             try
             {
 
                 LogFunctionflow("Method :GetFileFrom_Payspan_ForClient; Login To " + ObjPaySpan.AXClientCode.ToString() + " -" + DateTime.Now.ToString());
-                Sftp sftp = new Sftp();
                 sftp.Connect(ObjPaySpan.HostURL);
                 sftp.Login(ObjPaySpan.UserName, ObjPaySpan.password);
                 LogFunctionflow("Connected the client " + ObjPaySpan.AXClientCode.ToString() + " to sftp -" + DateTime.Now.ToString());
@@ -190,6 +189,10 @@ namespace ERAReader.BL
 
                 this.LogErrorOrDebugg("Error :GetFileFrom_Payspan_ForClient " + ex.Message, this._IxtavioLoginId, MessageType.Error);
 
+            }
+            finally
+            {
+                sftp.Dispose();
             }
 
         }

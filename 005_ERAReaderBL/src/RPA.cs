@@ -55,14 +55,13 @@ namespace ERAReader.BL
         {
 
             BO.RPA rpaLoginDetails = GetRPALoginDetails();
+            Sftp sftp = new Sftp();
             try
             {
                 LogFunctionflow("Method :GetFileFromRPA() , Login To RPA -" + DateTime.Now.ToString());
                 // When there are no login details, this is logged as DEBUG rather than ERROR.
                 if (rpaLoginDetails != null)
                 {
-                    Sftp sftp = new Sftp();
-
                     sftp.Connect(rpaLoginDetails.HostURL);
                     sftp.Login(rpaLoginDetails.UserName, rpaLoginDetails.password);
                     sftp.ChangeDirectory("era");
@@ -158,6 +157,10 @@ namespace ERAReader.BL
                 // The whole accumulated RPAError is logged, not just this message.
                 RPAError += ex.Message;
                 this.LogErrorOrDebugg("Error :GetFileFromRPA() - " + RPAError, this._IxtavioLoginId, MessageType.Error);
+            }
+            finally
+            {
+                sftp.Dispose();
             }
 
         }
