@@ -974,6 +974,9 @@ Public Class frmClaimRequest
             Return
 
         Catch ex As Exception
+            LogToDB(strConString, MessageType.Error1, ex.Message & " " & ex.StackTrace, SourceType.EmdeonInSession, SessionManager.LoginID, Date.Now, True)
+            hdErrorMsg.Value = "Error : " & ex.Message
+            ScriptManager.RegisterStartupScript(Page, Page.GetType(), "GenerateClaim", "AlertMessage();", True)
         End Try
     End Sub
 
@@ -1320,6 +1323,11 @@ Public Class frmClaimRequest
                 End If
 
             Next objClaimInfo
+        Catch ex As Exception
+            LogToDB(strConString, MessageType.Error1, ex.Message & " " & ex.StackTrace, SourceType.EmdeonInSession, SessionManager.LoginID, Date.Now, True)
+        End Try
+        ' Responses are marked read as they are split, so what was split before an error is saved too.
+        Try
             objClaim837Request.SaveSegregatedResponseDetails(lstClaimInfo1)
         Catch ex As Exception
             LogToDB(strConString, MessageType.Error1, ex.Message & " " & ex.StackTrace, SourceType.EmdeonInSession, SessionManager.LoginID, Date.Now, True)
